@@ -1,0 +1,12 @@
+namespace e_grep.UpdateManager
+{
+    public enum PenaltyUpdateType
+    {
+        /// <summary>
+        /// Deleted gets 1 implicitly; adding a member before it would clash with Changed.
+        /// </summary>
+        Added = 0,
+        Deleted,
+        Changed = 2,
+    }
+}

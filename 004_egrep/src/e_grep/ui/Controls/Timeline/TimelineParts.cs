@@ -1,0 +1,17 @@
+using System.Windows.Forms;
+
+namespace e_grep.ui.Controls.Timeline {
+    /// <summary>
+    /// None is 0, the default of an unset value, so it stands for no phase.
+    /// </summary>
+    public enum TimelineParts {
+        None,
+        WarmUp,
+        PreGame,
+        EndGame,
+        Period,
+        Break,
+        Overtime,
+        Shootout
+    }
+}

@@ -1,0 +1,11 @@
+using System.Windows.Forms;
+
+namespace e_grep.ui {
+    /// <summary>
+    /// GAMETIME is 0, so an unset result reads as GAMETIME, not CANCEL.
+    /// </summary>
+    public enum TimeInputFormReturnValue {
+        GAMETIME,
+        CANCEL
+    }
+}

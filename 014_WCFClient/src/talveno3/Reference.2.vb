@@ -1,0 +1,896 @@
+Option Strict On
+Option Explicit On
+
+Namespace talveno3
+    
+    ''' <summary>
+    ''' Data contract for one team's season standing. The Name and Namespace must match what the
+    ''' service sends, or the serializer will not bind the incoming element to this type. Both
+    ''' DataContract and Serializable are applied. The data contract serializer uses the DataMember
+    ''' properties, and formatter-based serialization uses the private fields.
+    ''' </summary>
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="clsSingleTeam", [Namespace]:="http://schemas.datacontract.org/2004/07/LOSwebservice"),  _
+     System.SerializableAttribute()>  _
+    Public Class clsSingleTeam
+        Inherits Object
+        Implements System.Runtime.Serialization.IExtensibleDataObject, System.ComponentModel.INotifyPropertyChanged
+        
+        ''' <summary>
+        ''' Holds members the service sent that this type does not declare, so they survive a
+        ''' read-modify-write round trip through the data contract serializer. NonSerialized keeps
+        ''' it out of formatter-based serialization, so those extra members are lost on that path.
+        ''' </summary>
+        <System.NonSerializedAttribute()>  _
+        Private extensionDataField As System.Runtime.Serialization.ExtensionDataObject
+        
+        ''' <summary>
+        ''' OptionalField lets formatter-based deserialization accept a stream that lacks this
+        ''' field. A missing field keeps its default, 0 for numbers and Nothing for strings, and
+        ''' cannot be told apart from a real zero. Every field below carries the same attribute and
+        ''' the same rule.
+        ''' </summary>
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private PointsField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private addressCityField As String
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private addressNationIDField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private addressNationOlympicField As String
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private addressStreetField As String
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private addressZipcodeField As String
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private allianceIDField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private attributeGrpIDField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private bonusPointsField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private clubIDField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private clubNameField As String
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private emailAddressField As String
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private gamesLostField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private gamesLostInGWSField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private gamesLostInOvertimeField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private gamesPlayedField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private gamesTiedField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private gamesWonField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private gamesWonInGWSField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private gamesWonInOvertimeField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private globalLongNameField As String
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private globalShortNameField As String
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private goalDifferenceField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private goalsReceivedField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private goalsReceivedModifierField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private goalsScoredField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private goalsScoredModifierField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private homepageURLField As String
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private jerseyColorStringField As String
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private lastchangeField As String
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private overallStatusField As String
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private penaltykillOppField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private penaltykillSuccessField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private phoneNumberField As String
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private pointsModifierField As Double
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private powerplayOppField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private powerplaySuccessField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private seasonalLongNameField As String
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private seasonalNationIDField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private seasonalNationOlympicField As String
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private seasonalShortNameField As String
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private tableRankField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private tableRankImprovementField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private teamAccessCodeField As String
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private teamSeasonalIdField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private teamidField As Integer
+        
+        ''' <summary>
+        ''' Browsable(false) hides this from property grids and binding designers. This setter
+        ''' raises no PropertyChanged, unlike every other setter in the class.
+        ''' </summary>
+        <Global.System.ComponentModel.BrowsableAttribute(false)>  _
+        Public Property ExtensionData() As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+            Get
+                Return Me.extensionDataField
+            End Get
+            Set
+                Me.extensionDataField = value
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' DataMember without a Name uses the property name, case included, as the wire name.
+        ''' "Points" with a capital P must therefore stay as it is. Renaming any property here
+        ''' changes the contract, and the value then arrives as 0 or Nothing. The string passed to
+        ''' RaisePropertyChanged must equal the property name, or bound controls miss the update.
+        ''' </summary>
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property Points() As Integer
+            Get
+                Return Me.PointsField
+            End Get
+            Set
+                ' Value comparison, so assigning the value already held raises nothing. A repeated
+                ' assignment cannot be used to force listeners to refresh. The field is written
+                ' before the event, so a handler that reads Points sees the new value.
+                If (Me.PointsField.Equals(value) <> true) Then
+                    Me.PointsField = value
+                    Me.RaisePropertyChanged("Points")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property addressCity() As String
+            Get
+                Return Me.addressCityField
+            End Get
+            Set
+                ' ReferenceEquals compares instances, not text. Assigning an equal string held in
+                ' a different instance still stores it and raises PropertyChanged. Only the same
+                ' instance, or Nothing over Nothing, is skipped. Every String property below
+                ' follows this rule.
+                If (Object.ReferenceEquals(Me.addressCityField, value) <> true) Then
+                    Me.addressCityField = value
+                    Me.RaisePropertyChanged("addressCity")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property addressNationID() As Integer
+            Get
+                Return Me.addressNationIDField
+            End Get
+            Set
+                If (Me.addressNationIDField.Equals(value) <> true) Then
+                    Me.addressNationIDField = value
+                    Me.RaisePropertyChanged("addressNationID")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property addressNationOlympic() As String
+            Get
+                Return Me.addressNationOlympicField
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.addressNationOlympicField, value) <> true) Then
+                    Me.addressNationOlympicField = value
+                    Me.RaisePropertyChanged("addressNationOlympic")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property addressStreet() As String
+            Get
+                Return Me.addressStreetField
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.addressStreetField, value) <> true) Then
+                    Me.addressStreetField = value
+                    Me.RaisePropertyChanged("addressStreet")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property addressZipcode() As String
+            Get
+                Return Me.addressZipcodeField
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.addressZipcodeField, value) <> true) Then
+                    Me.addressZipcodeField = value
+                    Me.RaisePropertyChanged("addressZipcode")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property allianceID() As Integer
+            Get
+                Return Me.allianceIDField
+            End Get
+            Set
+                If (Me.allianceIDField.Equals(value) <> true) Then
+                    Me.allianceIDField = value
+                    Me.RaisePropertyChanged("allianceID")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property attributeGrpID() As Integer
+            Get
+                Return Me.attributeGrpIDField
+            End Get
+            Set
+                If (Me.attributeGrpIDField.Equals(value) <> true) Then
+                    Me.attributeGrpIDField = value
+                    Me.RaisePropertyChanged("attributeGrpID")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property bonusPoints() As Integer
+            Get
+                Return Me.bonusPointsField
+            End Get
+            Set
+                If (Me.bonusPointsField.Equals(value) <> true) Then
+                    Me.bonusPointsField = value
+                    Me.RaisePropertyChanged("bonusPoints")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property clubID() As Integer
+            Get
+                Return Me.clubIDField
+            End Get
+            Set
+                If (Me.clubIDField.Equals(value) <> true) Then
+                    Me.clubIDField = value
+                    Me.RaisePropertyChanged("clubID")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property clubName() As String
+            Get
+                Return Me.clubNameField
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.clubNameField, value) <> true) Then
+                    Me.clubNameField = value
+                    Me.RaisePropertyChanged("clubName")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property emailAddress() As String
+            Get
+                Return Me.emailAddressField
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.emailAddressField, value) <> true) Then
+                    Me.emailAddressField = value
+                    Me.RaisePropertyChanged("emailAddress")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property gamesLost() As Integer
+            Get
+                Return Me.gamesLostField
+            End Get
+            Set
+                If (Me.gamesLostField.Equals(value) <> true) Then
+                    Me.gamesLostField = value
+                    Me.RaisePropertyChanged("gamesLost")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property gamesLostInGWS() As Integer
+            Get
+                Return Me.gamesLostInGWSField
+            End Get
+            Set
+                If (Me.gamesLostInGWSField.Equals(value) <> true) Then
+                    Me.gamesLostInGWSField = value
+                    Me.RaisePropertyChanged("gamesLostInGWS")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property gamesLostInOvertime() As Integer
+            Get
+                Return Me.gamesLostInOvertimeField
+            End Get
+            Set
+                If (Me.gamesLostInOvertimeField.Equals(value) <> true) Then
+                    Me.gamesLostInOvertimeField = value
+                    Me.RaisePropertyChanged("gamesLostInOvertime")
+                End If
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' Each game count is set on its own. Nothing here checks gamesPlayed against the sum of
+        ''' won, lost and tied games, or the overtime and GWS counts against gamesWon and gamesLost.
+        ''' </summary>
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property gamesPlayed() As Integer
+            Get
+                Return Me.gamesPlayedField
+            End Get
+            Set
+                If (Me.gamesPlayedField.Equals(value) <> true) Then
+                    Me.gamesPlayedField = value
+                    Me.RaisePropertyChanged("gamesPlayed")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property gamesTied() As Integer
+            Get
+                Return Me.gamesTiedField
+            End Get
+            Set
+                If (Me.gamesTiedField.Equals(value) <> true) Then
+                    Me.gamesTiedField = value
+                    Me.RaisePropertyChanged("gamesTied")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property gamesWon() As Integer
+            Get
+                Return Me.gamesWonField
+            End Get
+            Set
+                If (Me.gamesWonField.Equals(value) <> true) Then
+                    Me.gamesWonField = value
+                    Me.RaisePropertyChanged("gamesWon")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property gamesWonInGWS() As Integer
+            Get
+                Return Me.gamesWonInGWSField
+            End Get
+            Set
+                If (Me.gamesWonInGWSField.Equals(value) <> true) Then
+                    Me.gamesWonInGWSField = value
+                    Me.RaisePropertyChanged("gamesWonInGWS")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property gamesWonInOvertime() As Integer
+            Get
+                Return Me.gamesWonInOvertimeField
+            End Get
+            Set
+                If (Me.gamesWonInOvertimeField.Equals(value) <> true) Then
+                    Me.gamesWonInOvertimeField = value
+                    Me.RaisePropertyChanged("gamesWonInOvertime")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property globalLongName() As String
+            Get
+                Return Me.globalLongNameField
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.globalLongNameField, value) <> true) Then
+                    Me.globalLongNameField = value
+                    Me.RaisePropertyChanged("globalLongName")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property globalShortName() As String
+            Get
+                Return Me.globalShortNameField
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.globalShortNameField, value) <> true) Then
+                    Me.globalShortNameField = value
+                    Me.RaisePropertyChanged("globalShortName")
+                End If
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' Stored as received, and nothing in this class keeps it in step with goalsScored and
+        ''' goalsReceived. With goalsReceived at 25 and goalDifference at 13, setting goalsScored
+        ''' from 38 to 40 leaves goalDifference at 13, not 15. It also raises only "goalsScored".
+        ''' </summary>
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property goalDifference() As Integer
+            Get
+                Return Me.goalDifferenceField
+            End Get
+            Set
+                If (Me.goalDifferenceField.Equals(value) <> true) Then
+                    Me.goalDifferenceField = value
+                    Me.RaisePropertyChanged("goalDifference")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property goalsReceived() As Integer
+            Get
+                Return Me.goalsReceivedField
+            End Get
+            Set
+                If (Me.goalsReceivedField.Equals(value) <> true) Then
+                    Me.goalsReceivedField = value
+                    Me.RaisePropertyChanged("goalsReceived")
+                End If
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' Kept apart from goalsReceived; no adjusted total is formed anywhere in this class.
+        ''' goalsScoredModifier stands in the same relation to goalsScored.
+        ''' </summary>
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property goalsReceivedModifier() As Integer
+            Get
+                Return Me.goalsReceivedModifierField
+            End Get
+            Set
+                If (Me.goalsReceivedModifierField.Equals(value) <> true) Then
+                    Me.goalsReceivedModifierField = value
+                    Me.RaisePropertyChanged("goalsReceivedModifier")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property goalsScored() As Integer
+            Get
+                Return Me.goalsScoredField
+            End Get
+            Set
+                If (Me.goalsScoredField.Equals(value) <> true) Then
+                    Me.goalsScoredField = value
+                    Me.RaisePropertyChanged("goalsScored")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property goalsScoredModifier() As Integer
+            Get
+                Return Me.goalsScoredModifierField
+            End Get
+            Set
+                If (Me.goalsScoredModifierField.Equals(value) <> true) Then
+                    Me.goalsScoredModifierField = value
+                    Me.RaisePropertyChanged("goalsScoredModifier")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property homepageURL() As String
+            Get
+                Return Me.homepageURLField
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.homepageURLField, value) <> true) Then
+                    Me.homepageURLField = value
+                    Me.RaisePropertyChanged("homepageURL")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property jerseyColorString() As String
+            Get
+                Return Me.jerseyColorStringField
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.jerseyColorStringField, value) <> true) Then
+                    Me.jerseyColorStringField = value
+                    Me.RaisePropertyChanged("jerseyColorString")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property lastchange() As String
+            Get
+                Return Me.lastchangeField
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.lastchangeField, value) <> true) Then
+                    Me.lastchangeField = value
+                    Me.RaisePropertyChanged("lastchange")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property overallStatus() As String
+            Get
+                Return Me.overallStatusField
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.overallStatusField, value) <> true) Then
+                    Me.overallStatusField = value
+                    Me.RaisePropertyChanged("overallStatus")
+                End If
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' The opportunity and success counts for penalty kill and power play are independent
+        ''' integers. No ratio is computed here, so a caller forming success divided by
+        ''' opportunities must handle an opportunity count of 0.
+        ''' </summary>
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property penaltykillOpp() As Integer
+            Get
+                Return Me.penaltykillOppField
+            End Get
+            Set
+                If (Me.penaltykillOppField.Equals(value) <> true) Then
+                    Me.penaltykillOppField = value
+                    Me.RaisePropertyChanged("penaltykillOpp")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property penaltykillSuccess() As Integer
+            Get
+                Return Me.penaltykillSuccessField
+            End Get
+            Set
+                If (Me.penaltykillSuccessField.Equals(value) <> true) Then
+                    Me.penaltykillSuccessField = value
+                    Me.RaisePropertyChanged("penaltykillSuccess")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property phoneNumber() As String
+            Get
+                Return Me.phoneNumberField
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.phoneNumberField, value) <> true) Then
+                    Me.phoneNumberField = value
+                    Me.RaisePropertyChanged("phoneNumber")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property pointsModifier() As Double
+            Get
+                Return Me.pointsModifierField
+            End Get
+            Set
+                ' Double.Equals treats NaN as equal to NaN and 0.0 as equal to -0.0. Assigning NaN
+                ' over NaN, or -0.0 over 0.0, therefore keeps the stored value and raises no
+                ' event. This is the only Double member; nothing here combines it with the Integer
+                ' Points.
+                If (Me.pointsModifierField.Equals(value) <> true) Then
+                    Me.pointsModifierField = value
+                    Me.RaisePropertyChanged("pointsModifier")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property powerplayOpp() As Integer
+            Get
+                Return Me.powerplayOppField
+            End Get
+            Set
+                If (Me.powerplayOppField.Equals(value) <> true) Then
+                    Me.powerplayOppField = value
+                    Me.RaisePropertyChanged("powerplayOpp")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property powerplaySuccess() As Integer
+            Get
+                Return Me.powerplaySuccessField
+            End Get
+            Set
+                If (Me.powerplaySuccessField.Equals(value) <> true) Then
+                    Me.powerplaySuccessField = value
+                    Me.RaisePropertyChanged("powerplaySuccess")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property seasonalLongName() As String
+            Get
+                Return Me.seasonalLongNameField
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.seasonalLongNameField, value) <> true) Then
+                    Me.seasonalLongNameField = value
+                    Me.RaisePropertyChanged("seasonalLongName")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property seasonalNationID() As Integer
+            Get
+                Return Me.seasonalNationIDField
+            End Get
+            Set
+                If (Me.seasonalNationIDField.Equals(value) <> true) Then
+                    Me.seasonalNationIDField = value
+                    Me.RaisePropertyChanged("seasonalNationID")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property seasonalNationOlympic() As String
+            Get
+                Return Me.seasonalNationOlympicField
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.seasonalNationOlympicField, value) <> true) Then
+                    Me.seasonalNationOlympicField = value
+                    Me.RaisePropertyChanged("seasonalNationOlympic")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property seasonalShortName() As String
+            Get
+                Return Me.seasonalShortNameField
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.seasonalShortNameField, value) <> true) Then
+                    Me.seasonalShortNameField = value
+                    Me.RaisePropertyChanged("seasonalShortName")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property tableRank() As Integer
+            Get
+                Return Me.tableRankField
+            End Get
+            Set
+                If (Me.tableRankField.Equals(value) <> true) Then
+                    Me.tableRankField = value
+                    Me.RaisePropertyChanged("tableRank")
+                End If
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' Stored independently of tableRank. Changing tableRank does not update it and raises only
+        ''' "tableRank".
+        ''' </summary>
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property tableRankImprovement() As Integer
+            Get
+                Return Me.tableRankImprovementField
+            End Get
+            Set
+                If (Me.tableRankImprovementField.Equals(value) <> true) Then
+                    Me.tableRankImprovementField = value
+                    Me.RaisePropertyChanged("tableRankImprovement")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property teamAccessCode() As String
+            Get
+                Return Me.teamAccessCodeField
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.teamAccessCodeField, value) <> true) Then
+                    Me.teamAccessCodeField = value
+                    Me.RaisePropertyChanged("teamAccessCode")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property teamSeasonalId() As Integer
+            Get
+                Return Me.teamSeasonalIdField
+            End Get
+            Set
+                If (Me.teamSeasonalIdField.Equals(value) <> true) Then
+                    Me.teamSeasonalIdField = value
+                    Me.RaisePropertyChanged("teamSeasonalId")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property teamid() As Integer
+            Get
+                Return Me.teamidField
+            End Get
+            Set
+                If (Me.teamidField.Equals(value) <> true) Then
+                    Me.teamidField = value
+                    Me.RaisePropertyChanged("teamid")
+                End If
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' RaiseEvent does nothing when no handler is attached. Setters can therefore run on a
+        ''' fresh object, including while the serializer fills DataMember properties through them.
+        ''' Handlers run synchronously on the thread that called the setter. Windows Forms controls
+        ''' bound to this object are then updated on that same thread.
+        ''' </summary>
+        Public Event PropertyChanged As System.ComponentModel.PropertyChangedEventHandler Implements System.ComponentModel.INotifyPropertyChanged.PropertyChanged
+        
+        ''' <summary>
+        ''' Protected, so a derived type can raise the event for its own members. The name is passed
+        ''' through unchecked; a misspelt name reaches listeners as is.
+        ''' </summary>
+        Protected Sub RaisePropertyChanged(ByVal propertyName As String)
+            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs(propertyName))
+        End Sub
+    End Class
+    
+    ''' <summary>
+    ''' Data contract for the full player list. The same rule applies: Name and Namespace must match
+    ''' what the service sends.
+    ''' </summary>
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="clsAllPlayers", [Namespace]:="http://schemas.datacontract.org/2004/07/LOSwebservice"),  _
+     System.SerializableAttribute()>  _
+    Public Class clsAllPlayers
+        Inherits Object
+        Implements System.Runtime.Serialization.IExtensibleDataObject, System.ComponentModel.INotifyPropertyChanged
+        
+        <System.NonSerializedAttribute()>  _
+        Private extensionDataField As System.Runtime.Serialization.ExtensionDataObject
+        
+        ''' <summary>
+        ''' When the member is absent from the stream, this stays Nothing rather than becoming an
+        ''' empty array. A reader that loops over allPlayers without checking for Nothing fails on
+        ''' such a record.
+        ''' </summary>
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private allPlayersField() As clsSinglePlayer
+        
+        <Global.System.ComponentModel.BrowsableAttribute(false)>  _
+        Public Property ExtensionData() As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+            Get
+                Return Me.extensionDataField
+            End Get
+            Set
+                Me.extensionDataField = value
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property allPlayers() As clsSinglePlayer()
+            Get
+                Return Me.allPlayersField
+            End Get
+            Set
+                ' Reference comparison on the array. Assigning a new array raises the event even
+                ' when it holds the same players. Replacing an element in place, as in
+                ' allPlayers(0) = x, raises nothing, so bound views are not told of that change.
+                If (Object.ReferenceEquals(Me.allPlayersField, value) <> true) Then
+                    Me.allPlayersField = value
+                    Me.RaisePropertyChanged("allPlayers")
+                End If
+            End Set
+        End Property
+        
+        Public Event PropertyChanged As System.ComponentModel.PropertyChangedEventHandler Implements System.ComponentModel.INotifyPropertyChanged.PropertyChanged
+        
+        Protected Sub RaisePropertyChanged(ByVal propertyName As String)
+            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs(propertyName))
+        End Sub
+    End Class
+    
+End Namespace

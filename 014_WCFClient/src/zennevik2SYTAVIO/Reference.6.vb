@@ -1,0 +1,863 @@
+Option Strict On
+Option Explicit On
+
+
+Namespace zennevik2SYTAVIO
+    
+    ''' <summary>
+    ''' Record carrying the data string and four signature strings of a game report. Any of the five
+    ''' may be Nothing when the service omits them. Because DataMember sits on the properties,
+    ''' deserialization goes through the setters.
+    ''' </summary>
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="clsSignatureBlock", [Namespace]:="http://schemas.datacontract.org/2004/07/LOSwebservice"),  _
+     System.SerializableAttribute()>  _
+    Public Class clsSignatureBlock
+        Inherits Object
+        Implements System.Runtime.Serialization.IExtensibleDataObject, System.ComponentModel.INotifyPropertyChanged
+        
+        ''' <summary>
+        ''' NonSerialized drops unknown members under binary serialization, which applies because of
+        ''' SerializableAttribute. Only the data contract serializer carries ExtensionData through a
+        ''' round trip, by way of IExtensibleDataObject.
+        ''' </summary>
+        <System.NonSerializedAttribute()>  _
+        Private extensionDataField As System.Runtime.Serialization.ExtensionDataObject
+        
+        ''' <summary>
+        ''' OptionalField lets binary deserialization accept a stream that lacks this field, leaving
+        ''' it at its default.
+        ''' </summary>
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private dataField As String
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private signatureGoffAField As String
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private signatureGoffBField As String
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private signatureRef1Field As String
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private signatureRef2Field As String
+        
+        <Global.System.ComponentModel.BrowsableAttribute(false)>  _
+        Public Property ExtensionData() As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+            Get
+                Return Me.extensionDataField
+            End Get
+            Set
+                Me.extensionDataField = value
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' With no Name given, the wire name is the property name, matched case-sensitively.
+        ''' Renaming the property breaks the exchange with the service. With no Order given, members
+        ''' go on the wire in ordinal alphabetical order.
+        ''' </summary>
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property data() As String
+            Get
+                Return Me.dataField
+            End Get
+            Set
+                ' Strings are compared by reference, not by text. Assigning a different String
+                ' instance with the same characters still raises PropertyChanged. Assigning the
+                ' same instance, or Nothing over Nothing, raises nothing. A handler that reloads
+                ' on every event can therefore run with no visible change.
+                If (Object.ReferenceEquals(Me.dataField, value) <> true) Then
+                    Me.dataField = value
+                    ' The name passed must equal the property name exactly. Binding looks
+                    ' properties up by this string, and a mismatch leaves bound controls stale
+                    ' without an error.
+                    Me.RaisePropertyChanged("data")
+                End If
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' Like every string member here, this is Nothing when absent from the message, not an
+        ''' empty string.
+        ''' </summary>
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property signatureGoffA() As String
+            Get
+                Return Me.signatureGoffAField
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.signatureGoffAField, value) <> true) Then
+                    Me.signatureGoffAField = value
+                    Me.RaisePropertyChanged("signatureGoffA")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property signatureGoffB() As String
+            Get
+                Return Me.signatureGoffBField
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.signatureGoffBField, value) <> true) Then
+                    Me.signatureGoffBField = value
+                    Me.RaisePropertyChanged("signatureGoffB")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property signatureRef1() As String
+            Get
+                Return Me.signatureRef1Field
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.signatureRef1Field, value) <> true) Then
+                    Me.signatureRef1Field = value
+                    Me.RaisePropertyChanged("signatureRef1")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property signatureRef2() As String
+            Get
+                Return Me.signatureRef2Field
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.signatureRef2Field, value) <> true) Then
+                    Me.signatureRef2Field = value
+                    Me.RaisePropertyChanged("signatureRef2")
+                End If
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' Each class declares its own event, and no base class is shared between them. A handler
+        ''' must be attached to each instance it watches.
+        ''' </summary>
+        Public Event PropertyChanged As System.ComponentModel.PropertyChangedEventHandler Implements System.ComponentModel.INotifyPropertyChanged.PropertyChanged
+        
+        ''' <summary>
+        ''' RaisePropertyChanged is used by every setter, and only after the field has been updated.
+        ''' Handlers therefore always read the new value.
+        ''' </summary>
+        Protected Sub RaisePropertyChanged(ByVal propertyName As String)
+            ' RaiseEvent does nothing when there are no handlers. Handlers run synchronously on
+            ' the thread that called the setter. A handler that touches Windows Forms controls
+            ' from another thread must marshal to the UI thread. An exception in a handler
+            ' propagates out of the setter, but the field keeps the new value.
+            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs(propertyName))
+        End Sub
+    End Class
+    
+    ''' <summary>
+    ''' Record carrying one player's season statistics for leader tables. Every member is optional
+    ''' on the wire: missing numbers arrive as 0 and missing strings as Nothing.
+    ''' </summary>
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="clsPlayerHiScore", [Namespace]:="http://schemas.datacontract.org/2004/07/LOSwebservice"),  _
+     System.SerializableAttribute()>  _
+    Public Class clsPlayerHiScore
+        Inherits Object
+        Implements System.Runtime.Serialization.IExtensibleDataObject, System.ComponentModel.INotifyPropertyChanged
+        
+        <System.NonSerializedAttribute()>  _
+        Private extensionDataField As System.Runtime.Serialization.ExtensionDataObject
+        
+        ''' <summary>
+        ''' DataMember without IsRequired means a member missing from the incoming message stays at
+        ''' 0. A 0 here cannot be told apart from a real zero.
+        ''' </summary>
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private assistsField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private firstNameField As String
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private gamesLostField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private gamesPlayedField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private gamesTiedField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private gamesWonField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private goalAgainstAverageField As Double
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private goalsAgainstField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private goalsScoredField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private goalsScoredOnPowerPlayField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private goalsScoredWhileShortHandedField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private heightField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private jerseynrField As String
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private lastNameField As String
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private lastchangeField As String
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private penaltiesGAMIField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private penaltiesMAJORField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private penaltiesMATCHField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private penaltiesMINORField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private penaltiesMISCField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private penaltyMinutesField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private playedAsGKField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private playedAsPrimaryGKField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private playeridField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private playingTimeField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private plusMinusField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private pointsField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private positionAsSTRField As String
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private savePercentageField As Double
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private shotsAgainstField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private shotsOnGoalField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private teamShortnameField As String
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private votingFirstStarField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private votingSecondStarField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private votingThirdStarField As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private weightField As Integer
+        
+        <Global.System.ComponentModel.BrowsableAttribute(false)>  _
+        Public Property ExtensionData() As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+            Get
+                Return Me.extensionDataField
+            End Get
+            Set
+                Me.extensionDataField = value
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property assists() As Integer
+            Get
+                Return Me.assistsField
+            End Get
+            Set
+                ' Integers compare by value, so setting the current value again raises no event.
+                If (Me.assistsField.Equals(value) <> true) Then
+                    Me.assistsField = value
+                    Me.RaisePropertyChanged("assists")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property firstName() As String
+            Get
+                Return Me.firstNameField
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.firstNameField, value) <> true) Then
+                    Me.firstNameField = value
+                    Me.RaisePropertyChanged("firstName")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property gamesLost() As Integer
+            Get
+                Return Me.gamesLostField
+            End Get
+            Set
+                If (Me.gamesLostField.Equals(value) <> true) Then
+                    Me.gamesLostField = value
+                    Me.RaisePropertyChanged("gamesLost")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property gamesPlayed() As Integer
+            Get
+                Return Me.gamesPlayedField
+            End Get
+            Set
+                If (Me.gamesPlayedField.Equals(value) <> true) Then
+                    Me.gamesPlayedField = value
+                    Me.RaisePropertyChanged("gamesPlayed")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property gamesTied() As Integer
+            Get
+                Return Me.gamesTiedField
+            End Get
+            Set
+                If (Me.gamesTiedField.Equals(value) <> true) Then
+                    Me.gamesTiedField = value
+                    Me.RaisePropertyChanged("gamesTied")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property gamesWon() As Integer
+            Get
+                Return Me.gamesWonField
+            End Get
+            Set
+                If (Me.gamesWonField.Equals(value) <> true) Then
+                    Me.gamesWonField = value
+                    Me.RaisePropertyChanged("gamesWon")
+                End If
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' Double member, so a missing value arrives as 0.0. A 0.0 from the service looks the same.
+        ''' </summary>
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property goalAgainstAverage() As Double
+            Get
+                Return Me.goalAgainstAverageField
+            End Get
+            Set
+                ' Double.Equals treats NaN as equal to NaN and 0.0 as equal to -0.0. Setting NaN
+                ' twice raises the event once, and going from 0.0 to -0.0 raises nothing.
+                If (Me.goalAgainstAverageField.Equals(value) <> true) Then
+                    Me.goalAgainstAverageField = value
+                    Me.RaisePropertyChanged("goalAgainstAverage")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property goalsAgainst() As Integer
+            Get
+                Return Me.goalsAgainstField
+            End Get
+            Set
+                If (Me.goalsAgainstField.Equals(value) <> true) Then
+                    Me.goalsAgainstField = value
+                    Me.RaisePropertyChanged("goalsAgainst")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property goalsScored() As Integer
+            Get
+                Return Me.goalsScoredField
+            End Get
+            Set
+                If (Me.goalsScoredField.Equals(value) <> true) Then
+                    Me.goalsScoredField = value
+                    Me.RaisePropertyChanged("goalsScored")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property goalsScoredOnPowerPlay() As Integer
+            Get
+                Return Me.goalsScoredOnPowerPlayField
+            End Get
+            Set
+                If (Me.goalsScoredOnPowerPlayField.Equals(value) <> true) Then
+                    Me.goalsScoredOnPowerPlayField = value
+                    Me.RaisePropertyChanged("goalsScoredOnPowerPlay")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property goalsScoredWhileShortHanded() As Integer
+            Get
+                Return Me.goalsScoredWhileShortHandedField
+            End Get
+            Set
+                If (Me.goalsScoredWhileShortHandedField.Equals(value) <> true) Then
+                    Me.goalsScoredWhileShortHandedField = value
+                    Me.RaisePropertyChanged("goalsScoredWhileShortHanded")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property height() As Integer
+            Get
+                Return Me.heightField
+            End Get
+            Set
+                If (Me.heightField.Equals(value) <> true) Then
+                    Me.heightField = value
+                    Me.RaisePropertyChanged("height")
+                End If
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' jerseynr is a String, not an Integer, so it keeps whatever text the service sends,
+        ''' including leading zeros.
+        ''' </summary>
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property jerseynr() As String
+            Get
+                Return Me.jerseynrField
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.jerseynrField, value) <> true) Then
+                    Me.jerseynrField = value
+                    Me.RaisePropertyChanged("jerseynr")
+                End If
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' Ordinal order puts lastName before lastchange, because "N" (0x4E) sorts before "c"
+        ''' (0x63). Adding a member shifts positions only for readers that rely on order.
+        ''' </summary>
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property lastName() As String
+            Get
+                Return Me.lastNameField
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.lastNameField, value) <> true) Then
+                    Me.lastNameField = value
+                    Me.RaisePropertyChanged("lastName")
+                End If
+            End Set
+        End Property
+        
+        ''' <summary>
+        ''' lastchange is a String, and no parsing happens here.
+        ''' </summary>
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property lastchange() As String
+            Get
+                Return Me.lastchangeField
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.lastchangeField, value) <> true) Then
+                    Me.lastchangeField = value
+                    Me.RaisePropertyChanged("lastchange")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property penaltiesGAMI() As Integer
+            Get
+                Return Me.penaltiesGAMIField
+            End Get
+            Set
+                If (Me.penaltiesGAMIField.Equals(value) <> true) Then
+                    Me.penaltiesGAMIField = value
+                    Me.RaisePropertyChanged("penaltiesGAMI")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property penaltiesMAJOR() As Integer
+            Get
+                Return Me.penaltiesMAJORField
+            End Get
+            Set
+                If (Me.penaltiesMAJORField.Equals(value) <> true) Then
+                    Me.penaltiesMAJORField = value
+                    Me.RaisePropertyChanged("penaltiesMAJOR")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property penaltiesMATCH() As Integer
+            Get
+                Return Me.penaltiesMATCHField
+            End Get
+            Set
+                If (Me.penaltiesMATCHField.Equals(value) <> true) Then
+                    Me.penaltiesMATCHField = value
+                    Me.RaisePropertyChanged("penaltiesMATCH")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property penaltiesMINOR() As Integer
+            Get
+                Return Me.penaltiesMINORField
+            End Get
+            Set
+                If (Me.penaltiesMINORField.Equals(value) <> true) Then
+                    Me.penaltiesMINORField = value
+                    Me.RaisePropertyChanged("penaltiesMINOR")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property penaltiesMISC() As Integer
+            Get
+                Return Me.penaltiesMISCField
+            End Get
+            Set
+                If (Me.penaltiesMISCField.Equals(value) <> true) Then
+                    Me.penaltiesMISCField = value
+                    Me.RaisePropertyChanged("penaltiesMISC")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property penaltyMinutes() As Integer
+            Get
+                Return Me.penaltyMinutesField
+            End Get
+            Set
+                If (Me.penaltyMinutesField.Equals(value) <> true) Then
+                    Me.penaltyMinutesField = value
+                    Me.RaisePropertyChanged("penaltyMinutes")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property playedAsGK() As Integer
+            Get
+                Return Me.playedAsGKField
+            End Get
+            Set
+                If (Me.playedAsGKField.Equals(value) <> true) Then
+                    Me.playedAsGKField = value
+                    Me.RaisePropertyChanged("playedAsGK")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property playedAsPrimaryGK() As Integer
+            Get
+                Return Me.playedAsPrimaryGKField
+            End Get
+            Set
+                If (Me.playedAsPrimaryGKField.Equals(value) <> true) Then
+                    Me.playedAsPrimaryGKField = value
+                    Me.RaisePropertyChanged("playedAsPrimaryGK")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property playerid() As Integer
+            Get
+                Return Me.playeridField
+            End Get
+            Set
+                If (Me.playeridField.Equals(value) <> true) Then
+                    Me.playeridField = value
+                    Me.RaisePropertyChanged("playerid")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property playingTime() As Integer
+            Get
+                Return Me.playingTimeField
+            End Get
+            Set
+                If (Me.playingTimeField.Equals(value) <> true) Then
+                    Me.playingTimeField = value
+                    Me.RaisePropertyChanged("playingTime")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property plusMinus() As Integer
+            Get
+                Return Me.plusMinusField
+            End Get
+            Set
+                If (Me.plusMinusField.Equals(value) <> true) Then
+                    Me.plusMinusField = value
+                    Me.RaisePropertyChanged("plusMinus")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property points() As Integer
+            Get
+                Return Me.pointsField
+            End Get
+            Set
+                If (Me.pointsField.Equals(value) <> true) Then
+                    Me.pointsField = value
+                    Me.RaisePropertyChanged("points")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property positionAsSTR() As String
+            Get
+                Return Me.positionAsSTRField
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.positionAsSTRField, value) <> true) Then
+                    Me.positionAsSTRField = value
+                    Me.RaisePropertyChanged("positionAsSTR")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property savePercentage() As Double
+            Get
+                Return Me.savePercentageField
+            End Get
+            Set
+                ' Uses the same Double.Equals rule as goalAgainstAverage: a repeated NaN or a
+                ' change between 0.0 and -0.0 raises no event.
+                If (Me.savePercentageField.Equals(value) <> true) Then
+                    Me.savePercentageField = value
+                    Me.RaisePropertyChanged("savePercentage")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property shotsAgainst() As Integer
+            Get
+                Return Me.shotsAgainstField
+            End Get
+            Set
+                If (Me.shotsAgainstField.Equals(value) <> true) Then
+                    Me.shotsAgainstField = value
+                    Me.RaisePropertyChanged("shotsAgainst")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property shotsOnGoal() As Integer
+            Get
+                Return Me.shotsOnGoalField
+            End Get
+            Set
+                If (Me.shotsOnGoalField.Equals(value) <> true) Then
+                    Me.shotsOnGoalField = value
+                    Me.RaisePropertyChanged("shotsOnGoal")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property teamShortname() As String
+            Get
+                Return Me.teamShortnameField
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.teamShortnameField, value) <> true) Then
+                    Me.teamShortnameField = value
+                    Me.RaisePropertyChanged("teamShortname")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property votingFirstStar() As Integer
+            Get
+                Return Me.votingFirstStarField
+            End Get
+            Set
+                If (Me.votingFirstStarField.Equals(value) <> true) Then
+                    Me.votingFirstStarField = value
+                    Me.RaisePropertyChanged("votingFirstStar")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property votingSecondStar() As Integer
+            Get
+                Return Me.votingSecondStarField
+            End Get
+            Set
+                If (Me.votingSecondStarField.Equals(value) <> true) Then
+                    Me.votingSecondStarField = value
+                    Me.RaisePropertyChanged("votingSecondStar")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property votingThirdStar() As Integer
+            Get
+                Return Me.votingThirdStarField
+            End Get
+            Set
+                If (Me.votingThirdStarField.Equals(value) <> true) Then
+                    Me.votingThirdStarField = value
+                    Me.RaisePropertyChanged("votingThirdStar")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property weight() As Integer
+            Get
+                Return Me.weightField
+            End Get
+            Set
+                If (Me.weightField.Equals(value) <> true) Then
+                    Me.weightField = value
+                    Me.RaisePropertyChanged("weight")
+                End If
+            End Set
+        End Property
+        
+        Public Event PropertyChanged As System.ComponentModel.PropertyChangedEventHandler Implements System.ComponentModel.INotifyPropertyChanged.PropertyChanged
+        
+        Protected Sub RaisePropertyChanged(ByVal propertyName As String)
+            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs(propertyName))
+        End Sub
+    End Class
+    
+    ''' <summary>
+    ''' Record carrying the fever values of one team, keyed by teamid.
+    ''' </summary>
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="clsSingleTeamFeverValues", [Namespace]:="http://schemas.datacontract.org/2004/07/LOSwebservice"),  _
+     System.SerializableAttribute()>  _
+    Public Class clsSingleTeamFeverValues
+        Inherits Object
+        Implements System.Runtime.Serialization.IExtensibleDataObject, System.ComponentModel.INotifyPropertyChanged
+        
+        <System.NonSerializedAttribute()>  _
+        Private extensionDataField As System.Runtime.Serialization.ExtensionDataObject
+        
+        ''' <summary>
+        ''' The contract fixes no array length. feverValues is Nothing when the message omits it, so
+        ''' check for Nothing before indexing.
+        ''' </summary>
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private feverValuesField() As Integer
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private teamidField As Integer
+        
+        ''' <summary>
+        ''' Same extension-data behaviour as the other records: unknown members survive only data
+        ''' contract round trips.
+        ''' </summary>
+        <Global.System.ComponentModel.BrowsableAttribute(false)>  _
+        Public Property ExtensionData() As System.Runtime.Serialization.ExtensionDataObject Implements System.Runtime.Serialization.IExtensibleDataObject.ExtensionData
+            Get
+                Return Me.extensionDataField
+            End Get
+            Set
+                Me.extensionDataField = value
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property feverValues() As Integer()
+            Get
+                Return Me.feverValuesField
+            End Get
+            Set
+                ' The check compares array references, not contents. Changing an element in place
+                ' (feverValues(0) = 5) raises no PropertyChanged, so bound screens keep showing
+                ' the old numbers. Assign a new array to get a notification. Assigning the same
+                ' array instance again also raises nothing.
+                If (Object.ReferenceEquals(Me.feverValuesField, value) <> true) Then
+                    Me.feverValuesField = value
+                    Me.RaisePropertyChanged("feverValues")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property teamid() As Integer
+            Get
+                Return Me.teamidField
+            End Get
+            Set
+                ' teamid is 0 when the message omits it.
+                If (Me.teamidField.Equals(value) <> true) Then
+                    Me.teamidField = value
+                    Me.RaisePropertyChanged("teamid")
+                End If
+            End Set
+        End Property
+        
+        Public Event PropertyChanged As System.ComponentModel.PropertyChangedEventHandler Implements System.ComponentModel.INotifyPropertyChanged.PropertyChanged
+        
+        Protected Sub RaisePropertyChanged(ByVal propertyName As String)
+            RaiseEvent PropertyChanged(Me, New System.ComponentModel.PropertyChangedEventArgs(propertyName))
+        End Sub
+    End Class
+End Namespace

@@ -43,8 +43,8 @@ namespace QUAVEBEX.Code
                                        EndTime = GameTime.FromSeconds(pen.endtime),
                                        AgainstHomeTeam = pen.isHomeTeam,
                                        PenaltyLength = pen.penaltyLengthSeconds == 120
-                                                           ? PenaltyLengthEnum.Minor
-                                                           : PenaltyLengthEnum.Major,
+                                                           ? PenaltyLengthEnum.MINOR
+                                                           : PenaltyLengthEnum.MAJOR,
                                        ClockTime = pen.gametime
                                    }).ToList();
 
@@ -60,7 +60,7 @@ namespace QUAVEBEX.Code
                                        StartTime = GameTime.FromSeconds(pen.starttime),
                                        EndTime = GameTime.FromSeconds(pen.starttime + 5*60),
                                        AgainstHomeTeam = pen.isHomeTeam,
-                                       PenaltyLength = PenaltyLengthEnum.Major,
+                                       PenaltyLength = PenaltyLengthEnum.MAJOR,
                                        ClockTime = pen.gametime
                                    }).ToList();
 

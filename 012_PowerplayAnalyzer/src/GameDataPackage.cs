@@ -11,6 +11,6 @@ namespace PowerplayAnalyzer
 
         public List<Goal> Goals { get; set; }
 
-        public pelvivan.Gamereport.GameTime GameEndTime { get; set; }
+        public e_grep.Gamereport.GameTime GameEndTime { get; set; }
     }
 }

@@ -1,4 +1,4 @@
-using pelvivan.Gamereport;
+using e_grep.Gamereport;
 
 namespace PowerplayAnalyzer
 {

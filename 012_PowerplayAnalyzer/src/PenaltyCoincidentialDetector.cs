@@ -1,4 +1,4 @@
-using pelvivan.Gamereport;
+using e_grep.Gamereport;
 using System.Collections.Generic;
 using System.Linq;
 
@@ -10,7 +10,7 @@ namespace PowerplayAnalyzer
         /// Removes pairs of home and away penalties with the same clock time and length, and
         /// returns the rest ordered by start.
         /// </summary>
-        public static List<Penalty> DetectCoincidentialPenalties(IEnumerable<Penalty> penalties)
+        public static List<Penalty> DetectCoincidentialPenalties(this IEnumerable<Penalty> penalties)
         {
             // Only penalties that run exactly their default length and are not zero length can be
             // paired.

@@ -191,7 +191,7 @@ namespace ZallaRex
             writer.WriteStartElement("GKchanges");
             foreach (clsGKchange gkChange in gr.gkChanges) {
                 writer.WriteStartElement("GKchange");
-                writer.WriteElementString("time", pelvivan.Gamereport.GameTime.SecToMMSS(gkChange.gametime, ""));
+                writer.WriteElementString("time", e_grep.Gamereport.GameTime.SecToMMSS(gkChange.gametime, ""));
                 writer.WriteElementString("gkA", gkChange.jerseyNrHome);
                 writer.WriteElementString("gkB", gkChange.jerseyNrAway);
                 writer.WriteEndElement();
@@ -226,12 +226,12 @@ namespace ZallaRex
                 offence = parts[0];
                 extra6 = parts[1];
             }
-            writer.WriteElementString("time", pelvivan.Gamereport.GameTime.SecToMMSS(penalty.gametime, ""));
+            writer.WriteElementString("time", e_grep.Gamereport.GameTime.SecToMMSS(penalty.gametime, ""));
             writer.WriteElementString("player", penalty.offender.ToString());
             writer.WriteElementString("pim", penalty.pim.ToString());
             writer.WriteElementString("offence", offence);
-            writer.WriteElementString("start", pelvivan.Gamereport.GameTime.SecToMMSS(penalty.starttime, ""));
-            writer.WriteElementString("end", pelvivan.Gamereport.GameTime.SecToMMSS(penalty.endtime, ""));
+            writer.WriteElementString("start", e_grep.Gamereport.GameTime.SecToMMSS(penalty.starttime, ""));
+            writer.WriteElementString("end", e_grep.Gamereport.GameTime.SecToMMSS(penalty.endtime, ""));
             writer.WriteElementString("extra5", penalty.servedBy.ToString());
             writer.WriteElementString("timestamp", penalty.timestamp.ToString());
             writer.WriteElementString("extra6", extra6);
@@ -422,7 +422,7 @@ namespace ZallaRex
     }
 }
 
-namespace pelvivan.Gamereport
+namespace e_grep.Gamereport
 {
         [Serializable()]
         [System.Runtime.Serialization.DataContract()]

@@ -1,7 +1,7 @@
 using System;
 using System.Collections.Generic;
 using System.Linq;
-using pelvivan.Gamereport;
+using e_grep.Gamereport;
 
 namespace GoalKeeperCalculator
 {

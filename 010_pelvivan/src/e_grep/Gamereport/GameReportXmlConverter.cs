@@ -1,5 +1,3 @@
-using e_grep.GameReportXml;
-using e_grep.GameReportXml.ExtensionMethods;
 using EvsaRen;
 using ZallaRex;
 using Newtonsoft.Json;

@@ -1,4 +1,3 @@
-using e_grep.Base;
 
 namespace e_grep.Gamereport
 {

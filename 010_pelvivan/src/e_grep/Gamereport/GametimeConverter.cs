@@ -1,6 +1,5 @@
 using System;
 using System.Linq;
-using e_grep.Base;
 
 namespace e_grep.Gamereport
 {

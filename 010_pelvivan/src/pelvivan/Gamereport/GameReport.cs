@@ -7,7 +7,7 @@ using System.Xml.Linq;
 using HDCryptTools;
 using Newtonsoft.Json;
 
-namespace pelvivan.Gamereport
+namespace e_grep.Gamereport
 {
     #region Webservice
 
@@ -194,6 +194,7 @@ namespace pelvivan.Gamereport
         {
             // Starts empty so that serialization never emits null for this CSV.
             this.shotsOnGoalInLast20MinutesCSV = "";
+            this.arrayOfTimeouts = new int[0];
         }
 
         public void resetGoals()
@@ -315,25 +316,25 @@ namespace pelvivan.Gamereport
     [Serializable]
     public class CompleteGameReport
     {
-        public List<HDCryptTools.clsAction> actions;
-        public HDCryptTools.clsGamedata gamedata;
-        public List<HDCryptTools.clsGameOfficial> gameOfficials;
-        public List<HDCryptTools.clsGameWinningShot> gameWinningShots;
-        public List<HDCryptTools.clsGKchange> gkChanges;
-        public List<HDCryptTools.clsGkRecord> gkRecords;
-        public List<HDCryptTools.clsGkSave> gkSaves;
-        public List<HDCryptTools.clsGoal> goals;
-        public List<HDCryptTools.clsPenalty> penalties;
-        public HDCryptTools.TeamRoster playersHome;
-        public HDCryptTools.TeamRoster playersAway;
-        public HDCryptTools.clsSignatureBlock signature;
+        public List<clsAction> actions;
+        public clsGamedata gamedata;
+        public List<clsGameOfficial> gameOfficials;
+        public List<clsGameWinningShot> gameWinningShots;
+        public List<clsGKchange> gkChanges;
+        public List<clsGkRecord> gkRecords;
+        public List<clsGkSave> gkSaves;
+        public List<clsGoal> goals;
+        public List<clsPenalty> penalties;
+        public TeamRoster playersHome;
+        public TeamRoster playersAway;
+        public clsSignatureBlock signature;
         public clsTeam HomeTeam;
         public clsTeam AwayTeam;
         public clsThreeStars ThreeStars;
-        public List<HDCryptTools.clsPuckPosition> puckPositions;
+        public List<clsPuckPosition> puckPositions;
         public List<SupplementaryReport> supplementaryReports;
 
-        public pelvivan.Gamereport.GameSummaryPerPeriod GetGameSummary(int period)
+        public GameSummaryPerPeriod GetGameSummary(int period)
         {
             
            return new GameReportSummaryCalculator().CalculateGameSummary(this, period);

@@ -1,4 +1,4 @@
-namespace pelvivan.Gamereport
+namespace e_grep.Gamereport
 {
     using System;
     using System.Collections.Generic;

@@ -1,4 +1,4 @@
-namespace pelvivan.Gamereport
+namespace e_grep.Gamereport
 {
     /// <summary>
     /// Default game settings. The values are plain integers with no unit enforced.

@@ -1,6 +1,6 @@
 using System.Linq;
 
-namespace pelvivan.Gamereport
+namespace e_grep.Gamereport
 {
     /// <summary>
     /// This is intended to replace the inconsistent and problematic use of string for times in the rest of the app.

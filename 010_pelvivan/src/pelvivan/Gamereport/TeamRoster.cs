@@ -2,7 +2,7 @@ using System;
 using System.Collections.Generic;
 using System.Linq;
 
-namespace pelvivan.Gamereport
+namespace e_grep.Gamereport
 {
     public class TeamRoster : List<clsSinglePlayer>
     {

@@ -1,13 +1,9 @@
-using pelvivan.Schiri;
 using System;
 using System.Linq;
 using System.Runtime.Serialization;
-using EvsaRen.Int1;
-using LOSws;
-using pelvivan.Gamereport;
 
 
-namespace pelvivan.Gamereport
+namespace e_grep.Gamereport
 {
 	#region Single Player
 	

@@ -23,8 +23,8 @@ namespace e_grep.Gamereport
 				(from sa in shotActions
 				 let data = new
 				 {
-					 IsHome = sa.Team != TeamSide.HOME,
-					 JerseyNr = this.GetTheGoalkeeperOnIceAtGameTime(gkChanges, sa.Team != TeamSide.HOME, GameTime.FromMMSS(sa.GametimeMMSS)),
+					 IsHome = sa.Team != TeamSide.Home,
+					 JerseyNr = this.GetTheGoalkeeperOnIceAtGameTime(gkChanges, sa.Team != TeamSide.Home, GameTime.FromMMSS(sa.GametimeMMSS)),
 					 IsGoal = sa.ActionSubType == "GOAL" || sa.ActionSubType == "GOAL!"
 				 }
 				 group data by new { data.IsHome, data.JerseyNr } into g

@@ -95,20 +95,20 @@ namespace e_grep.Print
 
 			TemplateServiceConfiguration config = new TemplateServiceConfiguration();
 			config.Debug = true; // use RazorEngine in Debug mode - some extended debug info is then available
-			IRazorEngineService engine = RazorEngineService.Create(config);
+			ITemplateService engine = new TemplateService(config);
 			// Replaces the process-wide Razor engine on every call, so any other code using
-			// Engine.Razor sees this instance.
-			RazorEngine.Engine.Razor = engine;
+			// Razor sees this instance.
+			Razor.SetTemplateService(engine);
 
 			// in der vorhandenen Razor-Vorlage nur den Teil ab der Markierung "@* START EGREP *@" verwenden,
 			// die Zeilen davor dienen nur der besseren Anzeige im VisualStudio
 			string templateToCompile = PrintManager.PrepareForEgrep(template);
 
-			string result = engine.RunCompile(
-				new LoadedTemplateSource(templateToCompile, this.TemplatePath(templateName)),
-				template,
-				typeof(PrintModel),
-				model
+			string result = engine.Parse(
+				templateToCompile,
+				model,
+				null,
+				template
 				);
 			return result;
 		}

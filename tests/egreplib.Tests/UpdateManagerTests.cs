@@ -1,0 +1,94 @@
+using System;
+using System.Collections.Generic;
+using System.IO;
+using System.Linq;
+using e_grep;
+using e_grep.Gamereport;
+using e_grep.UpdateManager;
+using Xunit;
+
+namespace egreplib.Tests
+{
+    /// <summary>
+    /// Session.Current is process-wide, so every test that starts a session runs in this one collection.
+    /// </summary>
+    [CollectionDefinition("Session", DisableParallelization = true)]
+    public class SessionCollection { }
+
+    [Collection("Session")]
+    public class UpdateManagerTests : IDisposable
+    {
+        private readonly string startupPath;
+        private readonly Session session;
+        private readonly List<string> errorChecks = new List<string>();
+
+        public UpdateManagerTests()
+        {
+            startupPath = Path.Combine(Path.GetTempPath(), "egreplib-tests-" + Guid.NewGuid().ToString("N"));
+            Directory.CreateDirectory(Path.Combine(startupPath, "settings"));
+            File.Copy(Path.Combine("data", "TEST-settings.xml"), Path.Combine(startupPath, "settings", "TEST-settings.xml"));
+            session = Session.InitSession(startupPath, "TEST-settings.xml", "en", forceInit: true);
+            session.CheckManager.OnErrorsChecked += (s, e) => errorChecks.Add("checked");
+        }
+
+        public void Dispose()
+        {
+            Directory.Delete(startupPath, true);
+        }
+
+        [Fact]
+        public void AddedGoalsAreNumberedPerTeamAndMoveTheClock()
+        {
+            var events = new List<GoalUpdateEventArgs>();
+            session.GoalUpdateManager.GoalChanged += (s, e) => events.Add(e);
+
+            session.GoalUpdateManager.Add(new GoalData { gametimeSec = 125, scoredByHomeTeam = true, scoredBy = 10 });
+            session.GoalUpdateManager.Add(new GoalData { gametimeSec = 400, scoredByHomeTeam = false, scoredBy = 20 });
+            session.GoalUpdateManager.Add(new GoalData { gametimeSec = 300, scoredByHomeTeam = true, scoredBy = 11 });
+
+            List<clsGoal> goals = session.Data.Gamereport.goals;
+            Assert.Equal(new[] { 1, 1, 2 }, goals.Select(g => g.goalnr));
+            // the earlier goal at 300 s does not move the clock back from 400 s
+            Assert.Equal("0640", session.LiveSituation.Gametime.MMSS);
+            Assert.Equal(3, events.Count(e => e.EventType == GoalUpdateType.Added));
+            Assert.Equal(3, errorChecks.Count);
+
+            session.GoalUpdateManager.DeleteGoal(goals[0]);
+
+            Assert.Equal(1, goals.Single(g => g.scoredBy == 11).goalnr);
+            Assert.Equal(GoalUpdateType.Deleted, events.Last().EventType);
+        }
+
+        [Fact]
+        public void AddedPenaltyJoinsOffenceAndReasonAndMovesTheClock()
+        {
+            PenaltyUpdateEventArgs raised = null;
+            session.PenaltyUpdateManager.PenaltyChanged += (s, e) => raised = e;
+
+            session.PenaltyUpdateManager.AddPenalty(new PenaltyData { offender = 10, gametimeSec = 620, starttime = 620, penaltyLengthSeconds = 120, offence = "HOOK", offenceReason = "stick" });
+
+            clsPenalty penalty = Assert.Single(session.Data.Gamereport.penalties);
+            Assert.Equal("HOOK;stick", penalty.penaltyType);
+            Assert.Equal(2, penalty.pim);
+            Assert.Equal(620, session.LiveSituation.Gametime.Seconds);
+            Assert.Same(penalty, raised.Penalty);
+            Assert.Single(errorChecks);
+        }
+
+        [Fact]
+        public void RosterAddSkipsADuplicateAndKeepsTheSide()
+        {
+            var events = new List<RosterUpdateEventArgs>();
+            session.RosterAwayUpdateManager.RosterAwayChanged += (s, e) => events.Add(e);
+            var player = new RosterData { playerid = 7, playerJerseyNr = "9a", lastName = "Muster", isHomeTeam = true };
+
+            session.RosterAwayUpdateManager.Add(player);
+            session.RosterAwayUpdateManager.Add(new RosterData { playerid = 7, playerJerseyNr = "9A", lastName = "Muster" });
+
+            clsSinglePlayer added = Assert.Single(session.Data.Gamereport.playersAway);
+            Assert.False(added.isHomeTeam);
+            Assert.Equal(2, events.Count);
+            Assert.Empty(session.Data.Gamereport.playersHome);
+        }
+    }
+}

@@ -85,6 +85,12 @@ namespace complement.sync
                 case SyncMessageType.RemoveAll:
                     if (store != null)
                         store.SendChangeMessage(message);
+                    // WaitForStore returns once the first snapshot is applied, not merely created.
+                    if (message.Type == SyncMessageType.SendAll && !storeBuilt.WaitOne(0))
+                    {
+                        OnConnected();
+                        storeBuilt.Set();
+                    }
                     break;
                 default:
                     break;
@@ -100,8 +106,6 @@ namespace complement.sync
                 // the master broadcasts them back.
                 store = new SynchronizedStore(false);
                 store.ChangeMessageTarget = this;
-                storeBuilt.Set();
-                OnConnected();
             }
         }
 

@@ -10,7 +10,7 @@ namespace egreplibUI {
     /// outside that square shows only the back colour.
     /// </summary>
     public class StatusIcon : Control {
-        ServiceStatus _status = ServiceStatus.Pending;
+        ServiceStatus _status = ServiceStatus.Undefined;
         /// <summary>
         /// 表示状態
         /// </summary>
@@ -100,9 +100,9 @@ namespace egreplibUI {
             // 描画位置
             int iconPos = 6;
             // Each status owns two adjacent cells, idle then checking; unlisted statuses such as
-            // Pending use cell 6.
+            // Undefined use cell 6.
             switch (_status) {
-                case ServiceStatus.OK:
+                case ServiceStatus.Ok:
                     iconPos = 0;
                     break;
                 case ServiceStatus.Warn:

@@ -11,7 +11,9 @@ namespace SyveRa
   {
     Invalid,
     DataBoard,
-    TSR
+    TSR,
+    FFX = DataBoard,
+    DKH = TSR
   }
 
   public abstract class BeaconConnectorBase

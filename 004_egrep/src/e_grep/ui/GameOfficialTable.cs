@@ -1,8 +1,5 @@
 using e_grep.Gamereport;
-using e_grep.uicontrols;
-using e_grep.ui.interfaces;
 using FontAwesome.Sharp;
-using ihlLocalize;
 using Newtonsoft.Json;
 using System;
 using System.Collections.Generic;

@@ -4,7 +4,7 @@ using System.Collections.Generic;
 using System.Drawing;
 using System.Linq;
 using System.Windows.Forms;
-using static e_grep.Gamereport;
+using e_grep.Gamereport;
 
 namespace e_grep.ui
 {
@@ -112,6 +112,7 @@ namespace e_grep.ui
             if (currentPenalties != null && currentPenalties.Count > 0)
             {
                 ListOfNewPenalties = penaltyInputWizard1.GetPenalties;
+                DialogResult = DialogResult.OK;
                 Close();
             }
             else

@@ -1,4 +1,3 @@
-using Kjs.AppLife.Update.Controller;
 using LOS6Management;
 using LOS6Management.Models.Json;
 using Newtonsoft.Json;
@@ -11,7 +10,7 @@ using System.Linq;
 using System.Net;
 using System.Text;
 using System.Windows.Forms;
-using static e_grep.Gamereport;
+using e_grep.Gamereport;
 
 namespace e_grep.ui
 {

@@ -6,6 +6,8 @@ namespace e_grep.ui {
     /// </summary>
     public enum TimeInputFormReturnValue {
         GAMETIME,
-        CANCEL
+        CANCEL,
+        // Names the VB caller in 002 reads: OK is a confirmed time, ManualInput the cancelled form.
+        OK = GAMETIME, ManualInput = CANCEL
     }
 }

@@ -10,6 +10,9 @@ namespace e_grep.ui.Forms {
         /// </summary>
         OK_ONLY,
         OK_CANCEL,
-        YES_NO
+        YES_NO,
+        // Names the VB callers in 002 pass for the same two choices.
+        OK = OK_ONLY, OkOnly = OK_ONLY, ButtonsOK = OK_ONLY, OkButtonOnly = OK_ONLY, JustClose = OK_ONLY, Optik1Generall = OK_ONLY, btnOnly = OK_ONLY,
+        YesNo = YES_NO, ButtonsYesNo = YES_NO
     }
 }

@@ -13,7 +13,7 @@ namespace e_grep.ui.Controls.Goal
 
         #region Component Designer generated code
 
-        private e_grep.ui.Controls.TeamRosterButtonList rosterTeam;
+        private e_grep.ui.TeamRosterButtonList rosterTeam;
         private System.Windows.Forms.TextBox txtScorerJerseyNr;
         private System.Windows.Forms.TextBox txtFirstAssistsJerseyNr;
         private System.Windows.Forms.TextBox txtSecondAssistsJerseyNr;
@@ -112,7 +112,7 @@ namespace e_grep.ui.Controls.Goal
             this.panel1 = new System.Windows.Forms.Panel();
             this.lblAbsoluteTimeHeader = new System.Windows.Forms.Label();
             this.lblRelativeTimeHeader = new System.Windows.Forms.Label();
-            this.rosterTeam = new e_grep.ui.Controls.TeamRosterButtonList();
+            this.rosterTeam = new e_grep.ui.TeamRosterButtonList();
             this.btnCancel = new FontAwesome.Sharp.IconButton();
             this.btnOk = new FontAwesome.Sharp.IconButton();
             this.pGameStrength.SuspendLayout();

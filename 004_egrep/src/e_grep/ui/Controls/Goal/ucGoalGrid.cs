@@ -118,7 +118,7 @@ namespace e_grep.ui.Controls.Goal
             // clear all softwarechecks first
             dgvGoals.ResetCellColors();
 
-            foreach (var goalError in e.CheckResults.OfType<GoalsCheckResult>().Where(r => r.Severity == ErrorSeverity.SOFTWAREFEHLER && r.Goal.scoredByHomeTeam == _managesHomeTeam))
+            foreach (var goalError in e.CheckResults.OfType<GoalsCheckResult>().Where(r => r.Severity == ErrorSeverity.Error && r.Goal.scoredByHomeTeam == _managesHomeTeam))
                 dgvGoals.MarkErrorGoal(goalError);
         }
 
@@ -149,13 +149,13 @@ namespace e_grep.ui.Controls.Goal
 
             switch (e.EventType)
             {
-                case GoalUpdateType.ADD:
+                case GoalUpdateType.Added:
                     dgvGoals.AddGoal(e.Goal);
                     break;
-                case GoalUpdateType.CHANGE:
+                case GoalUpdateType.Changed:
                     dgvGoals.ReloadSingleGoal(e.Goal);
                     break;
-                case GoalUpdateType.DELETE:
+                case GoalUpdateType.Deleted:
                     dgvGoals.DeleteGoal(e.Goal);
                     break;
                 default: break;

@@ -4,8 +4,6 @@ using e_grep.ui.Forms;
 using e_grep.UpdateManager;
 using e_grep.Wizards;
 using FontAwesome.Sharp;
-using IHTools.Resources;
-using Kjs.AppLife.Update.Controller;
 using System;
 using System.Collections.Generic;
 using System.Drawing;
@@ -110,7 +108,7 @@ namespace e_grep.ui.Controls.Penalty
             // Colours are reset first so penalties whose errors are gone lose their mark; only
             // ERROR results for this panel's team are marked.
             dgvPenalties.ResetCellColors();
-            foreach (var result in e.CheckResults.OfType<PenaltiesCheckResult>().Where(r => r.Severity == ErrorSeverity.ERROR && r.Penalty.isHomeTeam == _managesHomeTeam))
+            foreach (var result in e.CheckResults.OfType<PenaltiesCheckResult>().Where(r => r.Severity == ErrorSeverity.Error && r.Penalty.isHomeTeam == _managesHomeTeam))
                 dgvPenalties.MarkErrorPenalty(result);
         }
 
@@ -150,13 +148,13 @@ namespace e_grep.ui.Controls.Penalty
 
             switch (e.EventType)
             {
-                case PenaltyUpdateType.ADD:
+                case PenaltyUpdateType.Added:
                     dgvPenalties.AddPenalty(e.Penalty);
                     break;
-                case PenaltyUpdateType.UPDATE:
+                case PenaltyUpdateType.Changed:
                     dgvPenalties.ReloadSinglePenalty(e.Penalty);
                     break;
-                case PenaltyUpdateType.DELETE:
+                case PenaltyUpdateType.Deleted:
                     dgvPenalties.DeletePenalty(e.Penalty);
                     break;
             }

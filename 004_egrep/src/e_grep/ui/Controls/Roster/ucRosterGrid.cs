@@ -138,11 +138,11 @@ namespace e_grep.ui.Controls.Roster
         {
             switch (e.EventType)
             {
-                case RosterUpdateType.Add:
+                case RosterUpdateType.Added:
                     dgvRoster.AddPlayer(e.Player); break;
-                case RosterUpdateType.Remove:
+                case RosterUpdateType.Deleted:
                     break;
-                case RosterUpdateType.Update:
+                case RosterUpdateType.Changed:
                     dgvRoster.ReloadSinglePlayer(e.Player); break;
             }
         }

@@ -7,9 +7,6 @@ using System.Xml;
 
 using e_grep.Gamereport;
 using e_grep.Timing;
-using e_grep.Events;
-using e_grep.Controller.Interfaces;
-using e_grep.Devices.Interfaces.Data;
 using e_grep.ui.Controls.GkChanges;
 
 namespace e_grep.ui.Controls.Summary

@@ -1,14 +1,6 @@
 using FontAwesome.Sharp;
 using e_grep.Gamereport;
 using e_grep.Timing;
-using egreplibUI.Controls;
-using egreplibUI.Controls.Period;
-using egreplibUI.Forms;
-using egreplibUI.Forms.GkChanges;
-using egreplibUI.Forms.MTT;
-using egreplibUI.GkChanges;
-using egreplibUI.Records;
-using SyncTool.Classes;
 using System;
 using System.Collections.Generic;
 using System.Data;

@@ -236,22 +236,22 @@ namespace e_grep.ui.Controls.Summary
             string currentGoalkeeperHome = "-"; string currentGoalkeeperAway = "-";
             bool found_currentGoalkeeperHome = false;
             bool found_currentGoalkeeperAway = false;
-            foreach (clsGKchange gk in gkChangesApplyingUntilGametime)
+            foreach (clsGKchange gkc in gkChangesApplyingUntilGametime)
             {
                 if (!found_currentGoalkeeperHome)
                 {
-                    if (!string.IsNullOrEmpty(gk.jerseyNrHome.Trim()))
+                    if (!string.IsNullOrEmpty(gkc.jerseyNrHome.Trim()))
                     {
-                        currentGoalkeeperHome = gk.jerseyNrHome.Trim();
+                        currentGoalkeeperHome = gkc.jerseyNrHome.Trim();
                         found_currentGoalkeeperHome = true;
                     }
                 }
 
                 if (!found_currentGoalkeeperAway)
                 {
-                    if (!string.IsNullOrEmpty(gk.jerseyNrAway.Trim()))
+                    if (!string.IsNullOrEmpty(gkc.jerseyNrAway.Trim()))
                     {
-                        currentGoalkeeperAway = gk.jerseyNrAway.Trim();
+                        currentGoalkeeperAway = gkc.jerseyNrAway.Trim();
                         found_currentGoalkeeperAway = true;
                     }
                 }

@@ -2,12 +2,9 @@ using System;
 using System.Collections.Generic;
 using System.Drawing;
 using System.Windows.Forms;
-using egrep.gamereport.tools.gameprotocol;
 using e_grep;
 using e_grep.Gamereport;
 using FontAwesome.Sharp;
-using e_grep.util;
-using e_grep.ui.Dialogs;
 
 namespace e_grep.ui.Controls.Summary
 {

@@ -1,14 +1,10 @@
 using e_grep.Gamereport;
-using IHTools;
 using System;
 using System.Collections.Generic;
 using System.Drawing;
 using System.Linq;
 using System.Windows.Forms;
 using e_grep.UpdateManager;
-using sync.Events.Eventbus;
-using e_grep.BusEvents;
-using e_grep.Models.Competition;
 using e_grep.ui.Controls.GkChanges;
 
 namespace e_grep.ui.Controls.Summary

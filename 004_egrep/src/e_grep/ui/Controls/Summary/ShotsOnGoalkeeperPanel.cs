@@ -1,18 +1,8 @@
 using System.Collections.Generic;
 using System.Drawing;
 using System.Windows.Forms;
-using e_grep.Library;
-using e_grep.Library.Entities;
-using e_grep.Library.Enums;
-using e_grep.ui.Language;
-using e_grep.ui.Library;
 using e_grep.ui.Controls.Summary;
 using e_grep.ui;
-using e_grep.ui.Helpers;
-using e_grep.ui.Library.Enums;
-using IceHockey;
-using IceHockey.Collections.Containers;
-using Language = e_grep.ui.Language.Language;
 
 namespace e_grep.ui.Controls.Summary {
     public partial class ShotsOnGoalkeeperPanel : UserControl {

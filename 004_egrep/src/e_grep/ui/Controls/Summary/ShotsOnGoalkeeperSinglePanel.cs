@@ -1,10 +1,6 @@
 using System;
 using System.Drawing;
 using System.Windows.Forms;
-using IceHockey;
-using IceHockey.Collections;
-using IceHockey.Collections.Containers;
-using IHTools;
 
 namespace e_grep.ui.Controls.Summary
 {

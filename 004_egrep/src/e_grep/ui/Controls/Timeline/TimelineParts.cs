@@ -12,6 +12,8 @@ namespace e_grep.ui.Controls.Timeline {
         Period,
         Break,
         Overtime,
-        Shootout
+        Shootout,
+        // Names the VB main form in 002 uses for the same parts; ZOOMED marks no block.
+        GamePart = Period, GamePartBreak = Break, OvertimePart = Overtime, ShootoutPart = Shootout, GameEnd = EndGame, ZOOMED = None
     }
 }

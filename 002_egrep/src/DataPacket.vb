@@ -39,7 +39,7 @@ Public Class DataPacket
     ''' <value></value>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public ReadOnly Property Arguments(ByVal count As Integer) As String()
+    Public Default ReadOnly Property Arguments(ByVal count As Integer) As String()
         Get
             Dim split() As String
             Dim splitter(0) As Char

@@ -221,7 +221,7 @@ Partial Public Class Form1
         ' The file is expected to hold IpAddress, PortNr, BeaconPassword and Username. A missing
         ' key, bad JSON or a non-numeric port falls back to the parameterless SetValues(). A
         ' missing file calls neither overload.
-        Dim filePath As String = Application.StartupPath + "\\settings\\beacon.txt"
+        Dim filePath As String = System.IO.Path.Combine(Application.StartupPath, "settings", "beacon.txt")
         Try
             Dim line = ""
             If System.IO.File.Exists(filePath) = True Then
@@ -249,11 +249,11 @@ Partial Public Class Form1
             dict.Add("BeaconPassword", returnValue(3))
 
             Dim jsonString = Newtonsoft.Json.JsonConvert.SerializeObject(dict)
-            filePath = Application.StartupPath + "\\settings"
+            filePath = System.IO.Path.Combine(Application.StartupPath, "settings")
             If Not System.IO.Directory.Exists(filePath) Then
                 Dim di As IO.DirectoryInfo = System.IO.Directory.CreateDirectory(filePath)
             End If
-            Using outputFile As New System.IO.StreamWriter(filePath + "\beacon.txt")
+            Using outputFile As New System.IO.StreamWriter(System.IO.Path.Combine(filePath, "beacon.txt"))
                 outputFile.WriteLine(jsonString)
                 outputFile.Close()
             End Using

@@ -11,7 +11,7 @@ Partial Public Class Form1
     Private Async Sub PeriodChangeAddSendToServer(livetimeStr As String)
         Try
             Dim process = "EGREP " & My.Application.Info.Version.ToString
-            Dim los6 = New LOS6WebApi(evsaren.Session.Current)
+            Dim los6 = New LOS6WebApi(Session.Current)
 
             ' Declared As Object, so the property assignments below are bound at run time.
             Dim periodHighlight As Object = New PeriodHighlight()
@@ -86,7 +86,7 @@ Partial Public Class Form1
 
             Dim json = JsonConvert.SerializeObject(periodHighlight)
 
-            Dim answerSendHighlight = Await los6.SendGameHighlightToServer(evsaren.Session.Current.Data.Gamereport.gamedata.gameid, "PERIOD", process, json)
+            Dim answerSendHighlight = Await los6.SendGameHighlightToServer(Session.Current.Data.Gamereport.gamedata.gameid, "PERIOD", process, json)
         Catch ex As Exception
         End Try
 

@@ -182,6 +182,35 @@ Partial Public Class Form1
         End If
     End Sub
 
+    ''' <summary>
+    ''' The EGA app writes chat lines into the CHAT list. Like the time-on-ice data, the change
+    ''' can arrive on a non-UI thread, so the list is shown through Invoke.
+    ''' </summary>
+    Private Sub DoReceiveChatData(sender As Object, e As complement.sync.StoreEventArgs)
+        If Me.InvokeRequired Then
+            Me.Invoke(New MethodInvoker(AddressOf ReadChatFromSync))
+        Else
+            ReadChatFromSync()
+        End If
+    End Sub
+
+    Private Sub ReadChatFromSync()
+        If IsNothing(StoreProvider) OrElse IsNothing(StoreProvider.Store) Then
+            Exit Sub
+        End If
+        Dim slistChat As ISynchronizedList(Of String) = StoreProvider.Store.GetList(Of String)("CHAT")
+        If slistChat Is Nothing Then
+            Exit Sub
+        End If
+        lisLog.Items.Clear()
+        For Each chatLine As String In slistChat.AsList()
+            lisLog.Items.Add(chatLine)
+        Next
+        If lisLog.Items.Count > 0 Then
+            lisLog.TopIndex = lisLog.Items.Count - 1
+        End If
+    End Sub
+
     Private Sub ReadPlusMinusFromSync()
         ' Without a store nothing is updated, and the labels and jersey lists keep their previous
         ' values.
@@ -478,6 +507,15 @@ Partial Public Class Form1
         Return sReturn
     End Function
 
+    ''' <summary>
+    ''' Saves the game report shown in the form: the form is copied into the session report and
+    ''' written as an "[HD]" file. Every caller passes False as the second argument.
+    ''' </summary>
+    Public Sub SaveGameReport(dateipfad As String, flag As Boolean)
+        FillGamereport()
+        MakeNewStyleXMLSave(Session.Current.Data.Gamereport, dateipfad)
+    End Sub
+
     Public Sub MakeNewStyleXMLSave(calrafen As Gamereport.CompleteGameReport, dateipfad As String)
         Dim xmlConverter As New Gamereport.GameReportXmlConverter(Session.Current.Settings.GetGameSettings(), "<default creator>")
         Dim xmlContent As String = xmlConverter.WriteToFileAndReturnString(calrafen, dateipfad)
@@ -498,7 +536,7 @@ Partial Public Class Form1
         End If
 
         'TEST
-        Dim encryptionKey As Byte() = System.Text.Encoding.UTF8.GetBytes(Session.Current.Settings.MAGIC_COLOR.ToString)
+        Dim encryptionKey As Byte() = System.Text.Encoding.UTF8.GetBytes(New System.Net.NetworkCredential("", Session.Current.Settings.MAGIC_COLOR).Password)
 
         Dim outbytes As String = HDCryptTools.HDCrypt.Encrypt(comPressor.Compressed, encryptionKey)
         Try

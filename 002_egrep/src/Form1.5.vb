@@ -13,6 +13,7 @@ Imports e_grep.ui.Controls.Roster
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
+    Implements ui.ILivescoreLogView
 
 #Region " VARIABLES & CLASS CONSTRUCTOR "
 

@@ -40,7 +40,7 @@ Partial Public Class Form1
     ''' before the first lock. SyncLock on Nothing throws, and replacing the instance later lets two
     ''' threads hold different locks at once.
     ''' </summary>
-    Private locker As Object
+    Private locker As Object = New Object()
 
     Private showShortPenaltyColumns As Boolean
 
@@ -51,7 +51,7 @@ Partial Public Class Form1
     ''' This field has no As clause, so it is Object and late-bound. Being Public, any class can
     ''' replace it, so callers should not keep a reference to it across calls.
     ''' </summary>
-    Public goffFunctionDict
+    Public goffFunctionDict = New Dictionary(Of String, String)
 
     Private showPlusMinus As Boolean
 

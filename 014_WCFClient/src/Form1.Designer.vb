@@ -215,9 +215,9 @@ Partial Class Form1
         '
         'dgvHiScore
         '
-        Me.dgvHiScore.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.dgvHiScore.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgvHiScore.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column22, Me.Column1, Me.Column2, Me.Column23, Me.Column21, Me.Column3, Me.Column4, Me.Column19, Me.Column5, Me.Column6, Me.Column7, Me.Column8, Me.Column9, Me.Column10, Me.Column11, Me.Column12, Me.Column13, Me.Column14, Me.Column15, Me.Column16, Me.Column18, Me.Column17, Me.Column20})
+        Me.dgvHiScore.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.dgvHiScore.Location = New System.Drawing.Point(25, 432)
         Me.dgvHiScore.Name = "dgvHiScore"
         Me.dgvHiScore.RowHeadersVisible = False

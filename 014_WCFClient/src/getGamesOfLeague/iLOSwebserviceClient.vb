@@ -38,7 +38,7 @@ Namespace getGamesOfLeague
         ''' The call goes over the shared channel. Once a call faults, the client must be aborted
         ''' and recreated before any further call.
         ''' </summary>
-        Public Function getGamesOfLeague(ByVal customerID As Integer, ByVal userPWD As String, ByVal leagueID As Integer) As WCFClient.talveno3.clsAllGames Implements WCFClient.getGamesOfLeague.iLOSwebservice.getGamesOfLeague
+        Public Function getGamesOfLeague(ByVal customerID As Integer, ByVal userPWD As String, ByVal leagueID As Integer) As WCFClient.getGamesOfLeague.clsAllGames Implements WCFClient.getGamesOfLeague.iLOSwebservice.getGamesOfLeague
             Return MyBase.Channel.getGamesOfLeague(customerID, userPWD, leagueID)
         End Function
         

@@ -331,16 +331,6 @@ Namespace talveno3
             MyBase.New(binding, remoteAddress)
         End Sub
         
-        ''' <summary>
-        ''' This overload identifies the caller by numeric user id and also filters by team. The
-        ''' other overload takes a password string instead.
-        ''' </summary>
-        Public Function getGamesOfLeague(ByVal customerID As Integer, ByVal userID As Integer, ByVal leagueID As Integer, ByVal teamID As Integer) As WCFClient.talveno3.clsAllGames Implements WCFClient.talveno3.iLOSwebservice.getGamesOfLeague
-            ' The channel opens on first use. Every method below goes through this same channel,
-            ' so one faulted call stops all later ones on this instance.
-            Return MyBase.Channel.getGamesOfLeague(customerID, userID, leagueID, teamID)
-        End Function
-        
         Public Function getGamesOfLeague(ByVal customerID As Integer, ByVal userPWD As String, ByVal leagueID As Integer) As WCFClient.talveno3.clsAllGames Implements WCFClient.talveno3.iLOSwebservice.getGamesOfLeague
             Return MyBase.Channel.getGamesOfLeague(customerID, userPWD, leagueID)
         End Function

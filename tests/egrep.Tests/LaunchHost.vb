@@ -1,0 +1,38 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+
+''' <summary>
+''' Runs in the child process that SplashLaunchTests starts from a copy of the program folder:
+''' the start form Splash loads and launches e_grep with the selected settings file, as the
+''' Launch button does. Prints LAUNCHED and the customer name when the session exists and the
+''' main window is shown.
+''' </summary>
+Public Module LaunchHost
+
+    <STAThread>
+    Public Function Main(args As String()) As Integer
+        Dim code As Integer = 1
+        Try
+            Dim splash As New e_grep.Splash()
+            splash.Show()
+            Application.DoEvents()
+            Dim launch = GetType(e_grep.Splash).GetMethod("DoLaunchEgrep", BindingFlags.NonPublic Or BindingFlags.Instance)
+            launch.Invoke(splash, Nothing)
+            Application.DoEvents()
+            Dim mainWindow = Application.OpenForms.OfType(Of e_grep.Form1)().FirstOrDefault()
+            If e_grep.Session.Current IsNot Nothing AndAlso mainWindow IsNot Nothing AndAlso mainWindow.Visible Then
+                Console.WriteLine("LAUNCHED " & e_grep.Session.Current.Settings.CustomerName)
+                code = 0
+            Else
+                Console.WriteLine("NOT LAUNCHED")
+            End If
+        Catch ex As Exception
+            Console.WriteLine("ERROR " & If(ex.InnerException, ex).ToString())
+        End Try
+        Console.Out.Flush()
+        ' The sync master and timers of the main window keep threads alive.
+        Environment.Exit(code)
+        Return code
+    End Function
+
+End Module

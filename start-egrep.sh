@@ -15,7 +15,8 @@ fi
 export MONO_IOMAP=all
 
 LOS_PID=""
-if [ -f "$LOS_PROJ" ]; then
+# Started only when nothing listens on its port (51886, the address in losConnection.dat) yet.
+if [ -f "$LOS_PROJ" ] && ! (exec 3<>/dev/tcp/127.0.0.1/51886) 2>/dev/null; then
   if [ ! -f "$LOS_EXE" ]; then
     dotnet build "$LOS_PROJ" -c "$CONF" || exit 1
   fi

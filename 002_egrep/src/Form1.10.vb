@@ -302,7 +302,7 @@ Partial Public Class Form1
         OpenEasyAccess()
     End Sub
 
-    Private Sub btnEasyAccess_Click(sender As Object, e As EventArgs)
+    Private Sub btnEasyAccess_Click(sender As Object, e As EventArgs) Handles btnEasyAccessSidebar.Click
         OpenEasyAccess()
     End Sub
 

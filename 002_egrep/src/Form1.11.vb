@@ -278,7 +278,7 @@ Partial Public Class Form1
         OpenEasyAccess()
     End Sub
 
-    Private Sub btnEasyAccessTopbar_Click(sender As Object, e As EventArgs)
+    Private Sub btnEasyAccessTopbar_Click(sender As Object, e As EventArgs) Handles btnEasyAccessTopbar.Click
         OpenEasyAccess()
     End Sub
 
@@ -290,7 +290,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub btnSupplementaryReportsTopBar_Click(sender As Object, e As EventArgs)
+    Private Sub btnSupplementaryReportsTopBar_Click(sender As Object, e As EventArgs) Handles btnSupplementaryReportsTopBar.Click
         Dim gform = SupplementaryReportManager.ShowOverForm(Me, GetSupplementaryReportTemplateTexts())
         RemoveHandler gform.Closed, AddressOf SupplementaryWasClosed
         AddHandler gform.Closed, AddressOf SupplementaryWasClosed
@@ -310,7 +310,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub lblLivetimeValue_Click(sender As Object, e As EventArgs)
+    Private Sub lblLivetimeValue_Click(sender As Object, e As EventArgs) Handles lblLivetimeValue.Click
 
         Dim calraFen As New GametimeRuleset(Session.Current.Settings.PERIOD_NUM, (Session.Current.Settings.PERIOD_LENGTH * 60) + Session.Current.Settings.PERIOD_LENGTH_ADDSEC, Session.Current.Settings.OVT_NUM, Session.Current.Settings.OVT_LENGTH * 60)
         Dim cGC As New GametimeConverter(calraFen)
@@ -349,7 +349,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub btnIncreaseLivetime_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub btnIncreaseLivetime_MouseUp(sender As Object, e As MouseEventArgs) Handles btnIncreaseLivetime.MouseUp
         Dim multiplicator As Integer = 0
         ' A right click steps one second and a left click one minute. Holding Shift alone reverses
         ' the direction. Other buttons leave the multiplicator at 0, so the current time is set
@@ -371,7 +371,7 @@ Partial Public Class Form1
         Session.Current.LiveSituation.SetCurrentGameTimeAsMMSS(CStr(GameTime.FromSeconds(Session.Current.LiveSituation.Gametime.Seconds + multiplicator)), True)
     End Sub
 
-    Private Sub JNRWechselToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub JNRWechselToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles JNRWechselToolStripMenuItem.Click
         ' Nothing is done while the home team has no name.
         If String.IsNullOrEmpty(Session.Current.Data.Gamereport.HomeTeam.teamName) Then Exit Sub
 
@@ -396,19 +396,19 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub SaveRosterHomeMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub SaveRosterHomeMenuItem_Click(sender As Object, e As EventArgs) Handles SaveRosterHomeMenuItem.Click
         HandleRosterSaveLoad("SAVE", True)
     End Sub
 
-    Private Sub SaveRosterAwayMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub SaveRosterAwayMenuItem_Click(sender As Object, e As EventArgs) Handles SaveRosterAwayMenuItem.Click
         HandleRosterSaveLoad("SAVE", False)
     End Sub
 
-    Private Sub LoadRosterHomeMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub LoadRosterHomeMenuItem_Click(sender As Object, e As EventArgs) Handles LoadRosterHomeMenuItem.Click
         HandleRosterSaveLoad("LOAD", True)
     End Sub
 
-    Private Sub LoadRosterAwayMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub LoadRosterAwayMenuItem_Click(sender As Object, e As EventArgs) Handles LoadRosterAwayMenuItem.Click
         HandleRosterSaveLoad("LOAD", False)
     End Sub
 
@@ -538,7 +538,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub btnAddShootoutShot_Click(sender As Object, e As EventArgs)
+    Private Sub btnAddShootoutShot_Click(sender As Object, e As EventArgs) Handles btnAddShootoutShot.Click
         dgvGWS2.Rows.Add()
     End Sub
 
@@ -549,7 +549,7 @@ Partial Public Class Form1
         GoalGridAway.SetPlusMinusStates(mnuShowPlusMinus.Checked, AutoAddGoalkeepersInPlusminusToolStripMenuItem.Checked, AutoFillScorerAndAssistsIntoPlusminusToolStripMenuItem.Checked)
     End Sub
 
-    Private Sub AutoFillScorerAndAssistsIntoPlusminusToolStripMenuItem_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub AutoFillScorerAndAssistsIntoPlusminusToolStripMenuItem_CheckedChanged(sender As Object, e As EventArgs) Handles AutoFillScorerAndAssistsIntoPlusminusToolStripMenuItem.CheckedChanged
         GoalGridHome.SetPlusMinusStates(mnuShowPlusMinus.Checked, AutoAddGoalkeepersInPlusminusToolStripMenuItem.Checked, AutoFillScorerAndAssistsIntoPlusminusToolStripMenuItem.Checked)
         GoalGridAway.SetPlusMinusStates(mnuShowPlusMinus.Checked, AutoAddGoalkeepersInPlusminusToolStripMenuItem.Checked, AutoFillScorerAndAssistsIntoPlusminusToolStripMenuItem.Checked)
     End Sub
@@ -559,7 +559,7 @@ Partial Public Class Form1
         GoalGridAway.SetPlusMinusStates(mnuShowPlusMinus.Checked, AutoAddGoalkeepersInPlusminusToolStripMenuItem.Checked, AutoFillScorerAndAssistsIntoPlusminusToolStripMenuItem.Checked)
     End Sub
 
-    Private Sub UseTimeWizardToolStripMenuItem_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub UseTimeWizardToolStripMenuItem_CheckedChanged(sender As Object, e As EventArgs) Handles UseTimeWizardToolStripMenuItem.CheckedChanged
         ' The time-wizard setting goes to both goal grids, both penalty grids and the game
         ' summary, so all time inputs behave alike.
         GoalGridHome.SetTimeWizardUse(UseTimeWizardToolStripMenuItem.Checked)

@@ -9,7 +9,7 @@ Partial Public Class Form1
 
     'Wird vom Windows Form-Designer benötigt.
 
-    Private Sub txtManualLivetime_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub txtManualLivetime_KeyUp(sender As Object, e As KeyEventArgs) Handles txtManualLivetime.KeyUp
         If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Enter Then
             ' Blank or whitespace-only input leaves the game clock unchanged, but Enter still
             ' closes the editor below.
@@ -36,7 +36,7 @@ Partial Public Class Form1
         Session.Current.Data.Gamereport.gamedata.RealGameEnd = txtGameHasEnded.Text
         Session.Current.CheckManager.CheckDefaultErrors()
     End Sub
-    Private Sub numAccouncerFontSize_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub numAccouncerFontSize_ValueChanged(sender As Object, e As EventArgs) Handles numAccouncerFontSize.ValueChanged
         BuildAnnouncerText()
     End Sub
 

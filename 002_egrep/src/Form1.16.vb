@@ -41,6 +41,9 @@ Partial Public Class Form1
             Dim los6 As New LOS6WebApi(Session.Current)
             ' Await resumes on the form's UI context, so the grids can be touched after it.
             _gameactionsList = Await los6.DownloadGameAddOnActions(Session.Current.Data.Gamereport.gamedata.gameid)
+        ElseIf Me.StoreProvider Is Nothing Then
+            ' The local sync port is disabled (or taken), so there are no EGA lists to read.
+            Exit Sub
         Else
             ' A missing SHOTS list just leaves no shots; faceoffs are still read.
             Dim s = Me.StoreProvider.Store.GetList(Of SyncShot)("SHOTS")

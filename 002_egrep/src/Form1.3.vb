@@ -104,10 +104,7 @@ Partial Public Class Form1
 
         Dim wbAnnouncer As New WebBrowser
         wbAnnouncer.Dock = DockStyle.Fill
-        ' Navigating to about:blank first gives the control a document to write the HTML into.
-        wbAnnouncer.Navigate("about:blank")
-        wbAnnouncer.Document.Write(html)
-        wbAnnouncer.Refresh(WebBrowserRefreshOption.Completely)
+        wbAnnouncer.DocumentText = html
 
         Me.tabPageAnnouncer.Controls.Add(wbAnnouncer)
         wbAnnouncer.Focus()

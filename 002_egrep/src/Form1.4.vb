@@ -174,9 +174,11 @@ Partial Public Class Form1
 
     Private Sub DoReceiveToiData(sender As Object, e As complement.sync.StoreEventArgs)
         ' Store events can arrive on a non-UI thread. The labels below may only be set on the UI
-        ' thread, so the call is marshalled with Invoke, which waits until it has run.
+        ' thread, so the call is posted with BeginInvoke: the sync master raises this event while
+        ' it holds its store lock, and waiting here for a UI thread that is inside a store call
+        ' would block both.
         If Me.InvokeRequired Then
-            Me.Invoke(New MethodInvoker(AddressOf ReadPlusMinusFromSync))
+            Me.BeginInvoke(New MethodInvoker(AddressOf ReadPlusMinusFromSync))
         Else
             ReadPlusMinusFromSync()
         End If
@@ -184,11 +186,11 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' The EGA app writes chat lines into the CHAT list. Like the time-on-ice data, the change
-    ''' can arrive on a non-UI thread, so the list is shown through Invoke.
+    ''' can arrive on a non-UI thread, so the list is shown through BeginInvoke.
     ''' </summary>
     Private Sub DoReceiveChatData(sender As Object, e As complement.sync.StoreEventArgs)
         If Me.InvokeRequired Then
-            Me.Invoke(New MethodInvoker(AddressOf ReadChatFromSync))
+            Me.BeginInvoke(New MethodInvoker(AddressOf ReadChatFromSync))
         Else
             ReadChatFromSync()
         End If
@@ -506,15 +508,6 @@ Partial Public Class Form1
         End Try
         Return sReturn
     End Function
-
-    ''' <summary>
-    ''' Saves the game report shown in the form: the form is copied into the session report and
-    ''' written as an "[HD]" file. Every caller passes False as the second argument.
-    ''' </summary>
-    Public Sub SaveGameReport(dateipfad As String, flag As Boolean)
-        FillGamereport()
-        MakeNewStyleXMLSave(Session.Current.Data.Gamereport, dateipfad)
-    End Sub
 
     Public Sub MakeNewStyleXMLSave(calrafen As Gamereport.CompleteGameReport, dateipfad As String)
         Dim xmlConverter As New Gamereport.GameReportXmlConverter(Session.Current.Settings.GetGameSettings(), "<default creator>")

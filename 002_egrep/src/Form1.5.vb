@@ -261,6 +261,7 @@ Partial Public Class Form1
         Me.lblUploadInfo.Text = text
         Me.lblUploadInfo.BackColor = backColor
         Me.lblUploadInfo.ForeColor = foreColor
+        If text <> String.Empty Then StartLivescoreLogInformationCountdown()
     End Sub
 
 #End Region
@@ -608,6 +609,7 @@ Partial Public Class Form1
         End If
 
         PutCurrentLiveTimeOnTimeline(Session.Current.LiveSituation.GametimeAsText)
+        SyncRosterList()
 
     End Sub
 

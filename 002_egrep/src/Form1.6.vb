@@ -400,6 +400,7 @@ Partial Public Class Form1
 
 
         ' The statistics tab is only kept when at least one admin-mode league is set.
+        LoadAdminModeLeagues()
         If IsNothing(Session.Current.AdminModeLeagues) OrElse
            Session.Current.AdminModeLeagues.Count = 0 Then tabBottom.TabPages.Remove(tabStats)
 

@@ -27,13 +27,13 @@ Partial Public Class Form1
     Public CurrentlyOnIceAwayJerseys As List(Of Integer)
 
     'speichert für die Heimmannschaft bzw. Gastmannschaft, wann jede Rückennumer auf dem Eis war
-    Private PlayersOnIceHomeHistory As SortedDictionary(Of Integer, List(Of Integer))
+    Private PlayersOnIceHomeHistory As New SortedDictionary(Of Integer, List(Of Integer))
     ''' <summary>
     ''' This has the same layout as the home history. SortedDictionary always enumerates keys in
     ''' ascending order, and Add with a key that is already present throws ArgumentException. The
     ''' List values start as Nothing unless code creates them on insert.
     ''' </summary>
-    Private PlayersOnIceAwayHistory As SortedDictionary(Of Integer, List(Of Integer))
+    Private PlayersOnIceAwayHistory As New SortedDictionary(Of Integer, List(Of Integer))
 
     ''' <summary>
     ''' This lock object is typed Object. If it is used with SyncLock, it must get one instance
@@ -75,10 +75,10 @@ Partial Public Class Form1
     Private SETT_SKIP_DISPLAY_LIVESCORE_LOGINFORMATION As Integer
 
     ''' <summary>
-    ''' This value defaults to 0, like the skip counter above. Both are plain Integers, so a
-    ''' negative value is not rejected here.
+    ''' The seconds for which the live-score information stays shown: the countdown above starts
+    ''' at this value (timerInfo, Form1.23.vb).
     ''' </summary>
-    Private SETT_SKIP_DISPLAY_LIVESCORE_LOGINFORMATION_THRESHOLD As Integer
+    Private SETT_SKIP_DISPLAY_LIVESCORE_LOGINFORMATION_THRESHOLD As Integer = 10
 
     ''' <summary>
     ''' This Public field also has no type and holds Object. Comparisons against it are late-bound,

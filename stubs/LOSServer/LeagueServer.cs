@@ -386,7 +386,7 @@ namespace LOSServer
             });
         }
 
-        /// <summary>Goal highlights carry the score; period highlights move a scheduled game to live and an ended one to finished.</summary>
+        /// <summary>Goal highlights carry the score; a period start moves a scheduled game to live (it stays live until its report is uploaded).</summary>
         private static void ApplyHighlight(JObject game, string type, JObject payload)
         {
             if (type == "GOAL" || type == "GOAL-DELETE")
@@ -401,8 +401,7 @@ namespace LOSServer
             else if (type == "PERIOD")
             {
                 int status = LeagueData.Status(game);
-                if ((string)payload["EventFullname"] == "END-GAME") { if (status < 2) game["status"] = 2; }
-                else if ((string)payload["EventName"] == "START" && status < 1) game["status"] = 1;
+                if ((string)payload["EventName"] == "START" && status < 1) game["status"] = 1;
             }
         }
 

@@ -23,6 +23,13 @@ Public Module LaunchHost
             If e_grep.Session.Current IsNot Nothing AndAlso mainWindow IsNot Nothing AndAlso mainWindow.Visible Then
                 Console.WriteLine("LAUNCHED " & e_grep.Session.Current.Settings.CustomerName)
                 code = 0
+                ' A test may name a Shared Sub(Form1, String()) of this assembly, "Class.Method", to run on the main window.
+                If args.Length > 0 Then
+                    code = 1
+                    Dim scenario = args(0).Split("."c)
+                    GetType(LaunchHost).Assembly.GetType("egrep.Tests." & scenario(0)).GetMethod(scenario(1)).Invoke(Nothing, New Object() {mainWindow, args.Skip(1).ToArray()})
+                    code = 0
+                End If
             Else
                 Console.WriteLine("NOT LAUNCHED")
             End If

@@ -219,11 +219,11 @@ namespace e_grep.ui.Forms
             // 
             // pButtons
             // 
+            this.pButtons.Size = new Size(1300, 46);
             this.pButtons.Controls.Add(this.btnOk);
             this.pButtons.Controls.Add(this.btnCancel);
             this.pButtons.Dock = DockStyle.Bottom;
             this.pButtons.Name = "pButtons";
-            this.pButtons.Size = new Size(1300, 46);
             // 
             // LineupForm
             // 

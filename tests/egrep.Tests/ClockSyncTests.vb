@@ -1,0 +1,311 @@
+Imports System.Diagnostics
+Imports System.Drawing
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports complement.sync
+Imports e_grep
+Imports SyncObjects
+
+''' <summary>
+''' Starts e_grep once (through Splash, in a copy of the program folder) with the clock beacon and
+''' the timing-beacon server stand-ins on free ports, and runs the clock and sync jobs of the main
+''' window: the beacon connection, the timing-beacon chat tab, the live-score information
+''' countdown and the lists shared with an EGA client. The tests read the lines it printed.
+''' </summary>
+Public Class ClockSyncRun
+    Implements IDisposable
+
+    Public ReadOnly ProgramDir As String = Path.Combine(Path.GetTempPath(), "egrep-clocksync-" & Guid.NewGuid().ToString("N"))
+    Public ReadOnly Output As String
+
+    Public Sub New()
+        Dim binDir = AppDomain.CurrentDomain.BaseDirectory
+        CopyFolder(binDir, ProgramDir)
+        Dim stubs = Path.GetFullPath(Path.Combine(binDir, "..", "..", "..", "..", "..", "stubs"))
+        Dim losPort = FreePort(), beaconPort = FreePort(), timingPort = FreePort(), syncPort = FreePort()
+        File.WriteAllText(Path.Combine(ProgramDir, "losConnection.dat"),
+                          String.Format("{{""ApiServerUrlPrefix"": ""http://localhost:{0}/api"", ""EasyRefServerUrlPrefix"": ""http://localhost:{0}/easyref""}}", losPort))
+        File.WriteAllText(Path.Combine(ProgramDir, "settings", "lastUsed.dat"), "DEMO-settings.xml")
+        ' Another e_grep on this machine may hold port 25125; the scenario starts its master on a free port.
+        File.WriteAllText(Path.Combine(ProgramDir, "userOptions.dat"), "{""DisableLocalCommunicationPort"": true}")
+
+        Dim standIns As New List(Of Process)
+        Try
+            standIns.Add(StartStandIn(Path.Combine(stubs, "LOSServer", "bin", "Debug", "net48", "LOSServer.exe"),
+                                      String.Format("--port {0} --arrived ""{1}""", losPort, Path.Combine(ProgramDir, "arrived"))))
+            standIns.Add(StartStandIn(Path.Combine(stubs, "ClockBeacon", "bin", "Debug", "net48", "ClockBeacon.exe"),
+                                      String.Format("127.0.0.1 {0} tsr 20 3", beaconPort)))
+            standIns.Add(StartStandIn(Path.Combine(stubs, "TimingBeaconServer", "bin", "Debug", "net48", "TimingBeaconServer.exe"),
+                                      String.Format("--port {0}", timingPort)))
+            Dim host = StartMono(Path.Combine(ProgramDir, "egrep.Tests.exe"),
+                                 String.Format("ClockSyncTests.RunClockAndSyncJobs {0} {1} {2} ""{3}""", beaconPort, timingPort, syncPort,
+                                               Path.Combine(ProgramDir, "samples", "sample-gamereport.xml")), ProgramDir)
+            Dim out = host.StandardOutput.ReadToEndAsync()
+            Dim err = host.StandardError.ReadToEndAsync()
+            If Not host.WaitForExit(180000) Then host.Kill()
+            Output = out.Result & err.Result
+        Finally
+            For Each p In standIns
+                If Not p.HasExited Then p.Kill()
+            Next
+        End Try
+    End Sub
+
+    Private Shared Function FreePort() As Integer
+        Dim l As New TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        Dim port = CType(l.LocalEndpoint, IPEndPoint).Port
+        l.Stop()
+        Return port
+    End Function
+
+    ''' <summary>Starts a stand-in and waits for the first line it prints (it is listening then).</summary>
+    Private Shared Function StartStandIn(exe As String, arguments As String) As Process
+        Dim p = StartMono(exe, arguments, Path.GetDirectoryName(exe))
+        p.StandardOutput.ReadLine()
+        Return p
+    End Function
+
+    Private Shared Function StartMono(exe As String, arguments As String, workDir As String) As Process
+        Dim psi As New ProcessStartInfo("mono", """" & exe & """ " & arguments)
+        psi.UseShellExecute = False
+        psi.RedirectStandardOutput = True
+        psi.RedirectStandardError = True
+        psi.WorkingDirectory = workDir
+        psi.EnvironmentVariables("MONO_IOMAP") = "all"
+        Return Process.Start(psi)
+    End Function
+
+    Private Shared Sub CopyFolder(source As String, target As String)
+        Directory.CreateDirectory(target)
+        For Each f In Directory.GetFiles(source)
+            File.Copy(f, Path.Combine(target, Path.GetFileName(f)))
+        Next
+        For Each d In Directory.GetDirectories(source)
+            CopyFolder(d, Path.Combine(target, Path.GetFileName(d)))
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Try
+            Directory.Delete(ProgramDir, True)
+        Catch
+        End Try
+    End Sub
+
+End Class
+
+Public Class ClockSyncTests
+    Implements IClassFixture(Of ClockSyncRun)
+
+    Private ReadOnly run As ClockSyncRun
+
+    Public Sub New(run As ClockSyncRun)
+        Me.run = run
+    End Sub
+
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
+
+    Private Shared Function Member(target As Object, name As String) As Object
+        Dim p = target.GetType().GetProperty(name, Flags)
+        If p IsNot Nothing Then Return p.GetValue(target)
+        Return target.GetType().GetField(name, Flags).GetValue(target)
+    End Function
+
+    Private Shared Function Text(form As Form1, name As String) As String
+        Return CType(Member(form, name), Control).Text
+    End Function
+
+    Private Shared Sub Invoke(target As Object, name As String, ParamArray arguments As Object())
+        target.GetType().GetMethod(name, Flags).Invoke(target, arguments)
+    End Sub
+
+    ''' <summary>Pumps the window's messages until the condition holds or the seconds pass.</summary>
+    Private Shared Function PumpUntil(condition As Func(Of Boolean), seconds As Double) As Boolean
+        Dim until = DateTime.Now.AddSeconds(seconds)
+        While Not condition()
+            If DateTime.Now > until Then Return False
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+        Return True
+    End Function
+
+    ''' <summary>The line of the output that starts with the tag.</summary>
+    Private Function Line(tag As String) As String
+        Dim found = run.Output.Split({vbLf}, StringSplitOptions.None).FirstOrDefault(Function(l) l.StartsWith(tag & " "))
+        Assert.True(found IsNot Nothing, "No " & tag & " line in: " & run.Output)
+        Return found.Trim()
+    End Function
+
+    ''' <summary>
+    ''' Runs in e_grep's process (LaunchHost): args are the clock beacon's port, the timing-beacon
+    ''' server's port, a free port for the sync master and the sample report.
+    ''' </summary>
+    Public Shared Sub RunClockAndSyncJobs(form As Form1, args As String())
+        Dim errors As New List(Of String)
+        AddHandler Application.ThreadException, Sub(s, e) errors.Add(e.Exception.GetType().Name & ": " & e.Exception.Message)
+
+        ' Connect to clock system (Ctrl+T) before any report is imported.
+        Dim connector = form.BeaconConnector
+        Console.WriteLine("BEACONOPEN {0}", connector.OpenBeaconConnection("127.0.0.1", CInt(args(0)), "scorer", "BEACON_PASSWORD"))
+        PumpUntil(Function() Text(form, "txtAbsoluteTime") <> "", 20)
+        Console.WriteLine("BEACON {0} {1} {2} {3} {4}", Text(form, "txtBeaconTime"), Text(form, "txtBeaconPeriod"), Text(form, "txtAbsoluteTime"),
+                          CType(Member(form, "txtAbsoluteTime"), TextBox).BackColor.Name, Session.Current.LiveSituation.GametimeAsText)
+        Invoke(form, "DisconnectFromClockSystemToolStripMenuItem_Click", form, EventArgs.Empty)
+
+        ' Timing-beacon tab: connect, log in, set a home penalty by double-click.
+        CType(Member(form, "txtServer"), TextBox).Text = "127.0.0.1"
+        CType(Member(form, "nudPort"), NumericUpDown).Value = CInt(args(1))
+        Dim socket As Winsock_Orcas.Winsock = CType(Member(form, "wskClient"), Winsock_Orcas.Winsock)
+        CType(Member(form, "cmdConnect"), Button).PerformClick()
+        PumpUntil(Function() socket.State = Winsock_Orcas.WinsockStates.Connected, 10)
+        CType(Member(form, "txtMyName"), TextBox).Text = "scorer"
+        CType(Member(form, "cmdSend"), Button).PerformClick()
+        Dim users = CType(Member(form, "lstUsers"), ListBox)
+        PumpUntil(Function() users.Items.Contains("scorer") AndAlso Text(form, "lblDBmmss") <> "----", 10)
+        CType(Member(form, "txtNewPen"), TextBox).Text = "0200"
+        Invoke(form, "penaltyDblClick", Member(form, "lblPenHeim1"), New MouseEventArgs(MouseButtons.Left, 2, 1, 1, 0))
+        PumpUntil(Function() Text(form, "lblPenHeim1") = "0200", 10)
+        Console.WriteLine("TIMING {0} | {1} {2} | {3} {4} | {5}", String.Join(",", users.Items.Cast(Of Object)()), Text(form, "lblDBmmss"), Text(form, "lblDBperiod"),
+                          Text(form, "lblPenHeim1"), Text(form, "lblPenGast1"), Text(form, "tsslPPC"))
+        socket.Close()
+
+        ' The live-score information clears after its countdown (2 s here).
+        form.GetType().GetField("SETT_SKIP_DISPLAY_LIVESCORE_LOGINFORMATION_THRESHOLD", Flags).SetValue(form, 2)
+        Dim timerInfo = CType(Member(form, "timerInfo"), Timer)
+        form.DisplayLivescoreLogInformation("12:00:00 upload ok", Color.Black, Color.LightGreen)
+        Console.WriteLine("INFOSHOWN {0} {1}", Text(form, "lblUploadInfo"), timerInfo.Enabled)
+        Dim cleared = PumpUntil(Function() Text(form, "lblUploadInfo") = "", 5)
+        Console.WriteLine("INFOAFTER {0} {1} {2}", cleared, Text(form, "lblUploadInfo") = "", timerInfo.Enabled)
+
+        ' Ctrl+F with the internet check off while the sync port is disabled.
+        CType(Member(form, "ReadSoGAndFaceoffsFromInternetToolStripMenuItem"), ToolStripMenuItem).Checked = False
+        Invoke(form, "DoReadShotsOnGoalAndFaceoffs")
+        PumpUntil(Function() False, 0.5)
+        Console.WriteLine("NOSYNC {0}", errors.Count)
+
+        ' The sync master as PrepareForm starts it, on a free port, then the sample is imported.
+        Dim master = SynchronizerFactory.CreateMaster()
+        master.Bind("tcp://*:" & args(2))
+        form.GetType().GetField("StoreProvider", Flags).SetValue(form, master)
+        master.WaitForStore()
+        For Each key In {"ROSTER", "BEACON", "GAMEDATA", "CHAT"}
+            master.Store.Create(key)
+        Next
+        Dim toiHandler = CType([Delegate].CreateDelegate(GetType(EventHandler(Of StoreEventArgs)), form, "DoReceiveToiData"), EventHandler(Of StoreEventArgs))
+        master.Store.AddChangeHandler("TOIHOME", toiHandler)
+        master.Store.AddChangeHandler("TOIAWAY", toiHandler)
+        master.Store.AddChangeHandler("CHAT", CType([Delegate].CreateDelegate(GetType(EventHandler(Of StoreEventArgs)), form, "DoReceiveChatData"), EventHandler(Of StoreEventArgs)))
+        form.LoadGameReport(args(3), True, True, True, True, True, True, True, True, True, True, True, True,
+                            True, True, True, True, True, True, "", True, Nothing)
+
+        ' The EGA side.
+        Dim client = SynchronizerFactory.CreateClient()
+        client.Connect("tcp://127.0.0.1:" & args(2))
+        client.WaitForStore(10000)
+        Dim store = client.Store
+        Dim roster = store.GetList(Of SyncPlayer)("ROSTER")
+        Console.WriteLine("ROSTER {0} | {1} | {2}", String.Join(",", roster.AsList().Select(Function(p) p.Team & "#" & p.JerseyNr)),
+                          String.Join(",", store.GetList(Of String)("GAMEDATA").AsList().Take(3)), store.GetList(Of String)("BEACON").Count)
+
+        store.Create("TOIHOME")
+        store.Create("TOIAWAY")
+        store.Create(SyncShot.STORAGE_KEY)
+        store.Create(SyncFaceoff.STORAGE_KEY)
+        PumpUntil(Function() store.GetList(Of SyncFaceoff)(SyncFaceoff.STORAGE_KEY) IsNot Nothing, 5)
+        Dim home As New EvsaRen.TimeOnIceTeamSnapshot With {.GameTimeMMSS = "0512"}
+        For Each nr In {1, 52, 85, 48, 76, 9}
+            home.PlayersHome.Add(New EvsaRen.SinglePlayerSnapshot With {.JerseyNr = nr, .IsOnIce = True, .IsGoalkeeper = (nr = 1)})
+        Next
+        home.PlayersHome.Add(New EvsaRen.SinglePlayerSnapshot With {.JerseyNr = 66, .IsOnIce = False})
+        Dim away As New EvsaRen.TimeOnIceTeamSnapshot With {.GameTimeMMSS = "0512"}
+        For Each nr In {87, 11, 90}
+            away.PlayersAway.Add(New EvsaRen.SinglePlayerSnapshot With {.JerseyNr = nr, .IsOnIce = True})
+        Next
+        store.GetList(Of EvsaRen.TimeOnIceTeamSnapshot)("TOIHOME").SetAll({home})
+        store.GetList(Of EvsaRen.TimeOnIceTeamSnapshot)("TOIAWAY").SetAll({away})
+        store.GetList(Of SyncShot)(SyncShot.STORAGE_KEY).SetAll({
+            New SyncShot With {.FriendlyPlayerJerseyNr = 48, .IsHomeTeam = True, .ShotSubtype = "SAVE", .Period = 1, .GametimeMMSS = "0330"},
+            New SyncShot With {.FriendlyPlayerJerseyNr = 48, .IsHomeTeam = True, .ShotSubtype = "GOAL", .Period = 2, .GametimeMMSS = "2435"},
+            New SyncShot With {.FriendlyPlayerJerseyNr = 90, .IsHomeTeam = False, .ShotSubtype = "SAVE", .Period = 1, .GametimeMMSS = "0501"},
+            New SyncShot With {.FriendlyPlayerJerseyNr = 46, .IsHomeTeam = False, .ShotSubtype = "BLOCKED", .Period = 1, .GametimeMMSS = "0508"}})
+        store.GetList(Of SyncFaceoff)(SyncFaceoff.STORAGE_KEY).SetAll({
+            New SyncFaceoff With {.HomePlayerJerseyNr = 76, .AwayPlayerJerseyNr = 78, .WinningTeam = 0, .Period = 1, .GametimeMMSS = "0000"},
+            New SyncFaceoff With {.HomePlayerJerseyNr = 76, .AwayPlayerJerseyNr = 78, .WinningTeam = 1, .Period = 1, .GametimeMMSS = "0712"}})
+        store.GetList(Of String)("CHAT").Add("EGA: line change")
+        Dim chatLog = CType(Member(form, "lisLog"), ListBox)
+        PumpUntil(Function() Text(form, "lblToiAway") <> "" AndAlso chatLog.Items.Contains("EGA: line change") AndAlso
+                      master.Store.GetList(Of SyncFaceoff)(SyncFaceoff.STORAGE_KEY)?.Count = 2, 10)
+        Console.WriteLine("TOI {0} | {1} | {2}", Text(form, "lblToiHome"), Text(form, "lblToiAway"), String.Join(",", form.CurrentlyOnIceHomeJerseys))
+        Console.WriteLine("EGACHAT {0}", String.Join(" | ", chatLog.Items.Cast(Of Object)()))
+
+        ' Ctrl+F: shots and faceoffs from EGA into the players, the summary and the goalkeeper saves.
+        Invoke(form, "DoReadShotsOnGoalAndFaceoffs")
+        PumpUntil(Function() False, 1)
+        Dim report = Session.Current.Data.Gamereport
+        Dim player = Function(players As IEnumerable(Of Gamereport.clsSinglePlayer), nr As String) players.First(Function(p) p.playerJerseyNr = nr)
+        Dim summary = CType(Member(Member(form, "gspGameSummary"), "dgvGameSummary"), DataGridView)
+        Dim saves = CType(Member(Member(form, "gspGameSummary"), "dgvSaves"), DataGridView)
+        Console.WriteLine("EGASHOTS {0} {1} {2} | {3}/{4} {5}/{6} | {7} {8} | {9} | {10}",
+                          player(report.playersHome, "48").shotsOnGoal, player(report.playersAway, "90").shotsOnGoal, player(report.playersAway, "46").shotsOnGoal,
+                          player(report.playersHome, "76").faceoffSuccess, player(report.playersHome, "76").faceoffOpp,
+                          player(report.playersAway, "78").faceoffSuccess, player(report.playersAway, "78").faceoffOpp,
+                          summary(2, 0).Value, summary(2, 1).Value,
+                          String.Join(",", Enumerable.Range(0, saves.ColumnCount).Select(Function(c) saves(c, 6).Value)), errors.Count)
+
+        client.Dispose()
+        master.Dispose()
+        Console.WriteLine("ERRORS {0}", String.Join(" / ", errors))
+    End Sub
+
+    ''' <summary>
+    ''' The beacon's down-counting period clock becomes the absolute game time in txtAbsoluteTime
+    ''' and the live time, also before any report is imported.
+    ''' </summary>
+    <Fact>
+    Public Sub BeaconClockDrivesTheAbsoluteAndLiveGameTime()
+        Assert.Equal("BEACONOPEN True", Line("BEACONOPEN"))
+        Dim f = Line("BEACON").Split(" "c)
+        Dim remaining = CInt(f(1).Substring(0, 2)) * 60 + CInt(f(1).Substring(2, 2))
+        Dim elapsed = (CInt(f(2)) - 1) * 1200 + 1200 - remaining
+        Assert.Equal((elapsed \ 60).ToString("00") & (elapsed Mod 60).ToString("00"), f(3))
+        Assert.Equal("White", f(4))
+        Assert.Equal(f(3), f(5).Replace(":", ""))
+    End Sub
+
+    ''' <summary>
+    ''' The chat tab connects and logs in; the server's 70-character databoard packets fill the
+    ''' clock, period and penalty labels, and a double-click sets a home penalty.
+    ''' </summary>
+    <Fact>
+    Public Sub TimingBeaconTabLogsInAndShowsTheDataboard()
+        Assert.Equal("TIMING scorer | 00:00 1 | 0200 0000 | POWERPLAY GAST  0200", Line("TIMING"))
+    End Sub
+
+    ''' <summary>The upload information is shown, timerInfo counts it down and then clears it.</summary>
+    <Fact>
+    Public Sub LiveScoreInformationClearsAfterItsCountdown()
+        Assert.Equal("INFOSHOWN 12:00:00 upload ok True", Line("INFOSHOWN"))
+        Assert.Equal("INFOAFTER True True False", Line("INFOAFTER"))
+    End Sub
+
+    ''' <summary>
+    ''' The EGA client receives the roster, game data and beacon lists published after the import;
+    ''' its time-on-ice snapshots and chat line show in the window; Ctrl+F turns its shots and
+    ''' faceoffs into the players' figures, the summary and the goalkeeper saves, and does nothing
+    ''' (no error) while the sync port is disabled.
+    ''' </summary>
+    <Fact>
+    Public Sub EgaListsAreExchangedWithTheSyncMaster()
+        Assert.Equal("NOSYNC 0", Line("NOSYNC"))
+        Assert.StartsWith("ROSTER 1#30,1#52,", Line("ROSTER"))
+        Assert.EndsWith(" | 5001,HCS - NFW,Harbor City Sharks | 4", Line("ROSTER"))
+        Assert.Equal("TOI 52,85,48,76,9 | 87,11,90 | 52,85,48,76,9", Line("TOI"))
+        Assert.Equal("EGACHAT EGA: line change", Line("EGACHAT"))
+        Assert.Equal("EGASHOTS 2 1 0 | 1/2 1/2 | 1:1 1:0 | 1,0,0,1,0,0 | 0", Line("EGASHOTS"))
+    End Sub
+
+End Class

@@ -40,27 +40,27 @@ Partial Public Class Form1
             highlightData.ScoredByHome = e.Goal.scoredByHomeTeam
 
 
-            ' Assists are looked up in the scorer's roster, so an assist id from the other team
+            ' Assists are looked up in the scorer's roster, so an assist number from the other team
             ' yields no Assist entry.
             Dim playersScorerSide = If(e.Goal.scoredByHomeTeam, Session.Current.Data.Gamereport.playersHome, Session.Current.Data.Gamereport.playersAway)
-            ' A negative id means no player. An id not found in the roster leaves Scorer unset
-            ' rather than failing.
+            ' Goals hold jersey numbers. A negative number means no player; a number not found in
+            ' the roster leaves Scorer unset rather than failing.
             If e.Goal.scoredBy >= 0 Then
-                Dim playerS = playersScorerSide.Where(Function(x) x.playerid = e.Goal.scoredBy).FirstOrDefault
+                Dim playerS = playersScorerSide.Where(Function(x) x.JerseyNumberInt = e.Goal.scoredBy).FirstOrDefault
                 If playerS IsNot Nothing Then
                     highlightData.Scorer = New HighlightPlayerData(playerS.playerJerseyNr, playerS.playerid)
                 End If
             End If
 
             If e.Goal.assistBy >= 0 Then
-                Dim playerA = playersScorerSide.Where(Function(x) x.playerid = e.Goal.assistBy).FirstOrDefault
+                Dim playerA = playersScorerSide.Where(Function(x) x.JerseyNumberInt = e.Goal.assistBy).FirstOrDefault
                 If playerA IsNot Nothing Then
                     highlightData.Assist = New HighlightPlayerData(playerA.playerJerseyNr, playerA.playerid)
                 End If
             End If
 
             If e.Goal.assist2By >= 0 Then
-                Dim playerA2 = playersScorerSide.Where(Function(x) x.playerid = e.Goal.assist2By).FirstOrDefault
+                Dim playerA2 = playersScorerSide.Where(Function(x) x.JerseyNumberInt = e.Goal.assist2By).FirstOrDefault
                 If playerA2 IsNot Nothing Then
                     highlightData.Assist2 = New HighlightPlayerData(playerA2.playerJerseyNr, playerA2.playerid)
                 End If
@@ -119,14 +119,14 @@ Partial Public Class Form1
             ' it.
             Dim playersScorerSide = If(e.Penalty.isHomeTeam, Session.Current.Data.Gamereport.playersHome, Session.Current.Data.Gamereport.playersAway)
             If e.Penalty.offender >= 0 Then
-                Dim playerO = playersScorerSide.Where(Function(x) x.playerid = e.Penalty.offender).FirstOrDefault
+                Dim playerO = playersScorerSide.Where(Function(x) x.JerseyNumberInt = e.Penalty.offender).FirstOrDefault
                 If playerO IsNot Nothing Then
                     highlightData.Offender = New HighlightPlayerData(playerO.playerJerseyNr, playerO.playerid)
                 End If
             End If
 
             If e.Penalty.servedBy >= 0 Then
-                Dim playerA = playersScorerSide.Where(Function(x) x.playerid = e.Penalty.servedBy).FirstOrDefault
+                Dim playerA = playersScorerSide.Where(Function(x) x.JerseyNumberInt = e.Penalty.servedBy).FirstOrDefault
                 If playerA IsNot Nothing Then
                     highlightData.ServedBy = New HighlightPlayerData(playerA.playerJerseyNr, playerA.playerid)
                 End If

@@ -189,7 +189,7 @@ Partial Public Class Form1
                             shot2.PlayerNr = 0
                         End If
                         Dim playerHome As e_grep.Gamereport.clsSinglePlayer = (From c In Session.Current.Data.Gamereport.playersHome
-                                                                               Where If(shot2.PlayerNr Is Nothing, False, c.playerJerseyNr = shot2.PlayerNr)
+                                                                               Where If(shot2.PlayerNr Is Nothing, False, c.JerseyNumberInt = shot2.PlayerNr)
                                                                                ).FirstOrDefault
                         If playerHome IsNot Nothing Then
                             ' A matched player must have a playerid, since .Value is read.
@@ -212,7 +212,7 @@ Partial Public Class Form1
                             shot2.PlayerNr = 0
                         End If
                         Dim playerAway As e_grep.Gamereport.clsSinglePlayer = (From c In Session.Current.Data.Gamereport.playersAway
-                                                                               Where If(shot2.PlayerNr Is Nothing, False, c.playerJerseyNr = shot2.PlayerNr)
+                                                                               Where If(shot2.PlayerNr Is Nothing, False, c.JerseyNumberInt = shot2.PlayerNr)
                                                                                ).FirstOrDefault
                         If playerAway IsNot Nothing Then
                             Dim _playerid = playerAway.playerid.Value
@@ -241,7 +241,7 @@ Partial Public Class Form1
                         shot3.PlayerNr = 0
                     End If
                     Dim playerHomeSuccess As e_grep.Gamereport.clsSinglePlayer = (From c In Session.Current.Data.Gamereport.playersHome
-                                                                                  Where If(shot3.PlayerNr Is Nothing, False, c.playerJerseyNr = shot3.PlayerNr)
+                                                                                  Where If(shot3.PlayerNr Is Nothing, False, c.JerseyNumberInt = shot3.PlayerNr)
                                                                                   ).FirstOrDefault
                     If playerHomeSuccess IsNot Nothing Then
                         Dim _playeridSuccess = playerHomeSuccess.playerid.Value
@@ -257,7 +257,7 @@ Partial Public Class Form1
                     End If
                     ' The loser of a home win is searched in the away roster.
                     Dim playerHomeFail As e_grep.Gamereport.clsSinglePlayer = (From c In Session.Current.Data.Gamereport.playersAway
-                                                                               Where If(shot3.OpponentPlayerNr Is Nothing, False, c.playerJerseyNr = shot3.OpponentPlayerNr)
+                                                                               Where If(shot3.OpponentPlayerNr Is Nothing, False, c.JerseyNumberInt = shot3.OpponentPlayerNr)
                                                                                ).FirstOrDefault
                     If playerHomeFail IsNot Nothing Then
                         Dim _playeridFail = playerHomeFail.playerid.Value
@@ -277,7 +277,7 @@ Partial Public Class Form1
                         shot3.PlayerNr = 0
                     End If
                     Dim playerAwaySuccess As e_grep.Gamereport.clsSinglePlayer = (From c In Session.Current.Data.Gamereport.playersAway
-                                                                                  Where If(shot3.PlayerNr Is Nothing, False, c.playerJerseyNr = shot3.PlayerNr)
+                                                                                  Where If(shot3.PlayerNr Is Nothing, False, c.JerseyNumberInt = shot3.PlayerNr)
                                                                                   ).FirstOrDefault
                     If playerAwaySuccess IsNot Nothing Then
                         Dim _playeridSuccess = playerAwaySuccess.playerid.Value
@@ -293,7 +293,7 @@ Partial Public Class Form1
                     End If
                     ' The loser of an away win is searched in the home roster.
                     Dim playerAwayFail As e_grep.Gamereport.clsSinglePlayer = (From c In Session.Current.Data.Gamereport.playersHome
-                                                                               Where If(shot3.OpponentPlayerNr Is Nothing, False, c.playerJerseyNr = shot3.OpponentPlayerNr)
+                                                                               Where If(shot3.OpponentPlayerNr Is Nothing, False, c.JerseyNumberInt = shot3.OpponentPlayerNr)
                                                                                ).FirstOrDefault
                     If playerAwayFail IsNot Nothing Then
                         Dim _playeridFail = playerAwayFail.playerid.Value

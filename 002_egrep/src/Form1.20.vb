@@ -14,7 +14,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Async Sub DoLos6Download()
         Dim offered As String = If(Session.Current.Data.GAME_ID > 0, CStr(Session.Current.Data.GAME_ID), "")
-        Dim answer As String = InputBox(langData("60"), "EGREP", offered)
+        Dim answer As String = InputBox(langData("60") & " (ID)", "EGREP", offered)
         Dim gameId As Integer
         If Not Integer.TryParse(answer.Trim, gameId) OrElse gameId <= 0 Then Exit Sub
 
@@ -62,7 +62,8 @@ Partial Public Class Form1
     ''' <summary>
     ''' Opens the upload form for the filled report (end of FinalizeGameReportAndUpload). The form
     ''' checks the game at the league server first; a game the server does not know is not offered
-    ''' for upload. After an upload with a confirmation code, the code's QR image is shown.
+    ''' for upload. After an upload with a confirmation code, the game report is shown with the
+    ''' code's QR image.
     ''' </summary>
     Private Sub DoLos6Upload(errorMsg As List(Of String), userConfirmsErrors As Boolean)
         Dim report As Gamereport.CompleteGameReport = Session.Current.Data.Gamereport
@@ -74,7 +75,7 @@ Partial Public Class Form1
         End If
         uploadForm.ShowDialog(Me)
         If uploadForm.showGameReportAfterClose Then
-            ShowUploadConfirmationCode(uploadForm.qrCode)
+            ShowFilledGameReport(uploadForm.qrCode)
         End If
     End Sub
 
@@ -107,21 +108,6 @@ Partial Public Class Form1
             Return Encoding.UTF8.GetString(ms.ToArray())
         End Using
     End Function
-
-    ''' <summary>Shows the QR image (a PNG data URI) of the upload's confirmation code.</summary>
-    Private Sub ShowUploadConfirmationCode(qrCode As String)
-        Dim png As Byte() = Convert.FromBase64String(qrCode.Substring(qrCode.IndexOf(","c) + 1))
-        Using ms As New MemoryStream(png), qrForm As New Form, pic As New PictureBox
-            pic.Image = Image.FromStream(ms)
-            pic.SizeMode = PictureBoxSizeMode.Zoom
-            pic.Dock = DockStyle.Fill
-            qrForm.Text = langData("584").Trim()
-            qrForm.ClientSize = New Size(320, 320)
-            qrForm.StartPosition = FormStartPosition.CenterParent
-            qrForm.Controls.Add(pic)
-            qrForm.ShowDialog(Me)
-        End Using
-    End Sub
 
     ''' <summary>
     ''' Completes missing birthdates of the loaded report's players from the league server (after

@@ -40,8 +40,12 @@ Public Class GameReportPrintForm
                                              .Font = New Font(FontFamily.GenericMonospace, 9),
                                              .Text = HtmlAsText(html)}
             Me.Controls.Add(txtPage)
+            AddHandler Me.Shown, Sub() txtPage.Select(0, 0)
         End If
         Me.Controls.Add(tools)
+        ' Esc closes the window.
+        Me.KeyPreview = True
+        AddHandler Me.KeyDown, Sub(sender, e) If e.KeyCode = Keys.Escape Then Me.Close()
     End Sub
 
     ''' <summary>Plain text of the page: one line per row or heading, cells separated by "|".</summary>

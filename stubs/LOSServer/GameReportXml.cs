@@ -83,7 +83,7 @@ namespace LOSServer
                         w.WriteEndElement();
                     }
                     w.WriteElementString("comments", "");
-                    w.WriteElementString("livetime", "");
+                    w.WriteElementString("livetime", "0000");
                     w.WriteElementString("timeouta", "");
                     w.WriteElementString("timeoutb", "");
 

@@ -133,6 +133,21 @@ Public Class ClockSyncTests
         Return True
     End Function
 
+    ''' <summary>Runs what is posted to it at once and keeps the exceptions that it throws.</summary>
+    Private Class RecordingContext
+        Inherits Threading.SynchronizationContext
+
+        Public ReadOnly Thrown As New List(Of Exception)
+
+        Public Overrides Sub Post(d As Threading.SendOrPostCallback, state As Object)
+            Try
+                d(state)
+            Catch ex As Exception
+                Thrown.Add(ex)
+            End Try
+        End Sub
+    End Class
+
     ''' <summary>The line of the output that starts with the tag.</summary>
     Private Function Line(tag As String) As String
         Dim found = run.Output.Split({vbLf}, StringSplitOptions.None).FirstOrDefault(Function(l) l.StartsWith(tag & " "))
@@ -155,15 +170,18 @@ Public Class ClockSyncTests
         Console.WriteLine("BEACON {0} {1} {2} {3} {4}", Text(form, "txtBeaconTime"), Text(form, "txtBeaconPeriod"), Text(form, "txtAbsoluteTime"),
                           CType(Member(form, "txtAbsoluteTime"), TextBox).BackColor.Name, Session.Current.LiveSituation.GametimeAsText)
         Invoke(form, "DisconnectFromClockSystemToolStripMenuItem_Click", form, EventArgs.Empty)
+        Dim lastBeacon = Text(form, "txtBeaconTime")
+        PumpUntil(Function() False, 2.5)
+        Console.WriteLine("BEACONCLOSED {0}", Text(form, "txtBeaconTime") = lastBeacon)
 
         ' Timing-beacon tab: connect, log in, set a home penalty by double-click.
         CType(Member(form, "txtServer"), TextBox).Text = "127.0.0.1"
         CType(Member(form, "nudPort"), NumericUpDown).Value = CInt(args(1))
         Dim socket As Winsock_Orcas.Winsock = CType(Member(form, "wskClient"), Winsock_Orcas.Winsock)
-        CType(Member(form, "cmdConnect"), Button).PerformClick()
+        Invoke(form, "cmdConnect_Click", form, EventArgs.Empty)
         PumpUntil(Function() socket.State = Winsock_Orcas.WinsockStates.Connected, 10)
         CType(Member(form, "txtMyName"), TextBox).Text = "scorer"
-        CType(Member(form, "cmdSend"), Button).PerformClick()
+        Invoke(form, "cmdSend_Click", form, EventArgs.Empty)
         Dim users = CType(Member(form, "lstUsers"), ListBox)
         PumpUntil(Function() users.Items.Contains("scorer") AndAlso Text(form, "lblDBmmss") <> "----", 10)
         CType(Member(form, "txtNewPen"), TextBox).Text = "0200"
@@ -182,10 +200,14 @@ Public Class ClockSyncTests
         Console.WriteLine("INFOAFTER {0} {1} {2}", cleared, Text(form, "lblUploadInfo") = "", timerInfo.Enabled)
 
         ' Ctrl+F with the internet check off while the sync port is disabled.
+        ' (Mono drops the exception of an Async Sub silently, so a context of its own records it.)
         CType(Member(form, "ReadSoGAndFaceoffsFromInternetToolStripMenuItem"), ToolStripMenuItem).Checked = False
+        Dim uiContext = Threading.SynchronizationContext.Current
+        Dim recording As New RecordingContext()
+        Threading.SynchronizationContext.SetSynchronizationContext(recording)
         Invoke(form, "DoReadShotsOnGoalAndFaceoffs")
-        PumpUntil(Function() False, 0.5)
-        Console.WriteLine("NOSYNC {0}", errors.Count)
+        Threading.SynchronizationContext.SetSynchronizationContext(uiContext)
+        Console.WriteLine("NOSYNC {0}", String.Join(",", recording.Thrown.Select(Function(ex) ex.GetType().Name)))
 
         ' The sync master as PrepareForm starts it, on a free port, then the sample is imported.
         Dim master = SynchronizerFactory.CreateMaster()
@@ -256,6 +278,7 @@ Public Class ClockSyncTests
                           summary(2, 0).Value, summary(2, 1).Value,
                           String.Join(",", Enumerable.Range(0, saves.ColumnCount).Select(Function(c) saves(c, 6).Value)), errors.Count)
 
+        Console.WriteLine("EGALOG {0}", String.Join(" | ", CType(Member(form, "lisErrorCheckLog"), ListBox).Items.Cast(Of Object)()))
         client.Dispose()
         master.Dispose()
         Console.WriteLine("ERRORS {0}", String.Join(" / ", errors))
@@ -263,7 +286,7 @@ Public Class ClockSyncTests
 
     ''' <summary>
     ''' The beacon's down-counting period clock becomes the absolute game time in txtAbsoluteTime
-    ''' and the live time, also before any report is imported.
+    ''' and the live time, also before any report is imported; Disconnect stops it.
     ''' </summary>
     <Fact>
     Public Sub BeaconClockDrivesTheAbsoluteAndLiveGameTime()
@@ -274,6 +297,7 @@ Public Class ClockSyncTests
         Assert.Equal((elapsed \ 60).ToString("00") & (elapsed Mod 60).ToString("00"), f(3))
         Assert.Equal("White", f(4))
         Assert.Equal(f(3), f(5).Replace(":", ""))
+        Assert.Equal("BEACONCLOSED True", Line("BEACONCLOSED"))
     End Sub
 
     ''' <summary>
@@ -295,17 +319,19 @@ Public Class ClockSyncTests
     ''' <summary>
     ''' The EGA client receives the roster, game data and beacon lists published after the import;
     ''' its time-on-ice snapshots and chat line show in the window; Ctrl+F turns its shots and
-    ''' faceoffs into the players' figures, the summary and the goalkeeper saves, and does nothing
-    ''' (no error) while the sync port is disabled.
+    ''' faceoffs into the players' figures, the summary and the goalkeeper saves (the sample names
+    ''' no goalkeeper on ice, so the saves count as emergency goalkeepers'), with the import log;
+    ''' while the sync port is disabled it does nothing (no error).
     ''' </summary>
     <Fact>
     Public Sub EgaListsAreExchangedWithTheSyncMaster()
-        Assert.Equal("NOSYNC 0", Line("NOSYNC"))
-        Assert.StartsWith("ROSTER 1#30,1#52,", Line("ROSTER"))
+        Assert.Equal("NOSYNC", Line("NOSYNC").Trim())
+        Assert.StartsWith("ROSTER 1#1,1#30,1#52,", Line("ROSTER"))
         Assert.EndsWith(" | 5001,HCS - NFW,Harbor City Sharks | 4", Line("ROSTER"))
         Assert.Equal("TOI 52,85,48,76,9 | 87,11,90 | 52,85,48,76,9", Line("TOI"))
         Assert.Equal("EGACHAT EGA: line change", Line("EGACHAT"))
-        Assert.Equal("EGASHOTS 2 1 0 | 1/2 1/2 | 1:1 1:0 | 1,0,0,1,0,0 | 0", Line("EGASHOTS"))
+        Assert.Equal("EGASHOTS 2 1 0 | 1/2 1/2 | 1:1 1:0 | 0,0,1,0,0,1 | 0", Line("EGASHOTS"))
+        Assert.StartsWith("EGALOG Imported 5 action(s) from EGA", Line("EGALOG"))
     End Sub
 
 End Class

@@ -56,7 +56,7 @@ namespace e_grep.ui.Controls.Goal
 
         public void AddGoalsList(List<clsGoal> goals)
         {
-            ReplaceRows(goals);
+            ReplaceRows(goals.OrderBy(g => g.gametime));
         }
 
         public void ReloadSingleGoal(clsGoal goal)

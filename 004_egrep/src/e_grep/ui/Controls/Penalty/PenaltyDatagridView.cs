@@ -63,7 +63,7 @@ namespace e_grep.ui.Controls.Penalty
 
         public void AddPenaltyList(List<clsPenalty> penalties)
         {
-            ReplaceRows(penalties);
+            ReplaceRows(penalties.OrderBy(p => p.gametime));
         }
 
         public void ReloadSinglePenalty(clsPenalty penalty)

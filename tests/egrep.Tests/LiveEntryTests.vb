@@ -1,0 +1,362 @@
+Imports System.Diagnostics
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports e_grep
+
+''' <summary>
+''' Starts e_grep once (through Splash, with the LOS stand-in on a free port, in a copy of the program
+''' folder that holds an adminmode.dat for this machine), imports the shipped sample and runs the
+''' live-entry jobs of the main window as a user would, answering the dialogs. The tests read what
+''' the program printed and the highlights that arrived at the stand-in.
+''' </summary>
+Public Class LiveEntryRun
+    Implements IDisposable
+
+    Public ReadOnly ProgramDir As String = Path.Combine(Path.GetTempPath(), "egrep-live-" & Guid.NewGuid().ToString("N"))
+    Public ReadOnly Output As String
+    Public ReadOnly Highlights As String = ""
+
+    Public Sub New()
+        Dim binDir = AppDomain.CurrentDomain.BaseDirectory
+        CopyFolder(binDir, ProgramDir)
+        Dim losExe = Path.GetFullPath(Path.Combine(binDir, "..", "..", "..", "..", "..", "stubs", "LOSServer", "bin", "Debug", "net48", "LOSServer.exe"))
+        Dim l As New TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        Dim port = CType(l.LocalEndpoint, IPEndPoint).Port
+        l.Stop()
+        File.WriteAllText(Path.Combine(ProgramDir, "losConnection.dat"),
+                          String.Format("{{""ApiServerUrlPrefix"": ""http://localhost:{0}/api"", ""EasyRefServerUrlPrefix"": ""http://localhost:{0}/easyref""}}", port))
+        File.WriteAllText(Path.Combine(ProgramDir, "settings", "lastUsed.dat"), "DEMO-settings.xml")
+        File.WriteAllText(Path.Combine(ProgramDir, "userOptions.dat"), "{""DisableLocalCommunicationPort"": true, ""UseTimeWizard"": true}")
+        ' The admin-mode file as the upload form reads it: the compressed login data of this computer.
+        Dim admin As New HDCryptTools.clsCompressedString(New Text.UTF8Encoding(False), "HD")
+        admin.UnCompressed = "{""ComputerName"": """ & SystemInformation.ComputerName & """}"
+        File.WriteAllText(Path.Combine(ProgramDir, "adminmode.dat"), admin.Compressed)
+
+        Dim arrived = Path.Combine(ProgramDir, "arrived")
+        Dim los = StartMono(losExe, String.Format("--port {0} --arrived ""{1}""", port, arrived), Path.GetDirectoryName(losExe))
+        Try
+            los.StandardOutput.ReadLine()
+            Dim host = StartMono(Path.Combine(ProgramDir, "egrep.Tests.exe"),
+                                 String.Format("LiveEntryTests.RunLiveJobs ""{0}""", Path.Combine(ProgramDir, "samples", "sample-gamereport.xml")), ProgramDir)
+            Dim out = host.StandardOutput.ReadToEndAsync()
+            Dim err = host.StandardError.ReadToEndAsync()
+            If Not host.WaitForExit(180000) Then host.Kill()
+            Output = out.Result & err.Result
+            Dim file = Path.Combine(arrived, "highlights.jsonl")
+            If IO.File.Exists(file) Then Highlights = IO.File.ReadAllText(file)
+        Finally
+            If Not los.HasExited Then los.Kill()
+        End Try
+    End Sub
+
+    Private Shared Function StartMono(exe As String, arguments As String, workDir As String) As Process
+        Dim psi As New ProcessStartInfo("mono", """" & exe & """ " & arguments)
+        psi.UseShellExecute = False
+        psi.RedirectStandardOutput = True
+        psi.RedirectStandardError = True
+        psi.WorkingDirectory = workDir
+        psi.EnvironmentVariables("MONO_IOMAP") = "all"
+        Return Process.Start(psi)
+    End Function
+
+    Private Shared Sub CopyFolder(source As String, target As String)
+        Directory.CreateDirectory(target)
+        For Each f In Directory.GetFiles(source)
+            File.Copy(f, Path.Combine(target, Path.GetFileName(f)))
+        Next
+        For Each d In Directory.GetDirectories(source)
+            CopyFolder(d, Path.Combine(target, Path.GetFileName(d)))
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Try
+            Directory.Delete(ProgramDir, True)
+        Catch
+        End Try
+    End Sub
+
+End Class
+
+Public Class LiveEntryTests
+    Implements IClassFixture(Of LiveEntryRun)
+
+    Private ReadOnly run As LiveEntryRun
+
+    Public Sub New(run As LiveEntryRun)
+        Me.run = run
+    End Sub
+
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
+
+    Private Shared Function Member(target As Object, name As String) As Object
+        Dim p = target.GetType().GetProperty(name, Flags)
+        If p IsNot Nothing Then Return p.GetValue(target)
+        Return target.GetType().GetField(name, Flags).GetValue(target)
+    End Function
+
+    Private Shared Function Invoke(target As Object, name As String, ParamArray arguments As Object()) As Object
+        Return target.GetType().GetMethod(name, Flags).Invoke(target, arguments)
+    End Function
+
+    Private Shared Sub Click(form As Form1, item As String)
+        CType(Member(form, item), ToolStripItem).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function Cell(grid As DataGridView, row As Integer, column As Integer) As String
+        Return Convert.ToString(grid.Rows(row).Cells(column).Value)
+    End Function
+
+    Private Shared ReadOnly answered As New HashSet(Of Form)
+
+    ''' <summary>Answers the dialogs as a user would: Yes to questions, 2 periods in the ruleset, closes About.</summary>
+    Private Shared Sub AnswerDialogs(sender As Object, e As EventArgs)
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            If answered.Contains(f) OrElse Not f.Visible Then Continue For
+            Select Case f.GetType().Name
+                Case "MessageForm"
+                    answered.Add(f)
+                    Console.WriteLine("MESSAGE " & CStr(Member(Member(f, "lblMessage"), "Text")).Replace(vbCrLf, " ").Replace(vbLf, " "))
+                    f.DialogResult = CType(Member(f, "btnFirst"), Button).DialogResult
+                Case "GameRulesetForm"
+                    answered.Add(f)
+                    CType(Member(f, "numPeriodNum"), NumericUpDown).Value = 2
+                    CType(Member(f, "btnOK"), Button).PerformClick()
+                Case "About"
+                    answered.Add(f)
+                    Console.WriteLine("ABOUT-SHOWN")
+                    f.Close()
+            End Select
+        Next
+    End Sub
+
+    ''' <summary>Runs in e_grep's process (LaunchHost) after the launch; args(0) is the sample report.</summary>
+    Public Shared Sub RunLiveJobs(form As Form1, args As String())
+        Dim responder As New Timer With {.Interval = 100}
+        AddHandler responder.Tick, AddressOf AnswerDialogs
+        responder.Start()
+        Dim report = Function() Session.Current.Data.Gamereport
+        Dim live = Session.Current.LiveSituation
+
+        Console.WriteLine("STATS-TAB " & CType(Member(form, "tabBottom"), TabControl).TabPages.Contains(CType(Member(form, "tabStats"), TabPage)))
+        form.LoadGameReport(args(0), True, True, True, True, True, True, True, True, True, True, True, True,
+                            True, True, True, True, True, True, "", True, Nothing)
+        Application.DoEvents()
+
+        ' Goals: the quick line of the home grid, then delete with the question answered Yes.
+        Dim goalGrid = Member(form, "GoalGridHome")
+        CType(Member(goalGrid, "txtParserText"), TextBox).Text = "1530 9 76 PP"
+        Invoke(goalGrid, "HandleClickAddGoalButton")
+        Application.DoEvents()
+        Dim summary = CType(Member(Member(form, "gspGameSummary"), "dgvGameSummary"), DataGridView)
+        Console.WriteLine("GOAL-ADDED {0} {1} {2}", CType(Member(form, "lblCurrentScore"), Label).Text, Cell(summary, 5, 1), Cell(summary, 0, 4))
+        Dim goals = CType(Member(goalGrid, "dgvGoals"), DataGridView)
+        goals.CurrentCell = goals.Rows(goals.Rows.Count - 1).Cells(1)
+        Invoke(goalGrid, "HandelClickDeleteGoalButton")
+        Application.DoEvents()
+        Console.WriteLine("GOAL-DELETED {0} {1}", CType(Member(form, "lblCurrentScore"), Label).Text, report().goals.Count)
+
+        ' Quick settings: the two joined items reach the grids and are stored in userOptions.dat.
+        CType(Member(form, "AutoFillScorerAndAssistsIntoPlusminusToolStripMenuItem"), ToolStripMenuItem).Checked = True
+        CType(Member(form, "UseTimeWizardToolStripMenuItem"), ToolStripMenuItem).Checked = False
+        Invoke(form, "SaveUserSelectableOptions")
+        Console.WriteLine("QUICK-SETTINGS {0} {1} {2} {3}", Member(goalGrid, "_autofillPlusMinusScorerAssist"), Member(goalGrid, "_useTimeWizard"),
+                          Member(Member(form, "PenaltyGridAway"), "_useTimeWizard"), File.ReadAllText(Path.Combine(Application.StartupPath, "userOptions.dat")).Contains("""UseTimeWizard"":false"))
+
+        ' Penalties: a game misconduct on the quick line fills the supplementary report; an empty row; F8.
+        Dim penaltyGrid = Member(form, "PenaltyGridHome")
+        CType(Member(penaltyGrid, "txtParserText"), TextBox).Text = "48 1300 GAMI"
+        Invoke(penaltyGrid, "HandleClickAddPenaltyButton")
+        Application.DoEvents()
+        Dim gami = report().penalties.Last()
+        Console.WriteLine("PENALTY {0} {1} {2} {3}", gami.penaltyType, gami.offender, CType(Member(form, "cbxRefereeNotes"), CheckBox).Checked,
+                          report().supplementaryReports.Where(Function(r) r.ReportName.StartsWith("GAMI 1300 #48 HOME")).Count())
+        Invoke(penaltyGrid, "btnAddEmpty_Click", Nothing, EventArgs.Empty)
+        Console.WriteLine("EMPTY-ROW " & report().penalties.Where(Function(p) p.isHomeTeam).Count())
+        CType(Member(goalGrid, "txtParserText"), TextBox).Text = "1000 9 76"
+        Invoke(goalGrid, "HandleClickAddGoalButton")
+        Click(form, "ResortgoalsAndPenaltiesToolStripMenuItem")
+        Console.WriteLine("RESORTED " & String.Join(",", goals.Rows.Cast(Of DataGridViewRow)().Select(Function(r) Convert.ToString(r.Cells(1).Value))))
+
+        ' Roster: the JNR header sorts the home roster.
+        Dim roster = Member(form, "RosterGridTeamA")
+        Dim rosterGrid = CType(Member(roster, "dgvRoster"), DataGridView)
+        Invoke(roster, "HandleRosterHeaderSortClick", rosterGrid, New DataGridViewCellMouseEventArgs(rosterGrid.Columns("JNR").Index, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+        Console.WriteLine("ROSTER-SORTED " & String.Join(",", rosterGrid.Rows.Cast(Of DataGridViewRow)().Take(3).Select(Function(r) Convert.ToString(r.Cells("JNR").Value))))
+
+        ' Clock: phase menu, stamps, double Ctrl, the live-time box and the +1 minute button.
+        Click(form, "BeginnOvertimeToolStripMenuItem")
+        Console.WriteLine("PHASE {0} {1}", live.GametimeAsText, CType(Member(form, "txtBOT"), TextBox).Text = DateTime.Now.ToString("HH:mm"))
+        Invoke(form, "Form1_KeyUp", form, New KeyEventArgs(Keys.ControlKey))
+        Invoke(form, "Form1_KeyUp", form, New KeyEventArgs(Keys.ControlKey))
+        Console.WriteLine("STOPWATCH-RUNNING " & Session.Current.GametimeProvider.IsRunning)
+        Threading.Thread.Sleep(300)
+        Invoke(form, "Form1_KeyUp", form, New KeyEventArgs(Keys.ControlKey))
+        Invoke(form, "Form1_KeyUp", form, New KeyEventArgs(Keys.ControlKey))
+        Invoke(form, "lblLivetimeValue_Click", Nothing, EventArgs.Empty)
+        Dim manual = CType(Member(form, "txtManualLivetime"), TextBox)
+        Dim shown = manual.Visible
+        manual.Text = "2700"
+        Invoke(form, "txtManualLivetime_KeyUp", manual, New KeyEventArgs(Keys.Enter))
+        Invoke(form, "btnIncreaseLivetime_MouseUp", Nothing, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        Console.WriteLine("LIVETIME {0} {1} {2}", shown, manual.Visible, live.Gametime.MMSS)
+
+        ' Summary panel: F12 adds an away shot, the Highlight button sends a highlight.
+        Dim sogAway = CType(Member(Member(form, "gspGameSummary"), "numSogAway"), NumericUpDown)
+        Dim before = sogAway.Value
+        Invoke(form, "Form1_KeyUp", form, New KeyEventArgs(Keys.F12))
+        Console.WriteLine("SHOT-AWAY " & (sogAway.Value - before))
+        CType(Member(Member(form, "gspGameSummary"), "butGenericHighlight"), Button).PerformClick()
+
+        ' Shootout: a row more, two home goals against none, the deciding shot ends the game.
+        Dim gws = CType(Member(form, "dgvGWS2"), DataGridView)
+        Dim rows = gws.Rows.Count
+        CType(Member(form, "btnAddShootoutShot"), Button).PerformClick()
+        Console.WriteLine("SHOOTOUT-ROWS {0} {1}", rows, gws.Rows.Count)
+        While gws.Rows.Count < 3
+            CType(Member(form, "btnAddShootoutShot"), Button).PerformClick()
+        End While
+        Dim shots = {New String() {"1", "9", "30", "", "0"}, New String() {"0", "", "30", "46", "0"}, New String() {"1", "29", "30", "", "0"}}
+        For r = 0 To 2
+            For c = 0 To 4
+                gws.Rows(r).Cells(c).Value = shots(r)(c)
+            Next
+        Next
+        gws.CurrentCell = gws.Rows(0).Cells(0)
+        Invoke(form, "dgvGWS2_CurrentCellDirtyStateChanged", gws, EventArgs.Empty)
+        Dim homeGoals = report().goals.Where(Function(g) g.scoredByHomeTeam).Count()
+        CType(Member(form, "btnAutoWriteDeceisiveGwsShot"), Button).PerformClick()
+        Application.DoEvents()
+        Dim decider = report().goals.Last()
+        Console.WriteLine("SHOOTOUT {0} {1} {2} {3} {4}", Cell(gws, 2, 5), report().goals.Where(Function(g) g.scoredByHomeTeam).Count() - homeGoals, decider.scoredBy, decider.isPShot, live.GametimeAsText)
+
+        ' Announcer: the font size rebuilds the page from the goals and penalties.
+        Dim announcer = CType(Member(form, "tabPageAnnouncer"), TabPage)
+        CType(Member(form, "numAccouncerFontSize"), NumericUpDown).Value = 20
+        Dim html = IcehockeyHelper.CreateAnnouncerHtml(Session.Current, Application.StartupPath, 20)
+        Console.WriteLine("ANNOUNCER {0} {1} {2}", announcer.Controls.OfType(Of WebBrowser)().Count(), html.Contains("font-size:20pt"), html.Contains("Harbor City Sharks") AndAlso html.Contains("Northfield Wolves"))
+
+        ' Game info: game number, start time and the date picker.
+        CType(Member(form, "txtGameNo"), TextBox).Text = "G-42"
+        CType(Member(form, "txtGameStart"), TextBox).Text = "19:45"
+        Invoke(form, "mcalGameDate_DateSelected", Nothing, New DateRangeEventArgs(New DateTime(2027, 1, 9), New DateTime(2027, 1, 9)))
+        Console.WriteLine("GAMEINFO {0} {1:yyyy-MM-dd HH:mm}", CType(Member(form, "tabGameInfo"), TabPage).Text, report().gamedata.ScheduledGameStart)
+
+        ' F2: the error log shows the checks' language texts.
+        Click(form, "CheckForErrorsToolStripMenuItem")
+        Dim log = CType(Member(form, "lisErrorCheckLog"), ListBox)
+        Console.WriteLine("ERRORLOG {0} {1}", log.Items.Count, log.Items.Cast(Of Object)().Any(Function(i) CStr(i).Contains("Home,5840")))
+
+        ' Stats tab: powerplay figures of the report.
+        CType(Member(form, "btnReloadStats"), Button).PerformClick()
+        Dim stats = CType(Member(form, "dgvStats"), DataGridView)
+        Console.WriteLine("STATS {0} {1} {2}", Cell(stats, 0, 0), Cell(stats, 0, 1), Cell(stats, 0, 2))
+
+        ' Colours, the ruleset dialog and About.
+        Invoke(form, "TeamColorChooser1_AwayTeamColorChanged", Nothing, New egreplibUI.TeamColorChooserEventArgs(Drawing.Color.White, Drawing.Color.DarkBlue))
+        Console.WriteLine("COLOUR {0} {1}", report().AwayTeam.colorBGblue, CType(Member(Member(form, "GoalGridAway"), "_teamBackgroundColor"), Drawing.Color).ToArgb() = Drawing.Color.DarkBlue.ToArgb())
+        Click(form, "SettingsDateiÄndernToolStripMenuItem")
+        Console.WriteLine("RULESET {0} {1}", Session.Current.Settings.PERIOD_NUM, CType(Member(form, "TimelineBar"), e_grep.ui.Controls.Timeline.Timeline).PeriodCount)
+        Click(form, "AboutToolStripMenuItem")
+
+        ' The highlight is sent asynchronously.
+        Dim until = DateTime.Now.AddSeconds(10)
+        While DateTime.Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        End While
+        responder.Stop()
+    End Sub
+
+    Private Function Line(tag As String) As String
+        Dim found = run.Output.Split({vbLf}, StringSplitOptions.None).FirstOrDefault(Function(l) l.StartsWith(tag & " "))
+        Assert.True(found IsNot Nothing, tag & " missing in:" & vbLf & run.Output)
+        Return found.Substring(tag.Length + 1).Trim()
+    End Function
+
+    ''' <summary>A goal on the quick line counts in score and summary; delete asks and removes it.</summary>
+    <Fact>
+    Public Sub GoalIsAddedToScoreAndSummaryAndDeletedAfterTheQuestion()
+        Assert.Equal("4:2 4:2 1:1", Line("GOAL-ADDED"))
+        Assert.Contains("MESSAGE Goal @ 1530, Scorer #9", run.Output)
+        Assert.Equal("3:2 5", Line("GOAL-DELETED"))
+    End Sub
+
+    ''' <summary>The joined quick settings reach the grids and are stored.</summary>
+    <Fact>
+    Public Sub QuickSettingsReachTheGridsAndAreStored()
+        Assert.Equal("True False False True", Line("QUICK-SETTINGS"))
+    End Sub
+
+    ''' <summary>A game misconduct fills the supplementary report; the empty row adds a penalty; F8 sorts.</summary>
+    <Fact>
+    Public Sub PenaltiesFillTheSupplementaryReportAndGridsResort()
+        Assert.Equal("GAMI 48 True 1", Line("PENALTY"))
+        Assert.Equal("4", Line("EMPTY-ROW"))
+        Assert.Equal("0712,1000,2435,5840", Line("RESORTED"))
+    End Sub
+
+    <Fact>
+    Public Sub RosterHeaderSortsByJerseyNumber()
+        Assert.Equal("1,6,8", Line("ROSTER-SORTED"))
+    End Sub
+
+    ''' <summary>Phase menu with its real-time stamp, double Ctrl, the live-time box and +1 minute.</summary>
+    <Fact>
+    Public Sub ClockPhaseStopwatchAndLiveTimeFollowTheUser()
+        Assert.Equal("START-OVT True", Line("PHASE"))
+        Assert.Equal("True", Line("STOPWATCH-RUNNING"))
+        Assert.Equal("True False 2800", Line("LIVETIME"))
+    End Sub
+
+    ''' <summary>F12 adds an away shot; the Highlight button reaches the league server.</summary>
+    <Fact>
+    Public Sub SummaryShotKeyAndHighlightButtonWork()
+        Assert.Equal("1", Line("SHOT-AWAY"))
+        Assert.Contains("""HIGHLIGHT""", run.Highlights)
+    End Sub
+
+    ''' <summary>The added row, the running score and the deciding shot that ends the game.</summary>
+    <Fact>
+    Public Sub ShootoutDecidingShotIsWrittenAndEndsTheGame()
+        Dim rows = Line("SHOOTOUT-ROWS").Split(" "c)
+        Assert.Equal(CInt(rows(0)) + 1, CInt(rows(1)))
+        Assert.Equal("2:0 1 9 True END-GAME", Line("SHOOTOUT"))
+    End Sub
+
+    <Fact>
+    Public Sub AnnouncerIsRebuiltInTheChosenFontSize()
+        Assert.Equal("1 True True", Line("ANNOUNCER"))
+    End Sub
+
+    <Fact>
+    Public Sub GameInfoFieldsSetTheTabAndTheScheduledStart()
+        Assert.Equal("G-42 2027-01-09 19:45", Line("GAMEINFO"))
+    End Sub
+
+    ''' <summary>F2 lists the errors, here the scorer sitting his game misconduct.</summary>
+    <Fact>
+    Public Sub ErrorCheckListsTheFaults()
+        Assert.Matches("^[1-9]\d* True$", Line("ERRORLOG"))
+    End Sub
+
+    ''' <summary>adminmode.dat of this computer keeps the Stats tab, and Reload fills it.</summary>
+    <Fact>
+    Public Sub StatsTabIsKeptInAdminModeAndShowsThePowerplay()
+        Assert.Equal("True", Line("STATS-TAB"))
+        Assert.StartsWith("PowerPlay ", Line("STATS"))
+    End Sub
+
+    ''' <summary>Team colour, the ruleset dialog (two periods) and About.</summary>
+    <Fact>
+    Public Sub ColourRulesetAndAboutTakeEffect()
+        Assert.Equal("139 True", Line("COLOUR"))
+        Assert.Equal("2 2", Line("RULESET"))
+        Assert.Contains("ABOUT-SHOWN", run.Output)
+    End Sub
+
+End Class

@@ -41,6 +41,11 @@ Public Class GameReportPrintForm
                                              .Text = HtmlAsText(html)}
             Me.Controls.Add(txtPage)
             AddHandler Me.Shown, Sub() txtPage.Select(0, 0)
+            ' Images embedded in the page (the QR code of an upload) are shown below the text.
+            For Each m As Match In Regex.Matches(html, "src=""data:image/[a-z]+;base64,([^""]+)""", RegexOptions.IgnoreCase)
+                Dim img As Image = Image.FromStream(New MemoryStream(Convert.FromBase64String(m.Groups(1).Value)))
+                Me.Controls.Add(New PictureBox With {.Image = img, .Dock = DockStyle.Bottom, .Height = Math.Min(img.Height, 300), .SizeMode = PictureBoxSizeMode.Zoom})
+            Next
         End If
         Me.Controls.Add(tools)
         ' Esc closes the window.
@@ -70,7 +75,7 @@ Public Class GameReportPrintForm
     End Sub
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs)
-        Using dlg As New SaveFileDialog With {.Filter = "HTML (*.html)|*.html", .FileName = Me.Text & ".html"}
+        Using dlg As New SaveFileDialog With {.Filter = "HTML (*.html)|*.html", .FileName = String.Concat(Me.Text.Split(Path.GetInvalidFileNameChars())) & ".html"}
             If dlg.ShowDialog(Me) = DialogResult.OK Then System.IO.File.WriteAllText(dlg.FileName, html)
         End Using
     End Sub

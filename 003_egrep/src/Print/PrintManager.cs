@@ -95,6 +95,7 @@ namespace e_grep.Print
 
 			TemplateServiceConfiguration config = new TemplateServiceConfiguration();
 			config.Debug = true; // use RazorEngine in Debug mode - some extended debug info is then available
+			config.CompilerServiceFactory = new TemplateCompilerServiceFactory();
 			ITemplateService engine = new TemplateService(config);
 			// Replaces the process-wide Razor engine on every call, so any other code using
 			// Razor sees this instance.

@@ -107,6 +107,11 @@ Public Class LiveEntryTests
         Application.DoEvents()
     End Sub
 
+    Private Shared Sub Raise(control As Object, method As String, e As EventArgs)
+        GetType(Control).GetMethod(method, Flags).Invoke(control, {e})
+        Application.DoEvents()
+    End Sub
+
     Private Shared Function Cell(grid As DataGridView, row As Integer, column As Integer) As String
         Return Convert.ToString(grid.Rows(row).Cells(column).Value)
     End Function
@@ -126,6 +131,14 @@ Public Class LiveEntryTests
                     answered.Add(f)
                     CType(Member(f, "numPeriodNum"), NumericUpDown).Value = 2
                     CType(Member(f, "btnOK"), Button).PerformClick()
+                Case "AddGoalWizardForm"
+                    ' A power-play goal ends the running minor of the other team.
+                    answered.Add(f)
+                    Console.WriteLine("PP-GOAL-ASKED " & CType(Member(f, "dgvRunningMinors"), DataGridView).Rows.Count)
+                    Invoke(f, "btnEndPenalty_Click", Nothing, EventArgs.Empty)
+                Case "ShotsOnGoalToSavesForm"
+                    answered.Add(f)
+                    Invoke(f, "btnOK_Click", Nothing, EventArgs.Empty)
                 Case "About"
                     answered.Add(f)
                     Console.WriteLine("ABOUT-SHOWN")
@@ -146,6 +159,8 @@ Public Class LiveEntryTests
         form.LoadGameReport(args(0), True, True, True, True, True, True, True, True, True, True, True, True,
                             True, True, True, True, True, True, "", True, Nothing)
         Application.DoEvents()
+        ' Live in the second period.
+        Invoke(form, "Beginn2HälfteDrittelViertelToolStripMenuItem_Click", Nothing, EventArgs.Empty)
 
         ' Goals: the quick line of the home grid, then delete with the question answered Yes.
         Dim goalGrid = Member(form, "GoalGridHome")
@@ -153,7 +168,9 @@ Public Class LiveEntryTests
         Invoke(goalGrid, "HandleClickAddGoalButton")
         Application.DoEvents()
         Dim summary = CType(Member(Member(form, "gspGameSummary"), "dgvGameSummary"), DataGridView)
-        Console.WriteLine("GOAL-ADDED {0} {1} {2}", CType(Member(form, "lblCurrentScore"), Label).Text, Cell(summary, 5, 1), Cell(summary, 0, 4))
+        Dim minor = report().penalties.First(Function(p) p.offender = 73)
+        Console.WriteLine("PENALTY-ENDED {0} {1}", report().goals.Last().GameTimeMMSS, Gamereport.GameTime.SecToMMSS(minor.endtime, ""))
+        Console.WriteLine("GOAL-ADDED {0} {1} {2}", CType(Member(form, "lblCurrentScore"), Label).Text, Cell(summary, 1, 1), Cell(summary, 1, 4))
         Dim goals = CType(Member(goalGrid, "dgvGoals"), DataGridView)
         goals.CurrentCell = goals.Rows(goals.Rows.Count - 1).Cells(1)
         Invoke(goalGrid, "HandelClickDeleteGoalButton")
@@ -174,7 +191,7 @@ Public Class LiveEntryTests
         Application.DoEvents()
         Dim gami = report().penalties.Last()
         Console.WriteLine("PENALTY {0} {1} {2} {3}", gami.penaltyType, gami.offender, CType(Member(form, "cbxRefereeNotes"), CheckBox).Checked,
-                          report().supplementaryReports.Where(Function(r) r.ReportName.StartsWith("GAMI 1300 #48 HOME")).Count())
+                          report().supplementaryReports.Where(Function(r) r.ReportName.StartsWith("GAMI 2700 #48 HOME")).Count())
         Invoke(penaltyGrid, "btnAddEmpty_Click", Nothing, EventArgs.Empty)
         Console.WriteLine("EMPTY-ROW " & report().penalties.Where(Function(p) p.isHomeTeam).Count())
         CType(Member(goalGrid, "txtParserText"), TextBox).Text = "1000 9 76"
@@ -187,9 +204,15 @@ Public Class LiveEntryTests
         Dim rosterGrid = CType(Member(roster, "dgvRoster"), DataGridView)
         Invoke(roster, "HandleRosterHeaderSortClick", rosterGrid, New DataGridViewCellMouseEventArgs(rosterGrid.Columns("JNR").Index, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
         Console.WriteLine("ROSTER-SORTED " & String.Join(",", rosterGrid.Rows.Cast(Of DataGridViewRow)().Take(3).Select(Function(r) Convert.ToString(r.Cells("JNR").Value))))
+        ' A player without a jersey number does not take part; the eye button hides him.
+        rosterGrid.Rows(1).Cells("JNR").Value = ""
+        Dim visible = rosterGrid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) r.Visible).Count()
+        Invoke(roster, "btnShowHidePlayers_Click", Nothing, EventArgs.Empty)
+        Console.WriteLine("ROSTER-HIDDEN {0} {1} {2}", report().playersHome.Where(Function(p) p.lastName = "Olsen").Single().playerJerseyNr = "",
+                          visible - rosterGrid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) r.Visible).Count(), rosterGrid.Rows.Count)
 
         ' Clock: phase menu, stamps, double Ctrl, the live-time box and the +1 minute button.
-        Click(form, "BeginnOvertimeToolStripMenuItem")
+        Invoke(form, "BeginnOvertimeToolStripMenuItem_Click", Nothing, EventArgs.Empty)
         Console.WriteLine("PHASE {0} {1}", live.GametimeAsText, CType(Member(form, "txtBOT"), TextBox).Text = DateTime.Now.ToString("HH:mm"))
         Invoke(form, "Form1_KeyUp", form, New KeyEventArgs(Keys.ControlKey))
         Invoke(form, "Form1_KeyUp", form, New KeyEventArgs(Keys.ControlKey))
@@ -197,15 +220,18 @@ Public Class LiveEntryTests
         Threading.Thread.Sleep(300)
         Invoke(form, "Form1_KeyUp", form, New KeyEventArgs(Keys.ControlKey))
         Invoke(form, "Form1_KeyUp", form, New KeyEventArgs(Keys.ControlKey))
-        Invoke(form, "lblLivetimeValue_Click", Nothing, EventArgs.Empty)
+        ' The events as the controls raise them on a click, a key and a mouse button.
+        Raise(Member(form, "lblLivetimeValue"), "OnClick", EventArgs.Empty)
         Dim manual = CType(Member(form, "txtManualLivetime"), TextBox)
         Dim shown = manual.Visible
         manual.Text = "2700"
-        Invoke(form, "txtManualLivetime_KeyUp", manual, New KeyEventArgs(Keys.Enter))
-        Invoke(form, "btnIncreaseLivetime_MouseUp", Nothing, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        Raise(manual, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+        Raise(Member(form, "btnIncreaseLivetime"), "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
         Console.WriteLine("LIVETIME {0} {1} {2}", shown, manual.Visible, live.Gametime.MMSS)
 
         ' Summary panel: F12 adds an away shot, the Highlight button sends a highlight.
+        CType(Member(form, "tabBottom"), TabControl).SelectedTab = CType(Member(form, "tabSummary"), TabPage)
+        Application.DoEvents()
         Dim sogAway = CType(Member(Member(form, "gspGameSummary"), "numSogAway"), NumericUpDown)
         Dim before = sogAway.Value
         Invoke(form, "Form1_KeyUp", form, New KeyEventArgs(Keys.F12))
@@ -213,20 +239,20 @@ Public Class LiveEntryTests
         CType(Member(Member(form, "gspGameSummary"), "butGenericHighlight"), Button).PerformClick()
 
         ' Shootout: a row more, two home goals against none, the deciding shot ends the game.
+        Dim tabs = CType(Member(form, "tabBottom"), TabControl)
+        tabs.SelectedTab = CType(Member(form, "tabGameWinningShots"), TabPage)
+        Application.DoEvents()
         Dim gws = CType(Member(form, "dgvGWS2"), DataGridView)
         Dim rows = gws.Rows.Count
         CType(Member(form, "btnAddShootoutShot"), Button).PerformClick()
         Console.WriteLine("SHOOTOUT-ROWS {0} {1}", rows, gws.Rows.Count)
-        While gws.Rows.Count < 3
-            CType(Member(form, "btnAddShootoutShot"), Button).PerformClick()
-        End While
         Dim shots = {New String() {"1", "9", "30", "", "0"}, New String() {"0", "", "30", "46", "0"}, New String() {"1", "29", "30", "", "0"}}
-        For r = 0 To 2
+        gws.CurrentCell = gws.Rows(gws.Rows.Count - 1).Cells(4)
+        For r = 0 To gws.Rows.Count - 1
             For c = 0 To 4
-                gws.Rows(r).Cells(c).Value = shots(r)(c)
+                gws.Rows(r).Cells(c).Value = If(r < 3, shots(r)(c), "")
             Next
         Next
-        gws.CurrentCell = gws.Rows(0).Cells(0)
         Invoke(form, "dgvGWS2_CurrentCellDirtyStateChanged", gws, EventArgs.Empty)
         Dim homeGoals = report().goals.Where(Function(g) g.scoredByHomeTeam).Count()
         CType(Member(form, "btnAutoWriteDeceisiveGwsShot"), Button).PerformClick()
@@ -236,9 +262,11 @@ Public Class LiveEntryTests
 
         ' Announcer: the font size rebuilds the page from the goals and penalties.
         Dim announcer = CType(Member(form, "tabPageAnnouncer"), TabPage)
+        Dim page = announcer.Controls.OfType(Of WebBrowser)().FirstOrDefault()
         CType(Member(form, "numAccouncerFontSize"), NumericUpDown).Value = 20
         Dim html = IcehockeyHelper.CreateAnnouncerHtml(Session.Current, Application.StartupPath, 20)
-        Console.WriteLine("ANNOUNCER {0} {1} {2}", announcer.Controls.OfType(Of WebBrowser)().Count(), html.Contains("font-size:20pt"), html.Contains("Harbor City Sharks") AndAlso html.Contains("Northfield Wolves"))
+        Console.WriteLine("ANNOUNCER {0} {1} {2} {3}", announcer.Controls.OfType(Of WebBrowser)().Count(), announcer.Controls.OfType(Of WebBrowser)().First() IsNot page,
+                          html.Contains("font-size:20pt"), html.Contains("Harbor City Sharks") AndAlso html.Contains("Northfield Wolves"))
 
         ' Game info: game number, start time and the date picker.
         CType(Member(form, "txtGameNo"), TextBox).Text = "G-42"
@@ -250,8 +278,12 @@ Public Class LiveEntryTests
         Click(form, "CheckForErrorsToolStripMenuItem")
         Dim log = CType(Member(form, "lisErrorCheckLog"), ListBox)
         Console.WriteLine("ERRORLOG {0} {1}", log.Items.Count, log.Items.Cast(Of Object)().Any(Function(i) CStr(i).Contains("Home,5840")))
+        Dim marked = goals.Rows.Cast(Of DataGridViewRow)().Where(Function(r) r.Cells("G03").Style.BackColor = Drawing.Color.Yellow).Select(Function(r) Convert.ToString(r.Cells("G02").Value))
+        Console.WriteLine("ERROR-MARKED " & String.Join(",", marked))
 
         ' Stats tab: powerplay figures of the report.
+        tabs.SelectedTab = CType(Member(form, "tabStats"), TabPage)
+        Application.DoEvents()
         CType(Member(form, "btnReloadStats"), Button).PerformClick()
         Dim stats = CType(Member(form, "dgvStats"), DataGridView)
         Console.WriteLine("STATS {0} {1} {2}", Cell(stats, 0, 0), Cell(stats, 0, 1), Cell(stats, 0, 2))
@@ -278,11 +310,12 @@ Public Class LiveEntryTests
         Return found.Substring(tag.Length + 1).Trim()
     End Function
 
-    ''' <summary>A goal on the quick line counts in score and summary; delete asks and removes it.</summary>
+    ''' <summary>A power-play goal on the quick line (count-down clock) ends the running minor, counts in score and summary; delete asks and removes it.</summary>
     <Fact>
     Public Sub GoalIsAddedToScoreAndSummaryAndDeletedAfterTheQuestion()
-        Assert.Equal("4:2 4:2 1:1", Line("GOAL-ADDED"))
-        Assert.Contains("MESSAGE Goal @ 1530, Scorer #9", run.Output)
+        Assert.Equal("2430 2430", Line("PENALTY-ENDED"))
+        Assert.Equal("4:2 2:0 2:0", Line("GOAL-ADDED"))
+        Assert.Contains("MESSAGE Goal @ 2430, Scorer #9", run.Output)
         Assert.Equal("3:2 5", Line("GOAL-DELETED"))
     End Sub
 
@@ -297,12 +330,15 @@ Public Class LiveEntryTests
     Public Sub PenaltiesFillTheSupplementaryReportAndGridsResort()
         Assert.Equal("GAMI 48 True 1", Line("PENALTY"))
         Assert.Equal("4", Line("EMPTY-ROW"))
-        Assert.Equal("0712,1000,2435,5840", Line("RESORTED"))
+        Assert.Equal("0712,2435,3000,5840", Line("RESORTED"))
     End Sub
 
+    ''' <summary>The JNR header sorts; a cleared jersey number leaves the game and the eye hides the player.</summary>
     <Fact>
-    Public Sub RosterHeaderSortsByJerseyNumber()
+    Public Sub RosterSortsAndHidesPlayersWhoDoNotTakePart()
         Assert.Equal("1,6,8", Line("ROSTER-SORTED"))
+        Dim hidden = Line("ROSTER-HIDDEN").Split(" "c)
+        Assert.Equal({"True", "1"}, hidden.Take(2))
     End Sub
 
     ''' <summary>Phase menu with its real-time stamp, double Ctrl, the live-time box and +1 minute.</summary>
@@ -330,7 +366,7 @@ Public Class LiveEntryTests
 
     <Fact>
     Public Sub AnnouncerIsRebuiltInTheChosenFontSize()
-        Assert.Equal("1 True True", Line("ANNOUNCER"))
+        Assert.Equal("1 True True True", Line("ANNOUNCER"))
     End Sub
 
     <Fact>
@@ -342,6 +378,7 @@ Public Class LiveEntryTests
     <Fact>
     Public Sub ErrorCheckListsTheFaults()
         Assert.Matches("^[1-9]\d* True$", Line("ERRORLOG"))
+        Assert.Equal("5840", Line("ERROR-MARKED"))
     End Sub
 
     ''' <summary>adminmode.dat of this computer keeps the Stats tab, and Reload fills it.</summary>

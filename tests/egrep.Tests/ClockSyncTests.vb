@@ -1,8 +1,4 @@
-Imports System.Diagnostics
 Imports System.Drawing
-Imports System.Net
-Imports System.Net.Sockets
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports complement.sync
 Imports e_grep
@@ -15,84 +11,16 @@ Imports SyncObjects
 ''' countdown and the lists shared with an EGA client. The tests read the lines it printed.
 ''' </summary>
 Public Class ClockSyncRun
-    Implements IDisposable
-
-    Public ReadOnly ProgramDir As String = Path.Combine(Path.GetTempPath(), "egrep-clocksync-" & Guid.NewGuid().ToString("N"))
-    Public ReadOnly Output As String
+    Inherits ScenarioRun
 
     Public Sub New()
-        Dim binDir = AppDomain.CurrentDomain.BaseDirectory
-        CopyFolder(binDir, ProgramDir)
-        Dim stubs = Path.GetFullPath(Path.Combine(binDir, "..", "..", "..", "..", "..", "stubs"))
-        Dim losPort = FreePort(), beaconPort = FreePort(), timingPort = FreePort(), syncPort = FreePort()
-        File.WriteAllText(Path.Combine(ProgramDir, "losConnection.dat"),
-                          String.Format("{{""ApiServerUrlPrefix"": ""http://localhost:{0}/api"", ""EasyRefServerUrlPrefix"": ""http://localhost:{0}/easyref""}}", losPort))
-        File.WriteAllText(Path.Combine(ProgramDir, "settings", "lastUsed.dat"), "DEMO-settings.xml")
-        ' Another e_grep on this machine may hold port 25125; the scenario starts its master on a free port.
-        File.WriteAllText(Path.Combine(ProgramDir, "userOptions.dat"), "{""DisableLocalCommunicationPort"": true}")
-
-        Dim standIns As New List(Of Process)
-        Try
-            standIns.Add(StartStandIn(Path.Combine(stubs, "LOSServer", "bin", "Debug", "net48", "LOSServer.exe"),
-                                      String.Format("--port {0} --arrived ""{1}""", losPort, Path.Combine(ProgramDir, "arrived"))))
-            standIns.Add(StartStandIn(Path.Combine(stubs, "ClockBeacon", "bin", "Debug", "net48", "ClockBeacon.exe"),
-                                      String.Format("127.0.0.1 {0} tsr 20 3", beaconPort)))
-            standIns.Add(StartStandIn(Path.Combine(stubs, "TimingBeaconServer", "bin", "Debug", "net48", "TimingBeaconServer.exe"),
-                                      String.Format("--port {0}", timingPort)))
-            Dim host = StartMono(Path.Combine(ProgramDir, "egrep.Tests.exe"),
-                                 String.Format("ClockSyncTests.RunClockAndSyncJobs {0} {1} {2} ""{3}""", beaconPort, timingPort, syncPort,
-                                               Path.Combine(ProgramDir, "samples", "sample-gamereport.xml")), ProgramDir)
-            Dim out = host.StandardOutput.ReadToEndAsync()
-            Dim err = host.StandardError.ReadToEndAsync()
-            If Not host.WaitForExit(180000) Then host.Kill()
-            Output = out.Result & err.Result
-        Finally
-            For Each p In standIns
-                If Not p.HasExited Then p.Kill()
-            Next
-        End Try
-    End Sub
-
-    Private Shared Function FreePort() As Integer
-        Dim l As New TcpListener(IPAddress.Loopback, 0)
-        l.Start()
-        Dim port = CType(l.LocalEndpoint, IPEndPoint).Port
-        l.Stop()
-        Return port
-    End Function
-
-    ''' <summary>Starts a stand-in and waits for the first line it prints (it is listening then).</summary>
-    Private Shared Function StartStandIn(exe As String, arguments As String) As Process
-        Dim p = StartMono(exe, arguments, Path.GetDirectoryName(exe))
-        p.StandardOutput.ReadLine()
-        Return p
-    End Function
-
-    Private Shared Function StartMono(exe As String, arguments As String, workDir As String) As Process
-        Dim psi As New ProcessStartInfo("mono", """" & exe & """ " & arguments)
-        psi.UseShellExecute = False
-        psi.RedirectStandardOutput = True
-        psi.RedirectStandardError = True
-        psi.WorkingDirectory = workDir
-        psi.EnvironmentVariables("MONO_IOMAP") = "all"
-        Return Process.Start(psi)
-    End Function
-
-    Private Shared Sub CopyFolder(source As String, target As String)
-        Directory.CreateDirectory(target)
-        For Each f In Directory.GetFiles(source)
-            File.Copy(f, Path.Combine(target, Path.GetFileName(f)))
-        Next
-        For Each d In Directory.GetDirectories(source)
-            CopyFolder(d, Path.Combine(target, Path.GetFileName(d)))
-        Next
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Try
-            Directory.Delete(ProgramDir, True)
-        Catch
-        End Try
+        MyBase.New("clocksync")
+        ' The scenario starts its sync master on a free port, not on 25125.
+        Dim beaconPort = FreePort(), timingPort = FreePort(), syncPort = FreePort()
+        Run(String.Format("ClockSyncTests.RunClockAndSyncJobs {0} {1} {2} ""{3}""", beaconPort, timingPort, syncPort,
+                          Path.Combine(ProgramDir, "samples", "sample-gamereport.xml")), 180,
+            otherStandIns:=New Dictionary(Of String, String) From {{"ClockBeacon", String.Format("127.0.0.1 {0} tsr 20 3", beaconPort)},
+                                                                   {"TimingBeaconServer", String.Format("--port {0}", timingPort)}})
     End Sub
 
 End Class
@@ -106,21 +34,9 @@ Public Class ClockSyncTests
         Me.run = run
     End Sub
 
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
-
-    Private Shared Function Member(target As Object, name As String) As Object
-        Dim p = target.GetType().GetProperty(name, Flags)
-        If p IsNot Nothing Then Return p.GetValue(target)
-        Return target.GetType().GetField(name, Flags).GetValue(target)
-    End Function
-
     Private Shared Function Text(form As Form1, name As String) As String
         Return CType(Member(form, name), Control).Text
     End Function
-
-    Private Shared Sub Invoke(target As Object, name As String, ParamArray arguments As Object())
-        target.GetType().GetMethod(name, Flags).Invoke(target, arguments)
-    End Sub
 
     ''' <summary>Pumps the window's messages until the condition holds or the seconds pass.</summary>
     Private Shared Function PumpUntil(condition As Func(Of Boolean), seconds As Double) As Boolean

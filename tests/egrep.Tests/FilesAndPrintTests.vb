@@ -1,7 +1,3 @@
-Imports System.Diagnostics
-Imports System.Net
-Imports System.Net.Sockets
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports e_grep
 
@@ -12,10 +8,7 @@ Imports e_grep
 ''' goal box, and the export with SaveGameReport. The tests then read what it left.
 ''' </summary>
 Public Class FilesAndPrintRun
-    Implements IDisposable
-
-    Public ReadOnly ProgramDir As String = Path.Combine(Path.GetTempPath(), "egrep-files-" & Guid.NewGuid().ToString("N"))
-    Public ReadOnly Output As String
+    Inherits ScenarioRun
 
     Public ReadOnly Property SamplePath As String
         Get
@@ -36,58 +29,9 @@ Public Class FilesAndPrintRun
     End Property
 
     Public Sub New()
-        Dim binDir = AppDomain.CurrentDomain.BaseDirectory
-        CopyFolder(binDir, ProgramDir)
+        MyBase.New("files")
         Directory.CreateDirectory(PrintDir)
-        Dim losExe = Path.GetFullPath(Path.Combine(binDir, "..", "..", "..", "..", "..", "stubs", "LOSServer", "bin", "Debug", "net48", "LOSServer.exe"))
-        Dim l As New TcpListener(IPAddress.Loopback, 0)
-        l.Start()
-        Dim port = CType(l.LocalEndpoint, IPEndPoint).Port
-        l.Stop()
-        File.WriteAllText(Path.Combine(ProgramDir, "losConnection.dat"),
-                          String.Format("{{""ApiServerUrlPrefix"": ""http://localhost:{0}/api"", ""EasyRefServerUrlPrefix"": ""http://localhost:{0}/easyref""}}", port))
-        File.WriteAllText(Path.Combine(ProgramDir, "settings", "lastUsed.dat"), "DEMO-settings.xml")
-        File.WriteAllText(Path.Combine(ProgramDir, "userOptions.dat"), "{""DisableLocalCommunicationPort"": true}")
-
-        Dim los = StartMono(losExe, String.Format("--port {0} --arrived ""{1}""", port, Path.Combine(ProgramDir, "arrived")), Path.GetDirectoryName(losExe))
-        Try
-            los.StandardOutput.ReadLine()
-            Dim host = StartMono(Path.Combine(ProgramDir, "egrep.Tests.exe"),
-                                 String.Format("FilesAndPrintTests.ImportPrintEnterGoalSave ""{0}"" ""{1}"" ""{2}""", SamplePath, SavedPath, PrintDir), ProgramDir)
-            Dim out = host.StandardOutput.ReadToEndAsync()
-            Dim err = host.StandardError.ReadToEndAsync()
-            If Not host.WaitForExit(180000) Then host.Kill()
-            Output = out.Result & err.Result
-        Finally
-            If Not los.HasExited Then los.Kill()
-        End Try
-    End Sub
-
-    Private Shared Function StartMono(exe As String, arguments As String, workDir As String) As Process
-        Dim psi As New ProcessStartInfo("mono", """" & exe & """ " & arguments)
-        psi.UseShellExecute = False
-        psi.RedirectStandardOutput = True
-        psi.RedirectStandardError = True
-        psi.WorkingDirectory = workDir
-        psi.EnvironmentVariables("MONO_IOMAP") = "all"
-        Return Process.Start(psi)
-    End Function
-
-    Private Shared Sub CopyFolder(source As String, target As String)
-        Directory.CreateDirectory(target)
-        For Each f In Directory.GetFiles(source)
-            File.Copy(f, Path.Combine(target, Path.GetFileName(f)))
-        Next
-        For Each d In Directory.GetDirectories(source)
-            CopyFolder(d, Path.Combine(target, Path.GetFileName(d)))
-        Next
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Try
-            Directory.Delete(ProgramDir, True)
-        Catch
-        End Try
+        Run(String.Format("FilesAndPrintTests.ImportPrintEnterGoalSave ""{0}"" ""{1}"" ""{2}""", SamplePath, SavedPath, PrintDir), 180)
     End Sub
 
 End Class
@@ -99,18 +43,6 @@ Public Class FilesAndPrintTests
 
     Public Sub New(run As FilesAndPrintRun)
         Me.run = run
-    End Sub
-
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
-
-    Private Shared Function Member(target As Object, name As String) As Object
-        Dim p = target.GetType().GetProperty(name, Flags)
-        If p IsNot Nothing Then Return p.GetValue(target)
-        Return target.GetType().GetField(name, Flags).GetValue(target)
-    End Function
-
-    Private Shared Sub Invoke(target As Object, name As String, ParamArray arguments As Object())
-        target.GetType().GetMethod(name, Flags).Invoke(target, arguments)
     End Sub
 
     ''' <summary>

@@ -1,7 +1,3 @@
-Imports System.Diagnostics
-Imports System.Net
-Imports System.Net.Sockets
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports e_grep
 
@@ -12,71 +8,18 @@ Imports e_grep
 ''' the program printed and the highlights that arrived at the stand-in.
 ''' </summary>
 Public Class LiveEntryRun
-    Implements IDisposable
+    Inherits ScenarioRun
 
-    Public ReadOnly ProgramDir As String = Path.Combine(Path.GetTempPath(), "egrep-live-" & Guid.NewGuid().ToString("N"))
-    Public ReadOnly Output As String
-    Public ReadOnly Highlights As String = ""
+    Public ReadOnly Highlights As String
 
     Public Sub New()
-        Dim binDir = AppDomain.CurrentDomain.BaseDirectory
-        CopyFolder(binDir, ProgramDir)
-        Dim losExe = Path.GetFullPath(Path.Combine(binDir, "..", "..", "..", "..", "..", "stubs", "LOSServer", "bin", "Debug", "net48", "LOSServer.exe"))
-        Dim l As New TcpListener(IPAddress.Loopback, 0)
-        l.Start()
-        Dim port = CType(l.LocalEndpoint, IPEndPoint).Port
-        l.Stop()
-        File.WriteAllText(Path.Combine(ProgramDir, "losConnection.dat"),
-                          String.Format("{{""ApiServerUrlPrefix"": ""http://localhost:{0}/api"", ""EasyRefServerUrlPrefix"": ""http://localhost:{0}/easyref""}}", port))
-        File.WriteAllText(Path.Combine(ProgramDir, "settings", "lastUsed.dat"), "DEMO-settings.xml")
-        File.WriteAllText(Path.Combine(ProgramDir, "userOptions.dat"), "{""DisableLocalCommunicationPort"": true, ""UseTimeWizard"": true}")
+        MyBase.New("live", "{""DisableLocalCommunicationPort"": true, ""UseTimeWizard"": true}")
         ' The admin-mode file as the upload form reads it: the compressed login data of this computer.
         Dim admin As New HDCryptTools.clsCompressedString(New Text.UTF8Encoding(False), "HD")
         admin.UnCompressed = "{""ComputerName"": """ & SystemInformation.ComputerName & """}"
         File.WriteAllText(Path.Combine(ProgramDir, "adminmode.dat"), admin.Compressed)
-
-        Dim arrived = Path.Combine(ProgramDir, "arrived")
-        Dim los = StartMono(losExe, String.Format("--port {0} --arrived ""{1}""", port, arrived), Path.GetDirectoryName(losExe))
-        Try
-            los.StandardOutput.ReadLine()
-            Dim host = StartMono(Path.Combine(ProgramDir, "egrep.Tests.exe"),
-                                 String.Format("LiveEntryTests.RunLiveJobs ""{0}""", Path.Combine(ProgramDir, "samples", "sample-gamereport.xml")), ProgramDir)
-            Dim out = host.StandardOutput.ReadToEndAsync()
-            Dim err = host.StandardError.ReadToEndAsync()
-            If Not host.WaitForExit(180000) Then host.Kill()
-            Output = out.Result & err.Result
-            Dim file = Path.Combine(arrived, "highlights.jsonl")
-            If IO.File.Exists(file) Then Highlights = IO.File.ReadAllText(file)
-        Finally
-            If Not los.HasExited Then los.Kill()
-        End Try
-    End Sub
-
-    Private Shared Function StartMono(exe As String, arguments As String, workDir As String) As Process
-        Dim psi As New ProcessStartInfo("mono", """" & exe & """ " & arguments)
-        psi.UseShellExecute = False
-        psi.RedirectStandardOutput = True
-        psi.RedirectStandardError = True
-        psi.WorkingDirectory = workDir
-        psi.EnvironmentVariables("MONO_IOMAP") = "all"
-        Return Process.Start(psi)
-    End Function
-
-    Private Shared Sub CopyFolder(source As String, target As String)
-        Directory.CreateDirectory(target)
-        For Each f In Directory.GetFiles(source)
-            File.Copy(f, Path.Combine(target, Path.GetFileName(f)))
-        Next
-        For Each d In Directory.GetDirectories(source)
-            CopyFolder(d, Path.Combine(target, Path.GetFileName(d)))
-        Next
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Try
-            Directory.Delete(ProgramDir, True)
-        Catch
-        End Try
+        Run(String.Format("LiveEntryTests.RunLiveJobs ""{0}""", Path.Combine(ProgramDir, "samples", "sample-gamereport.xml")), 180)
+        Highlights = ReadArrived("highlights.jsonl")
     End Sub
 
 End Class
@@ -90,23 +33,6 @@ Public Class LiveEntryTests
         Me.run = run
     End Sub
 
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
-
-    Private Shared Function Member(target As Object, name As String) As Object
-        Dim p = target.GetType().GetProperty(name, Flags)
-        If p IsNot Nothing Then Return p.GetValue(target)
-        Return target.GetType().GetField(name, Flags).GetValue(target)
-    End Function
-
-    Private Shared Function Invoke(target As Object, name As String, ParamArray arguments As Object()) As Object
-        Return target.GetType().GetMethod(name, Flags).Invoke(target, arguments)
-    End Function
-
-    Private Shared Sub Click(form As Form1, item As String)
-        CType(Member(form, item), ToolStripItem).PerformClick()
-        Application.DoEvents()
-    End Sub
-
     Private Shared Sub Raise(control As Object, method As String, e As EventArgs)
         GetType(Control).GetMethod(method, Flags).Invoke(control, {e})
         Application.DoEvents()
@@ -116,42 +42,30 @@ Public Class LiveEntryTests
         Return Convert.ToString(grid.Rows(row).Cells(column).Value)
     End Function
 
-    Private Shared ReadOnly answered As New HashSet(Of Form)
-
     ''' <summary>Answers the dialogs as a user would: Yes to questions, 2 periods in the ruleset, closes About.</summary>
-    Private Shared Sub AnswerDialogs(sender As Object, e As EventArgs)
-        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
-            If answered.Contains(f) OrElse Not f.Visible Then Continue For
-            Select Case f.GetType().Name
-                Case "MessageForm"
-                    answered.Add(f)
-                    Console.WriteLine("MESSAGE " & CStr(Member(Member(f, "lblMessage"), "Text")).Replace(vbCrLf, " ").Replace(vbLf, " "))
-                    f.DialogResult = CType(Member(f, "btnFirst"), Button).DialogResult
-                Case "GameRulesetForm"
-                    answered.Add(f)
-                    CType(Member(f, "numPeriodNum"), NumericUpDown).Value = 2
-                    CType(Member(f, "btnOK"), Button).PerformClick()
-                Case "AddGoalWizardForm"
-                    ' A power-play goal ends the running minor of the other team.
-                    answered.Add(f)
-                    Console.WriteLine("PP-GOAL-ASKED " & CType(Member(f, "dgvRunningMinors"), DataGridView).Rows.Count)
-                    Invoke(f, "btnEndPenalty_Click", Nothing, EventArgs.Empty)
-                Case "ShotsOnGoalToSavesForm"
-                    answered.Add(f)
-                    Invoke(f, "btnOK_Click", Nothing, EventArgs.Empty)
-                Case "About"
-                    answered.Add(f)
-                    Console.WriteLine("ABOUT-SHOWN")
-                    f.Close()
-            End Select
-        Next
-    End Sub
+    Private Shared Function AnswerDialog(f As Form) As Boolean
+        Select Case f.GetType().Name
+            Case "GameRulesetForm"
+                CType(Member(f, "numPeriodNum"), NumericUpDown).Value = 2
+                CType(Member(f, "btnOK"), Button).PerformClick()
+            Case "AddGoalWizardForm"
+                ' A power-play goal ends the running minor of the other team.
+                Console.WriteLine("PP-GOAL-ASKED " & CType(Member(f, "dgvRunningMinors"), DataGridView).Rows.Count)
+                Invoke(f, "btnEndPenalty_Click", Nothing, EventArgs.Empty)
+            Case "ShotsOnGoalToSavesForm"
+                Invoke(f, "btnOK_Click", Nothing, EventArgs.Empty)
+            Case "About"
+                Console.WriteLine("ABOUT-SHOWN")
+                f.Close()
+            Case Else
+                Return False
+        End Select
+        Return True
+    End Function
 
     ''' <summary>Runs in e_grep's process (LaunchHost) after the launch; args(0) is the sample report.</summary>
     Public Shared Sub RunLiveJobs(form As Form1, args As String())
-        Dim responder As New Timer With {.Interval = 100}
-        AddHandler responder.Tick, AddressOf AnswerDialogs
-        responder.Start()
+        Dim responder = StartAnsweringDialogs(AddressOf AnswerDialog)
         Dim report = Function() Session.Current.Data.Gamereport
         Dim live = Session.Current.LiveSituation
 

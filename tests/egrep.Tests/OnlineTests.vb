@@ -1,7 +1,4 @@
-Imports System.Diagnostics
 Imports System.Net
-Imports System.Net.Sockets
-Imports System.Reflection
 Imports System.Text.RegularExpressions
 Imports System.Windows.Forms
 Imports e_grep
@@ -16,88 +13,30 @@ Imports e_grep
 ''' tests read what the program printed and what arrived at the stand-in.
 ''' </summary>
 Public Class OnlineRun
-    Implements IDisposable
+    Inherits ScenarioRun
 
-    Public ReadOnly ProgramDir As String = Path.Combine(Path.GetTempPath(), "egrep-online-" & Guid.NewGuid().ToString("N"))
-    Public ReadOnly Output As String
     Public ReadOnly Requests As String
     Public ReadOnly Highlights As String
 
-    Public ReadOnly Property ArrivedDir As String
-        Get
-            Return Path.Combine(ProgramDir, "arrived")
-        End Get
-    End Property
-
     Public Sub New()
-        Dim binDir = AppDomain.CurrentDomain.BaseDirectory
-        CopyFolder(binDir, ProgramDir)
-        Dim losExe = Path.GetFullPath(Path.Combine(binDir, "..", "..", "..", "..", "..", "stubs", "LOSServer", "bin", "Debug", "net48", "LOSServer.exe"))
-        Dim l As New TcpListener(IPAddress.Loopback, 0)
-        l.Start()
-        Dim port = CType(l.LocalEndpoint, IPEndPoint).Port
-        l.Stop()
-        File.WriteAllText(Path.Combine(ProgramDir, "losConnection.dat"),
-                          String.Format("{{""ApiServerUrlPrefix"": ""http://localhost:{0}/api"", ""EasyRefServerUrlPrefix"": ""http://localhost:{0}/easyref""}}", port))
-        File.WriteAllText(Path.Combine(ProgramDir, "settings", "lastUsed.dat"), "DEMO-settings.xml")
-        File.WriteAllText(Path.Combine(ProgramDir, "userOptions.dat"), "{""DisableLocalCommunicationPort"": true}")
+        MyBase.New("online")
         ' The shipped sample without its players' birthdates.
         Dim sample = File.ReadAllText(Path.Combine(ProgramDir, "samples", "sample-gamereport.xml"))
         Dim noBirthdates = Path.Combine(ProgramDir, "samples", "no-birthdates.xml")
         File.WriteAllText(noBirthdates, Regex.Replace(sample, "<birthdate>[^<]*</birthdate>", ""))
 
-        Dim los = StartMono(losExe, String.Format("--port {0} --arrived ""{1}""", port, ArrivedDir), Path.GetDirectoryName(losExe))
-        Try
-            los.StandardOutput.ReadLine()
-            ' The home team of game 5002 has saved its line-up for the game.
-            Using wc As New WebClient()
-                Dim lineup = "<players><player><jerseynr>5</jerseynr><name1>Saved</name1><name2>Anna</name2><position>D</position><line>1</line><id>10399</id></player>" &
-                             "<player><jerseynr>7</jerseynr><name1>Saved</name1><name2>Bert</name2><position>F</position><line>1</line><id>10398</id></player></players>"
-                wc.UploadValues(String.Format("http://localhost:{0}/api/SavePlayerRosterForGame", port),
-                                New Specialized.NameValueCollection From {{"xmlstring", lineup}, {"isHomeTeam", "1"}, {"gameId", "5002"}})
-            End Using
-            Dim host = StartMono(Path.Combine(ProgramDir, "egrep.Tests.exe"), String.Format("OnlineTests.RunOnlineJobs ""{0}""", noBirthdates), ProgramDir)
-            Dim out = host.StandardOutput.ReadToEndAsync()
-            Dim err = host.StandardError.ReadToEndAsync()
-            If Not host.WaitForExit(300000) Then host.Kill()
-            Output = out.Result & err.Result
-        Finally
-            If Not los.HasExited Then los.Kill()
-        End Try
+        Run(String.Format("OnlineTests.RunOnlineJobs ""{0}""", noBirthdates), 300,
+            Sub()
+                ' The home team of game 5002 has saved its line-up for the game.
+                Using wc As New WebClient()
+                    Dim lineup = "<players><player><jerseynr>5</jerseynr><name1>Saved</name1><name2>Anna</name2><position>D</position><line>1</line><id>10399</id></player>" &
+                                 "<player><jerseynr>7</jerseynr><name1>Saved</name1><name2>Bert</name2><position>F</position><line>1</line><id>10398</id></player></players>"
+                    wc.UploadValues(String.Format("http://localhost:{0}/api/SavePlayerRosterForGame", LosPort),
+                                    New Specialized.NameValueCollection From {{"xmlstring", lineup}, {"isHomeTeam", "1"}, {"gameId", "5002"}})
+                End Using
+            End Sub)
         Requests = ReadArrived("requests.log")
         Highlights = ReadArrived("highlights.jsonl")
-    End Sub
-
-    Public Function ReadArrived(name As String) As String
-        Dim file = Path.Combine(ArrivedDir, name)
-        Return If(IO.File.Exists(file), IO.File.ReadAllText(file), "")
-    End Function
-
-    Private Shared Function StartMono(exe As String, arguments As String, workDir As String) As Process
-        Dim psi As New ProcessStartInfo("mono", """" & exe & """ " & arguments)
-        psi.UseShellExecute = False
-        psi.RedirectStandardOutput = True
-        psi.RedirectStandardError = True
-        psi.WorkingDirectory = workDir
-        psi.EnvironmentVariables("MONO_IOMAP") = "all"
-        Return Process.Start(psi)
-    End Function
-
-    Private Shared Sub CopyFolder(source As String, target As String)
-        Directory.CreateDirectory(target)
-        For Each f In Directory.GetFiles(source)
-            File.Copy(f, Path.Combine(target, Path.GetFileName(f)))
-        Next
-        For Each d In Directory.GetDirectories(source)
-            CopyFolder(d, Path.Combine(target, Path.GetFileName(d)))
-        Next
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Try
-            Directory.Delete(ProgramDir, True)
-        Catch
-        End Try
     End Sub
 
 End Class
@@ -113,18 +52,6 @@ Public Class OnlineTests
 
 #Region " in e_grep's process "
 
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
-
-    Private Shared Function Member(target As Object, name As String) As Object
-        Dim p = target.GetType().GetProperty(name, Flags)
-        If p IsNot Nothing Then Return p.GetValue(target)
-        Return target.GetType().GetField(name, Flags).GetValue(target)
-    End Function
-
-    Private Shared Function Invoke(target As Object, name As String, ParamArray arguments As Object()) As Object
-        Return target.GetType().GetMethod(name, Flags).Invoke(target, arguments)
-    End Function
-
     Private Shared Sub WaitFor(condition As Func(Of Boolean), seconds As Integer)
         Dim until = DateTime.Now.AddSeconds(seconds)
         While Not condition() AndAlso DateTime.Now < until
@@ -133,56 +60,38 @@ Public Class OnlineTests
         End While
     End Sub
 
-    Private Shared Sub Click(form As Form1, menuItem As String)
-        CType(Member(form, menuItem), ToolStripMenuItem).PerformClick()
-        Application.DoEvents()
-    End Sub
-
-    Private Shared ReadOnly answered As New HashSet(Of Form)
-
     ''' <summary>Answers the program's dialogs as they open, as a user would, and prints what they showed.</summary>
-    Private Shared Sub AnswerDialogs(sender As Object, e As EventArgs)
-        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
-            If answered.Contains(f) OrElse Not f.Visible Then Continue For
-            Select Case f.GetType().Name
-                Case "MessageForm"
-                    answered.Add(f)
-                    Console.WriteLine("MESSAGE " & CStr(Member(Member(f, "lblMessage"), "Text")).Replace(vbCrLf, " ").Replace(vbLf, " "))
-                    f.DialogResult = CType(Member(f, "btnFirst"), Button).DialogResult
-                Case "PasswordInputForm"
-                    answered.Add(f)
-                    CType(Member(f, "txtPassword"), TextBox).Text = "DEMO"
-                    f.DialogResult = DialogResult.OK
-                Case "SetGameToLiveForm"
-                    answered.Add(f)
-                    Console.WriteLine("SET-LIVE-ASKED")
-                    f.DialogResult = DialogResult.Yes
-                Case "GamereportCheckForm"
-                    answered.Add(f)
-                    CType(Member(f, "chkConfirmErrors"), CheckBox).Checked = True
-                    f.DialogResult = DialogResult.OK
-                Case "GameReportUploadForm"
-                    answered.Add(f)
-                    If CType(Member(f, "btnUpload"), Button).Enabled Then Invoke(f, "btnDoUpload_Click", Nothing, EventArgs.Empty)
-                    For Each line In CType(Member(f, "lisInfo"), ListBox).Items
-                        Console.WriteLine("UPLOAD-LOG " & CStr(line).Substring(CStr(line).IndexOf(": ") + 2))
-                    Next
-                    f.Close()
-                Case "LastMinuteRosterUpdateForm"
-                    ' The players of the league server are there once the buttons are enabled.
-                    If CType(Member(f, "btnTakePlayers"), Button).Enabled Then
-                        answered.Add(f)
-                        Dim available = CType(Member(f, "downloadedHomePlayers"), IList)
-                        Member(f, "addedHomePlayers").Add(available(0))
-                        Invoke(f, "btnTakePlayer_Click", Nothing, EventArgs.Empty)
-                    End If
-                Case "GameReportPrintForm"
-                    answered.Add(f)
-                    Console.WriteLine("PRINT-WITH-QR " & CStr(Member(f, "html")).Contains("<img src=""data:image/png;base64,"))
-                    f.Close()
-            End Select
-        Next
-    End Sub
+    Private Shared Function AnswerDialog(f As Form) As Boolean
+        Select Case f.GetType().Name
+            Case "PasswordInputForm"
+                CType(Member(f, "txtPassword"), TextBox).Text = "DEMO"
+                f.DialogResult = DialogResult.OK
+            Case "SetGameToLiveForm"
+                Console.WriteLine("SET-LIVE-ASKED")
+                f.DialogResult = DialogResult.Yes
+            Case "GamereportCheckForm"
+                CType(Member(f, "chkConfirmErrors"), CheckBox).Checked = True
+                f.DialogResult = DialogResult.OK
+            Case "GameReportUploadForm"
+                If CType(Member(f, "btnUpload"), Button).Enabled Then Invoke(f, "btnDoUpload_Click", Nothing, EventArgs.Empty)
+                For Each line In CType(Member(f, "lisInfo"), ListBox).Items
+                    Console.WriteLine("UPLOAD-LOG " & CStr(line).Substring(CStr(line).IndexOf(": ") + 2))
+                Next
+                f.Close()
+            Case "LastMinuteRosterUpdateForm"
+                ' The players of the league server are there once the buttons are enabled.
+                If Not CType(Member(f, "btnTakePlayers"), Button).Enabled Then Return False
+                Dim available = CType(Member(f, "downloadedHomePlayers"), IList)
+                Member(f, "addedHomePlayers").Add(available(0))
+                Invoke(f, "btnTakePlayer_Click", Nothing, EventArgs.Empty)
+            Case "GameReportPrintForm"
+                Console.WriteLine("PRINT-WITH-QR " & CStr(Member(f, "html")).Contains("<img src=""data:image/png;base64,"))
+                f.Close()
+            Case Else
+                Return False
+        End Select
+        Return True
+    End Function
 
     Private Shared Function Descendants(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(child) {child}.Concat(Descendants(child)))
@@ -194,9 +103,7 @@ Public Class OnlineTests
 
     ''' <summary>Runs in e_grep's process (LaunchHost) after the launch; args(0) is a report without birthdates.</summary>
     Public Shared Sub RunOnlineJobs(form As Form1, args As String())
-        Dim responder As New Timer With {.Interval = 100}
-        AddHandler responder.Tick, AddressOf AnswerDialogs
-        responder.Start()
+        Dim responder = StartAnsweringDialogs(AddressOf AnswerDialog)
         Dim startup = Application.StartupPath
 
         ' Splash: the launch checked the settings at the server and fetched the supplementary texts;
@@ -232,7 +139,7 @@ Public Class OnlineTests
 
         ' Ctrl+U again: check form, upload form, confirmation code and the report with its QR code.
         Click(form, "GameReportUploadToolStripMenuItem")
-        WaitFor(Function() answered.Any(Function(f) TypeOf f Is GameReportPrintForm), 30)
+        WaitFor(Function() AnsweredDialogs.Any(Function(f) TypeOf f Is GameReportPrintForm), 30)
 
         ' Ctrl+D for game 5001, then Ctrl+G.
         download = CType(Invoke(form, "DownloadGameReportFromLos", 5001), Task(Of Boolean))

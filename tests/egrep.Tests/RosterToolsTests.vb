@@ -1,7 +1,3 @@
-Imports System.Diagnostics
-Imports System.Net
-Imports System.Net.Sockets
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports e_grep
 Imports e_grep.UpdateManager
@@ -14,10 +10,7 @@ Imports e_grep.UpdateManager
 ''' by a timer, as the user would click them. The tests read the lines it printed.
 ''' </summary>
 Public Class RosterToolsRun
-    Implements IDisposable
-
-    Public ReadOnly ProgramDir As String = Path.Combine(Path.GetTempPath(), "egrep-roster-" & Guid.NewGuid().ToString("N"))
-    Public ReadOnly Output As String
+    Inherits ScenarioRun
 
     Public ReadOnly Property SavedPath As String
         Get
@@ -26,66 +19,17 @@ Public Class RosterToolsRun
     End Property
 
     Public Sub New()
-        Dim binDir = AppDomain.CurrentDomain.BaseDirectory
-        CopyFolder(binDir, ProgramDir)
+        MyBase.New("roster")
         For Each old In Directory.GetFiles(ProgramDir, "*.json", SearchOption.AllDirectories).Where(Function(f) Not f.Contains("config"))
             File.Delete(old)
         Next
-        Dim losExe = Path.GetFullPath(Path.Combine(binDir, "..", "..", "..", "..", "..", "stubs", "LOSServer", "bin", "Debug", "net48", "LOSServer.exe"))
-        Dim l As New TcpListener(IPAddress.Loopback, 0)
-        l.Start()
-        Dim port = CType(l.LocalEndpoint, IPEndPoint).Port
-        l.Stop()
-        File.WriteAllText(Path.Combine(ProgramDir, "losConnection.dat"),
-                          String.Format("{{""ApiServerUrlPrefix"": ""http://localhost:{0}/api"", ""EasyRefServerUrlPrefix"": ""http://localhost:{0}/easyref""}}", port))
-        File.WriteAllText(Path.Combine(ProgramDir, "settings", "lastUsed.dat"), "DEMO-settings.xml")
-        File.WriteAllText(Path.Combine(ProgramDir, "userOptions.dat"), "{""DisableLocalCommunicationPort"": true}")
         ' Template texts of the customer DEMO (any case), of all customers and of another customer.
         File.WriteAllText(Path.Combine(ProgramDir, "config", "SuppReportTemplateTexts.json"),
                           "{""ValidFrom"": ""2099-01-01T00:00:00"", ""TemplateTexts"": [" &
                           "{""Category"": ""MATCH"", ""SettingsId"": null, ""TemplateText"": ""all customers""}," &
                           "{""Category"": ""MATCH"", ""SettingsId"": ""demo"", ""TemplateText"": ""demo only""}," &
                           "{""Category"": ""MATCH"", ""SettingsId"": ""OTHER"", ""TemplateText"": ""other only""}]}")
-
-        Dim los = StartMono(losExe, String.Format("--port {0} --arrived ""{1}""", port, Path.Combine(ProgramDir, "arrived")), Path.GetDirectoryName(losExe))
-        Try
-            los.StandardOutput.ReadLine()
-            Dim host = StartMono(Path.Combine(ProgramDir, "egrep.Tests.exe"),
-                                 String.Format("RosterToolsTests.RunRosterTools ""{0}"" ""{1}""", Path.Combine(ProgramDir, "samples", "sample-gamereport.xml"), SavedPath), ProgramDir)
-            Dim out = host.StandardOutput.ReadToEndAsync()
-            Dim err = host.StandardError.ReadToEndAsync()
-            If Not host.WaitForExit(180000) Then host.Kill()
-            Output = out.Result & err.Result
-        Finally
-            If Not los.HasExited Then los.Kill()
-        End Try
-    End Sub
-
-    Private Shared Function StartMono(exe As String, arguments As String, workDir As String) As Process
-        Dim psi As New ProcessStartInfo("mono", """" & exe & """ " & arguments)
-        psi.UseShellExecute = False
-        psi.RedirectStandardOutput = True
-        psi.RedirectStandardError = True
-        psi.WorkingDirectory = workDir
-        psi.EnvironmentVariables("MONO_IOMAP") = "all"
-        Return Process.Start(psi)
-    End Function
-
-    Private Shared Sub CopyFolder(source As String, target As String)
-        Directory.CreateDirectory(target)
-        For Each f In Directory.GetFiles(source)
-            File.Copy(f, Path.Combine(target, Path.GetFileName(f)))
-        Next
-        For Each d In Directory.GetDirectories(source)
-            CopyFolder(d, Path.Combine(target, Path.GetFileName(d)))
-        Next
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Try
-            Directory.Delete(ProgramDir, True)
-        Catch
-        End Try
+        Run(String.Format("RosterToolsTests.RunRosterTools ""{0}"" ""{1}""", Path.Combine(ProgramDir, "samples", "sample-gamereport.xml"), SavedPath), 180)
     End Sub
 
 End Class
@@ -97,24 +41,6 @@ Public Class RosterToolsTests
 
     Public Sub New(run As RosterToolsRun)
         Me.run = run
-    End Sub
-
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
-
-    Private Shared Function Member(target As Object, name As String) As Object
-        Dim p = target.GetType().GetProperty(name, Flags)
-        If p IsNot Nothing Then Return p.GetValue(target)
-        Return target.GetType().GetField(name, Flags).GetValue(target)
-    End Function
-
-    Private Shared Sub Invoke(target As Object, name As String, ParamArray arguments As Object())
-        target.GetType().GetMethod(name, Flags).Invoke(target, arguments)
-    End Sub
-
-    Private Shared Sub Click(form As Form1, name As String)
-        Dim item = Member(form, name)
-        item.PerformClick()
-        Application.DoEvents()
     End Sub
 
     ''' <summary>The next modal dialog that opens is handed to answer, as the user would answer it.</summary>

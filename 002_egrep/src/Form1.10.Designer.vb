@@ -212,7 +212,7 @@ Partial Class Form1
         '
         Me.cmdSend.Location = New System.Drawing.Point(172, 64)
         Me.cmdSend.Name = "cmdSend"
-        Me.cmdSend.Size = New System.Drawing.Size(100, 23)
+        Me.cmdSend.Size = New System.Drawing.Size(100, 25)
         Me.cmdSend.TabIndex = 1
         Me.cmdSend.Text = "Login"
         Me.cmdSend.UseVisualStyleBackColor = True
@@ -221,7 +221,7 @@ Partial Class Form1
         '
         Me.cmdConnect.Location = New System.Drawing.Point(172, 38)
         Me.cmdConnect.Name = "cmdConnect"
-        Me.cmdConnect.Size = New System.Drawing.Size(100, 23)
+        Me.cmdConnect.Size = New System.Drawing.Size(100, 25)
         Me.cmdConnect.TabIndex = 0
         Me.cmdConnect.Text = "Connect"
         Me.cmdConnect.UseVisualStyleBackColor = True

@@ -24,9 +24,9 @@ Partial Public Class Form1
             If getDGVvalue(dgvGWS2, 1, row) <> "" Then
                 shot.player = CastIntNeg(getDGVvalue(dgvGWS2, 1, row))
                 shot.goalie = CastIntNeg(getDGVvalue(dgvGWS2, 2, row))
-                ' Only the exact text "1" counts as scored; any other value, including empty, is a
-                ' miss.
-                If getDGVvalue(dgvGWS2, 0, row) = "1" Then
+                ' "1" (the column's TrueValue) or "True" (what Mono's check box cell stores) counts
+                ' as scored; any other value, including empty, is a miss.
+                If getDGVvalue(dgvGWS2, 0, row) = "1" Or getDGVvalue(dgvGWS2, 0, row).ToUpper = "TRUE" Then
                     shot.hasScored = True
                 Else
                     shot.hasScored = False
@@ -39,7 +39,7 @@ Partial Public Class Form1
             If getDGVvalue(dgvGWS2, 3, row) <> "" Then
                 shot.player = CastIntNeg(getDGVvalue(dgvGWS2, 3, row))
                 shot.goalie = CastIntNeg(getDGVvalue(dgvGWS2, 2, row))
-                If getDGVvalue(dgvGWS2, 4, row) = "1" Then
+                If getDGVvalue(dgvGWS2, 4, row) = "1" Or getDGVvalue(dgvGWS2, 4, row).ToUpper = "TRUE" Then
                     shot.hasScored = True
                 Else
                     shot.hasScored = False

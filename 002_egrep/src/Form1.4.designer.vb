@@ -402,7 +402,7 @@ Partial Class Form1
         Me.lblDoubleClickInfo.Location = New System.Drawing.Point(2, 354)
         Me.lblDoubleClickInfo.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.lblDoubleClickInfo.Name = "lblDoubleClickInfo"
-        Me.lblDoubleClickInfo.Size = New System.Drawing.Size(209, 13)
+        Me.lblDoubleClickInfo.Size = New System.Drawing.Size(209, 14)
         Me.lblDoubleClickInfo.TabIndex = 3
         Me.lblDoubleClickInfo.Text = "QUICK TIMING / CTRL-DOUBLECLICK"
         '
@@ -412,7 +412,7 @@ Partial Class Form1
         Me.lblManualTimingHeader.Location = New System.Drawing.Point(2, 341)
         Me.lblManualTimingHeader.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.lblManualTimingHeader.Name = "lblManualTimingHeader"
-        Me.lblManualTimingHeader.Size = New System.Drawing.Size(209, 13)
+        Me.lblManualTimingHeader.Size = New System.Drawing.Size(209, 14)
         Me.lblManualTimingHeader.TabIndex = 2
         Me.lblManualTimingHeader.Text = "QUICK TIMING / CTRL-DOUBLECLICK"
         '
@@ -786,7 +786,7 @@ Partial Class Form1
         Me.lblDBperiod.Location = New System.Drawing.Point(98, 74)
         Me.lblDBperiod.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.lblDBperiod.Name = "lblDBperiod"
-        Me.lblDBperiod.Size = New System.Drawing.Size(83, 24)
+        Me.lblDBperiod.Size = New System.Drawing.Size(83, 25)
         Me.lblDBperiod.TabIndex = 114
         Me.lblDBperiod.Text = "-"
         Me.lblDBperiod.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -797,7 +797,7 @@ Partial Class Form1
         Me.lblDBmmss.Location = New System.Drawing.Point(98, 50)
         Me.lblDBmmss.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.lblDBmmss.Name = "lblDBmmss"
-        Me.lblDBmmss.Size = New System.Drawing.Size(83, 24)
+        Me.lblDBmmss.Size = New System.Drawing.Size(83, 25)
         Me.lblDBmmss.TabIndex = 113
         Me.lblDBmmss.Text = "----"
         Me.lblDBmmss.TextAlign = System.Drawing.ContentAlignment.MiddleCenter

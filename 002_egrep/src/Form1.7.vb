@@ -258,9 +258,10 @@ Partial Class Form1
       Return -1
    End Function
 
-   Private Sub dgvGWS2_CurrentCellDirtyStateChanged(sender As Object, e As EventArgs) Handles dgvGWS2.CurrentCellDirtyStateChanged
+   Private Sub dgvGWS2_CurrentCellDirtyStateChanged(sender As Object, e As EventArgs) Handles dgvGWS2.CurrentCellDirtyStateChanged, dgvGWS2.CellContentClick
       ' The dirty-state event fires before the edited value is committed. Committing first lets
-      ' the counts below see the new value.
+      ' the counts below see the new value. Mono raises no dirty-state event for a check box
+      ' cell, hence the content click too.
       Me.dgvGWS2.CommitEdit(DataGridViewDataErrorContexts.Commit)
       If Me.dgvGWS2.CurrentCell.ColumnIndex = 0 Or Me.dgvGWS2.CurrentCell.ColumnIndex = 4 Then
          Dim i As Integer
@@ -277,10 +278,10 @@ Partial Class Form1
             If Me.dgvGWS2.Item(4, i).Value = Nothing Then
                Me.dgvGWS2.Item(4, i).Value = 0
             End If
-            If Me.dgvGWS2.Item(0, i).Value.ToString = "1" Then
+            If Me.dgvGWS2.Item(0, i).Value.ToString = "1" Or Me.dgvGWS2.Item(0, i).Value.ToString.ToUpper = "TRUE" Then
                cH += 1
             End If
-            If Me.dgvGWS2.Item(4, i).Value.ToString = "1" Then
+            If Me.dgvGWS2.Item(4, i).Value.ToString = "1" Or Me.dgvGWS2.Item(4, i).Value.ToString.ToUpper = "TRUE" Then
                cA += 1
             End If
             Me.dgvGWS2.Item(5, i).Value = cH.ToString & Session.Current.Settings.SETT_SEPARATOR_CHAR & cA.ToString

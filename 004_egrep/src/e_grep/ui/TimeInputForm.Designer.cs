@@ -88,7 +88,7 @@ namespace e_grep.ui
             this.lblRelativeUpcount.ForeColor = System.Drawing.Color.Gray;
             this.lblRelativeUpcount.Location = new System.Drawing.Point(25, 5);
             this.lblRelativeUpcount.Name = "lblRelativeUpcount";
-            this.lblRelativeUpcount.Size = new System.Drawing.Size(100, 16);
+            this.lblRelativeUpcount.Size = new System.Drawing.Size(100, 17);
             this.lblRelativeUpcount.TabIndex = 2;
             this.lblRelativeUpcount.Text = "aufwärts";
             this.lblRelativeUpcount.TextAlign = System.Drawing.ContentAlignment.MiddleCenter;
@@ -98,7 +98,7 @@ namespace e_grep.ui
             this.lblRelativeDowncount.ForeColor = System.Drawing.Color.Gray;
             this.lblRelativeDowncount.Location = new System.Drawing.Point(25, 61);
             this.lblRelativeDowncount.Name = "lblRelativeDowncount";
-            this.lblRelativeDowncount.Size = new System.Drawing.Size(100, 16);
+            this.lblRelativeDowncount.Size = new System.Drawing.Size(100, 17);
             this.lblRelativeDowncount.TabIndex = 3;
             this.lblRelativeDowncount.Text = "abwärts";
             this.lblRelativeDowncount.TextAlign = System.Drawing.ContentAlignment.MiddleCenter;
@@ -174,7 +174,7 @@ namespace e_grep.ui
             this.lblAbsoluteUpcount.ForeColor = System.Drawing.Color.Gray;
             this.lblAbsoluteUpcount.Location = new System.Drawing.Point(32, 5);
             this.lblAbsoluteUpcount.Name = "lblAbsoluteUpcount";
-            this.lblAbsoluteUpcount.Size = new System.Drawing.Size(100, 16);
+            this.lblAbsoluteUpcount.Size = new System.Drawing.Size(100, 17);
             this.lblAbsoluteUpcount.TabIndex = 6;
             this.lblAbsoluteUpcount.Text = "aufwärts";
             this.lblAbsoluteUpcount.TextAlign = System.Drawing.ContentAlignment.MiddleCenter;

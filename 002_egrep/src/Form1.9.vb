@@ -6,7 +6,8 @@ Partial Public Class Form1
     ''' <summary>
     ''' Stamps the current time as "HH:mm" (24-hour, e.g. 19:05) into the field for the given event.
     ''' Each field is written only while empty, so a repeated event keeps the first time. Unknown
-    ''' event names change nothing.
+    ''' event names change nothing. The real game start and end are also kept when the game data
+    ''' already holds them, so a loaded report keeps its own times.
     ''' </summary>
     Private Sub SetRealTime(ByVal field As String)
 
@@ -15,7 +16,7 @@ Partial Public Class Form1
         End If
         ' The first START-1 also sets the real game start. Only at that point is it copied into
         ' the game data and the default checks rerun.
-        If field = "START-1" And txtGameHasStarted.Text = "" Then
+        If field = "START-1" And txtGameHasStarted.Text = "" AndAlso Session.Current.Data.Gamereport.gamedata.RealGameStart = "" Then
             txtGameHasStarted.Text = DateTime.Now.ToString("HH:mm")
             Session.Current.Data.Gamereport.gamedata.RealGameStart = txtGameHasStarted.Text
             Session.Current.CheckManager.CheckDefaultErrors()
@@ -51,7 +52,7 @@ Partial Public Class Form1
         If (field = "START-GWS" Or field = "START-PS") And txtBGWS.Text = "" Then
             txtBGWS.Text = DateTime.Now.ToString("HH:mm")
         End If
-        If field = "END-GAME" And txtGameHasEnded.Text = "" Then
+        If field = "END-GAME" And txtGameHasEnded.Text = "" AndAlso Session.Current.Data.Gamereport.gamedata.RealGameEnd = "" Then
             txtGameHasEnded.Text = DateTime.Now.ToString("HH:mm")
             Session.Current.Data.Gamereport.gamedata.RealGameEnd = txtGameHasEnded.Text
             Session.Current.CheckManager.CheckDefaultErrors()

@@ -427,7 +427,8 @@ namespace LOSServer
         }
 
         /// <summary>
-        /// Keeps the report as a new version. Status 1 (live) marks the game live. A final report completes the game,
+        /// Keeps the report as a new version. Status 1 (live) marks the game live; a pre-game report (status 0) leaves its
+        /// status as it is. A final report completes the game,
         /// or confirms it when the signature codes the game asks for were entered; a game with SMS confirmation gets a
         /// fresh code that the client shows. A confirmed game takes no new report unless its calculation ruleset is 2.
         /// </summary>
@@ -449,7 +450,7 @@ namespace LOSServer
             string sms = "";
             int result;
             if (requested < 3)
-                result = Math.Max(status, 1);
+                result = Math.Max(status, requested);
             else
             {
                 string red = (string)game["redSignature"] ?? "", blue = (string)game["blueSignature"] ?? "";

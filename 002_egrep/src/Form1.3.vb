@@ -102,6 +102,17 @@ Partial Public Class Form1
             b.Dispose()
         End If
 
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then
+            ' Mono has no browser engine here: the announcer text is shown as plain text in the chosen size.
+            For Each t As TextBox In Me.tabPageAnnouncer.Controls.OfType(Of TextBox).ToList()
+                Me.tabPageAnnouncer.Controls.Remove(t)
+                t.Dispose()
+            Next
+            Me.tabPageAnnouncer.Controls.Add(New TextBox With {.Multiline = True, .ReadOnly = True, .ScrollBars = ScrollBars.Vertical, .Dock = DockStyle.Fill,
+                                             .Font = New Font(Me.Font.FontFamily, Convert.ToSingle(numAccouncerFontSize.Value)), .Text = GameReportPrintForm.HtmlAsText(html)})
+            Return
+        End If
+
         Dim wbAnnouncer As New WebBrowser
         wbAnnouncer.Dock = DockStyle.Fill
         wbAnnouncer.DocumentText = html

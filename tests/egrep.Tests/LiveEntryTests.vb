@@ -176,11 +176,11 @@ Public Class LiveEntryTests
 
         ' Announcer: the font size rebuilds the page from the goals and penalties.
         Dim announcer = CType(Member(form, "tabPageAnnouncer"), TabPage)
-        Dim page = announcer.Controls.OfType(Of WebBrowser)().FirstOrDefault()
+        Dim page = announcer.Controls.OfType(Of TextBox)().FirstOrDefault()
         CType(Member(form, "numAccouncerFontSize"), NumericUpDown).Value = 20
-        Dim html = IcehockeyHelper.CreateAnnouncerHtml(Session.Current, Application.StartupPath, 20)
-        Console.WriteLine("ANNOUNCER {0} {1} {2} {3}", announcer.Controls.OfType(Of WebBrowser)().Count(), announcer.Controls.OfType(Of WebBrowser)().First() IsNot page,
-                          html.Contains("font-size:20pt"), html.Contains("Harbor City Sharks") AndAlso html.Contains("Northfield Wolves"))
+        Dim announced = announcer.Controls.OfType(Of TextBox)().Single()
+        Console.WriteLine("ANNOUNCER {0} {1} {2} {3}", announcer.Controls.OfType(Of TextBox)().Count(), announced IsNot page,
+                          announced.Font.Size = 20, announced.Text.Contains("Harbor City Sharks") AndAlso announced.Text.Contains("Northfield Wolves"))
 
         ' Game info: game number, start time and the date picker.
         CType(Member(form, "txtGameNo"), TextBox).Text = "G-42"

@@ -155,7 +155,7 @@ namespace e_grep.ui.Forms
             // 
             this.AcceptButton = this.btnOk;
             this.CancelButton = this.btnCancel;
-            this.ClientSize = new Size(480, 420);
+            this.ClientSize = new Size(700, 420);
             this.Controls.Add(this.lisErrors);
             this.Controls.Add(this.chkConfirmErrors);
             this.Controls.Add(this.flpChecks);

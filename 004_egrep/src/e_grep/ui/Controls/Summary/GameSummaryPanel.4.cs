@@ -591,6 +591,9 @@ namespace e_grep.ui.Controls.Summary
             this.dgvGKchanges.Rows.Add();
             this.dgvGKchanges.Rows.Add();
             this.dgvGKchanges.Rows.Add();
+            // Under Mono the editing control of cell [0,0] (EditOnEnter) starts before the row's value
+            // is set and would write back an empty text; it is refreshed from the cell.
+            this.dgvGKchanges.RefreshEdit();
         }
 
         private void SetupGameSummaryTable()
@@ -604,6 +607,8 @@ namespace e_grep.ui.Controls.Summary
             this.dgvGameSummary.Rows.Add("OVT");
             this.dgvGameSummary.Rows.Add("GWS"); //Shootout
             this.dgvGameSummary.Rows.Add("TOTAL");
+            // As in SetupGkChangesTable: keeps the period label "1" from being overwritten with "".
+            this.dgvGameSummary.RefreshEdit();
 
             // Only rows 1-3 are toggled. Row 0 (period 1) and the overtime, shootout and total
             // rows always stay visible.

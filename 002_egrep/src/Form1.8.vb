@@ -331,6 +331,7 @@ Partial Public Class Form1
         dgvStats.Rows.Add("ShortHandedGoals", pp.HomeResult.ShortHandedGoals.ToString, pp.AwayResult.ShortHandedGoals.ToString)
 
         ' These rows fill only the label and home columns, and the times are given in seconds.
+        Call New PPPKFormula(report, Session.Current.Settings.SETT_MINOR_MINUTES, Session.Current.Settings.SETT_MAJOR_MINUTES).calcLeadTrailTimes()
         dgvStats.Rows.Add(report.HomeTeam.teamShortName + " time leading", GameTime.SecToMMSS(report.HomeTeam.timeLeading, ":"))
         dgvStats.Rows.Add(report.HomeTeam.teamShortName + " time draw", GameTime.SecToMMSS(report.HomeTeam.timeTied, ":"))
         dgvStats.Rows.Add(report.HomeTeam.teamShortName + " time trailing", GameTime.SecToMMSS(report.HomeTeam.timeTrailing, ":"))

@@ -302,6 +302,8 @@ namespace e_grep.ui.Controls.Summary
                     // Results are read only after the modal dialog has closed, and only when
                     // ValuesAreOk confirms them.
                     this.dgvGameSummary[columnIndex, rowIndex].Value =  s.SogString();
+                    // As in SetupGkChangesTable: under Mono the open editing control would write its old text back.
+                    this.dgvGameSummary.RefreshEdit();
                     List<int> savesList = s.GetSaves();
 
                     if (autoReset)
@@ -525,7 +527,7 @@ namespace e_grep.ui.Controls.Summary
         private int GetAllEmptyNetGoalsInPeriod(bool isHomeTeam, int period)
         {
             EgrepSettings settings=Session.Current.Settings;
-            return RaiseFetchGoalsAndPenalties().Goals.Where(g => g.scoredByHomeTeam == !isHomeTeam && g.isEmptyNet).Count();
+            return RaiseFetchGoalsAndPenalties().Goals.Where(g => g.scoredByHomeTeam == !isHomeTeam && g.isEmptyNet && period == settings.GetPeriodFromGametime(GameTime.FromMMSS(g.GameTimeMMSS))).Count();
         }
 
         /// <summary>

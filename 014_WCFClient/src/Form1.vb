@@ -544,10 +544,8 @@ Public Class Form1
                 ' The box is emptied once, and every row is prefixed with a line break, so the
                 ' output starts with an empty line and the rows accumulate in order.
                 TextBox2.Text = ""
-                ' Here the compare gameday is passed fifth and the home/away option sixth. That is
-                ' the reverse of the localWS and zennevik2SYTAVIO calls above, so keep the order of
-                ' each proxy's signature when copying these lines.
-                For Each singleData As zennevik2EBELtest.clsSingleTeam In ws.getLeagueTable(222, "WHUAL", 1, numRunde.Value, numCompareRunde.Value, i)
+                ' numRunde and numCompareRunde are passed as the gameday and the compare gameday, as above.
+                For Each singleData As zennevik2EBELtest.clsSingleTeam In ws.getLeagueTable(222, "WHUAL", 1, numRunde.Value, i, numCompareRunde.Value)
                     ' Wins shown include overtime wins, giving W-OTL-L. For example, 20 won + 3
                     ' won in overtime, 4 lost in overtime and 10 lost prints "23-4-10". The goal
                     ' difference is computed here as goalsScored - goalsReceived, e.g. 110:90

@@ -58,7 +58,8 @@ Public Class LeagueServer
         Dim port = CType(listener.LocalEndpoint, Net.IPEndPoint).Port
         listener.Stop()
         Url = "http://localhost:" & port & "/LOSwebservice.svc"
-        hosts = LOSSoapService.Program.Start(LOSSoapService.LeagueData.Load(file), {Url})
+        ' Form1's zennevik2EBELtest address, reached through a proxy on this port (see ServiceTests).
+        hosts = LOSSoapService.Program.Start(LOSSoapService.LeagueData.Load(file), {Url, Url.Replace("/LOSwebservice", "/sytavio/webservice-test/LOSwebservice")})
         IO.File.Delete(file)
     End Sub
 

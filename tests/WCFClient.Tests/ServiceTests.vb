@@ -43,6 +43,23 @@ Public Class ServiceTests
     End Sub
 
     <Fact>
+    Public Sub Get_table_of_the_test_service_shows_the_changes_and_follows_home_away()
+        ' Form1 names www.zennevik2.example: the default proxy points it at the stand-in.
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy(New Uri(srv.Url).GetLeftPart(UriPartial.Authority))
+        Using form As New Form1()
+            form.Show()
+            Dim c = Function(name As String) GetType(Form1).GetProperty(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form)
+            c("numRunde").Value = 3
+            c("numCompareRunde").Value = 2
+            c("Button12").PerformClick()
+            Assert.Equal(vbNewLine & "1. CCC 2 gp, 2-0-0, 3:0 3, 5pts, change: 1" & vbNewLine & "2. AAA 2 gp, 1-0-1, 2:3 -1, 3pts, change: -1" & vbNewLine & "3. BBB 2 gp, 0-1-1, 1:3 -2, 1pts, change: 0", c("TextBox2").Text)
+            c("radTABhome").Checked = True
+            c("Button12").PerformClick()
+            Assert.Equal(vbNewLine & "1. CCC 1 gp, 1-0-0, 2:0 2, 3pts, change: 2" & vbNewLine & "2. AAA 1 gp, 1-0-0, 2:1 1, 3pts, change: -1" & vbNewLine & "3. BBB 1 gp, 0-1-0, 0:1 -1, 1pts, change: -1", c("TextBox2").Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Teams_carry_power_play_and_penalty_kill_from_the_penalties()
         Dim ws As New localWS.iLOSwebserviceClient(srv.Binding(), New EndpointAddress(srv.Url))
         Dim a = ws.getTeamsOfLeagueSortable(222, "WHUAL", 167, 0).allTeams.Single(Function(t) t.teamid = 1)

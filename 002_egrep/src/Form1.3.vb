@@ -115,7 +115,10 @@ Partial Public Class Form1
 
         Dim wbAnnouncer As New WebBrowser
         wbAnnouncer.Dock = DockStyle.Fill
-        wbAnnouncer.DocumentText = html
+        ' Navigating to about:blank first gives the control a document to write the HTML into.
+        wbAnnouncer.Navigate("about:blank")
+        wbAnnouncer.Document.Write(html)
+        wbAnnouncer.Refresh(WebBrowserRefreshOption.Completely)
 
         Me.tabPageAnnouncer.Controls.Add(wbAnnouncer)
         wbAnnouncer.Focus()

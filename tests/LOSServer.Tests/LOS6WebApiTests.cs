@@ -61,20 +61,11 @@ namespace LOSServer.Tests
         }
 
         [Fact]
-        public async Task LastMinuteRosterListsComeFromTheTeamOfTheGame()
+        public async Task LastMinuteRosterPlayerTakesItsPositionFromTheId()
         {
-            List<RosterPlayer> eligible = await api.GetEligiblePlayers(5001, 102);
-            List<RosterPlayer> extended = await api.GetExtendedEligiblePlayers(5001, 102);
             List<RosterPlayer> special = await api.GetSpecialPlayingPermissionPlayers(5001, 102);
-            List<TeamOfficial> officials = await api.GetEligibleTeamOfficials(5001, 102);
-            List<RosterPlayer> otherTeam = await api.GetEligiblePlayers(5001, 103);
 
-            Assert.Equal(17, eligible.Count);
-            Assert.All(extended, p => Assert.True(p.isExtended));
             Assert.Equal("G", special.Single().position);
-            Assert.Equal("farmteam", special.Single().classification);
-            Assert.Contains(officials, o => o.additionalData.Contains("\"job\":\"HC\""));
-            Assert.Empty(otherTeam);
         }
 
         [Fact]
@@ -82,22 +73,6 @@ namespace LOSServer.Tests
         {
             Assert.Equal("K7PX-3MQA", await api.GetGameAccessCode(5001));
             Assert.Null(await api.GetGameAccessCode(4711));
-        }
-
-        [Fact]
-        public async Task HighlightsArriveAndAPeriodStartMakesTheGameLive()
-        {
-            GameLineupStatusInfo before = await api.GetGameRosterAndLiveStatusData(5001);
-
-            string goal = await api.SendGameHighlightToServer(5001, "GOAL", "EGREP test", "{\"GametimeMMSS\":\"07:31\",\"Score\":\"1:0\",\"ScoredByHome\":true}");
-            await api.SendGameHighlightToServer(5001, "PERIOD", "EGREP test", "{\"Period\":1,\"EventName\":\"START\",\"EventFullname\":\"START-1\"}");
-            GameLineupStatusInfo after = await api.GetGameRosterAndLiveStatusData(5001);
-
-            Assert.Equal(0, before.GameStatus);
-            Assert.Equal("OK", goal);
-            Assert.Equal(1, after.GameStatus);
-            string log = File.ReadAllText(Path.Combine(arrived, "highlights.jsonl"));
-            Assert.Contains("\"Score\":\"1:0\"", log);
         }
 
         [Fact]

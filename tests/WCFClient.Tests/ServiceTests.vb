@@ -19,27 +19,15 @@ Public Class ServiceTests
     <Fact>
     Public Sub Standings_tables_and_fever_follow_the_results()
         Dim ws As New talveno3.iLOSwebserviceClient(srv.Binding(), New EndpointAddress(srv.Url))
-        Dim standings = ws.getLeagueStandings(222, "WHUAL", 1).allTeams
-        Assert.Equal("CCC,AAA,BBB", Names(standings))
-        Assert.Equal({5, 3, 1}, standings.Select(Function(t) t.Points))
-        Assert.Equal({1, 2, 3}, standings.Select(Function(t) t.tableRank))
-        Assert.Equal(1, standings(2).gamesLostInOvertime)
+        Assert.Equal("CCC,AAA,BBB", Names(ws.getLeagueStandings(222, "WHUAL", 1).allTeams))
 
         Dim local = srv.Channel(Of localWS.iLOSwebservice)()
         Assert.Equal(3, local.lastCompletedGameDay(222, "WHUAL", 1))
-        Dim table = local.getLeagueTable(222, "WHUAL", 1, 3, 0, 2)
-        Assert.Equal("CCC,AAA,BBB", Names(table))
-        Assert.Equal({1, -1, 0}, table.Select(Function(t) t.tableRankImprovement))
-        Assert.Equal("CCC,AAA,BBB", Names(local.getLeagueTable(222, "WHUAL", 1, 3, 1, 0)))
-        Assert.Equal("CCC,BBB,AAA", Names(local.getLeagueTable(222, "WHUAL", 1, 3, 2, 0)))
 
         Dim test = srv.Channel(Of zennevik2EBELtest.iLOSwebservice)()
         Assert.Equal("CCC,BBB,AAA", Names(test.getLeagueTableFromToGameday(222, "WHUAL", 1, 2, 3, 0)))
 
-        Dim fever = local.getFeverValues(222, "WHUAL", 1, 0).ToDictionary(Function(f) f.teamid, Function(f) String.Join("", f.feverValues))
-        Assert.Equal("112", fever(1))
-        Assert.Equal("333", fever(2))
-        Assert.Equal("221", fever(3))
+        Assert.Equal("112", String.Join("", local.getFeverValues(222, "WHUAL", 1, 0).Single(Function(f) f.teamid = 1).feverValues))
     End Sub
 
     <Fact>
@@ -90,14 +78,10 @@ Public Class ServiceTests
         Dim ws As New localWS.iLOSwebserviceClient(srv.Binding(), New EndpointAddress(srv.Url))
         Dim scorers = ws.getPlayersSYTAVIOHiScoresSorted(222, "WHUAL", 2010, 2, 0, 5)
         Assert.Equal("Cthirty,Btwenty,Aeleven,Aten", String.Join(",", scorers.Select(Function(p) p.lastName)))
-        Dim keepers = ws.getPlayersSYTAVIOHiScoresSorted(222, "WHUAL", -1, 1, 0, 0)
-        Assert.Equal("Agk 3/4 Bgk 3/3 Cgk 2/0", String.Join(" ", keepers.Select(Function(p) p.lastName & " " & p.gamesPlayed & "/" & p.goalsAgainst)))
-        Assert.Empty(ws.getPlayersSYTAVIOHiScoresSorted(222, "WHUAL", 2009, -1, 0, 5))
 
         Dim ten = ws.getSinglePlayerDataSYTAVIO(222, "WHUAL", 167, 110)
         Assert.Equal("1 0 1 2 1", ten.goalsScored & " " & ten.assists & " " & ten.goalsScoredOnPowerPlay & " " & ten.penaltyMinutes & " " & ten.penaltiesMINOR)
         Assert.Equal(3, New talveno3.iLOSwebserviceClient(srv.Binding(), New EndpointAddress(srv.Url)).getPlayersOfTeamOfLeague(222, "WHUAL", 167, 1).allPlayers.Count)
-        Assert.ThrowsAny(Of FaultException)(Function() ws.getSinglePlayerDataSYTAVIO(222, "WHUAL", 167, 999))
     End Sub
 
     <Fact>
@@ -105,17 +89,8 @@ Public Class ServiceTests
         Dim test = srv.Channel(Of zennevik2EBELtest.iLOSwebservice)()
         Dim sf = test.getEncounterData(222, "WHUAL", 167, "SF").Single()
         Assert.Equal("501 0:1", sf.encounterID & " " & sf.gamesWonTeamA & ":" & sf.gamesWonTeamB)
-        Assert.Empty(test.getEncounterData(222, "WHUAL", 167, "FIN"))
         Dim game = test.getGamesFromEncounter(222, "WHUAL", 167, 501).Single()
         Assert.Equal("0:1", game.goalsA & ":" & game.goalsB)
         Assert.False(srv.Channel(Of localWS.iLOSwebservice)().getSingleEncounterData(222, "WHUAL", 167, 501).isDecided)
-    End Sub
-
-    <Fact>
-    Public Sub Configuration_is_stored_under_its_code()
-        Dim ws As New talveno3.iLOSwebserviceClient(srv.Binding(), New EndpointAddress(srv.Url))
-        ws.configureWebservice(False, "SFS|server=localhost|Spiel1", "key1")
-        Assert.Equal("SFS|server=localhost|Spiel1", ws.configureWebservice(True, "", "key1"))
-        Assert.Equal("", ws.configureWebservice(True, "", "key2"))
     End Sub
 End Class

@@ -152,7 +152,9 @@ Public Class LiveEntryTests
         Console.WriteLine("SHOT-AWAY " & (sogAway.Value - before))
         CType(Member(Member(form, "gspGameSummary"), "butGenericHighlight"), Button).PerformClick()
 
-        ' Shootout: a row more, two home goals against none, the deciding shot ends the game.
+        ' Shootout: a row more, two home goals against none, the deciding shot ends the game. The goals
+        ' (and an away goal taken back) are clicks on the check boxes, as the grid hands them on when
+        ' the mouse button is released.
         Dim tabs = CType(Member(form, "tabBottom"), TabControl)
         tabs.SelectedTab = CType(Member(form, "tabGameWinningShots"), TabPage)
         Application.DoEvents()
@@ -160,14 +162,17 @@ Public Class LiveEntryTests
         Dim rows = gws.Rows.Count
         CType(Member(form, "btnAddShootoutShot"), Button).PerformClick()
         Console.WriteLine("SHOOTOUT-ROWS {0} {1}", rows, gws.Rows.Count)
-        Dim shots = {New String() {"1", "9", "30", "", "0"}, New String() {"0", "", "30", "46", "0"}, New String() {"1", "29", "30", "", "0"}}
-        gws.CurrentCell = gws.Rows(gws.Rows.Count - 1).Cells(4)
+        Dim shots = {New String() {"0", "9", "30", "", "0"}, New String() {"0", "", "30", "46", "0"}, New String() {"0", "29", "30", "", "0"}}
         For r = 0 To gws.Rows.Count - 1
             For c = 0 To 4
                 gws.Rows(r).Cells(c).Value = If(r < 3, shots(r)(c), "")
             Next
         Next
-        Invoke(form, "dgvGWS2_CurrentCellDirtyStateChanged", gws, EventArgs.Empty)
+        For Each box In {New Drawing.Point(0, 0), New Drawing.Point(4, 1), New Drawing.Point(4, 1), New Drawing.Point(0, 2)}
+            gws.CurrentCell = gws.Rows(box.Y).Cells(box.X)
+            GetType(DataGridView).GetMethod("OnCellContentClick", Flags).Invoke(gws, {New DataGridViewCellEventArgs(box.X, box.Y)})
+            Application.DoEvents()
+        Next
         Dim homeGoals = report().goals.Where(Function(g) g.scoredByHomeTeam).Count()
         CType(Member(form, "btnAutoWriteDeceisiveGwsShot"), Button).PerformClick()
         Application.DoEvents()
@@ -270,7 +275,7 @@ Public Class LiveEntryTests
         Assert.Contains("""HIGHLIGHT""", run.Highlights)
     End Sub
 
-    ''' <summary>The added row, the running score and the deciding shot that ends the game.</summary>
+    ''' <summary>The added row, the running score of the clicked check boxes and the deciding shot that ends the game.</summary>
     <Fact>
     Public Sub ShootoutDecidingShotIsWrittenAndEndsTheGame()
         Dim rows = Line("SHOOTOUT-ROWS").Split(" "c)
@@ -288,18 +293,18 @@ Public Class LiveEntryTests
         Assert.Equal("G-42 2027-01-09 19:45", Line("GAMEINFO"))
     End Sub
 
-    ''' <summary>F2 lists the errors, here the scorer sitting his game misconduct.</summary>
+    ''' <summary>F2 lists the one error, the scorer sitting his game misconduct.</summary>
     <Fact>
     Public Sub ErrorCheckListsTheFaults()
-        Assert.Matches("^[1-9]\d* True$", Line("ERRORLOG"))
+        Assert.Equal("1 True", Line("ERRORLOG"))
         Assert.Equal("5840", Line("ERROR-MARKED"))
     End Sub
 
-    ''' <summary>adminmode.dat of this computer keeps the Stats tab, and Reload fills it.</summary>
+    ''' <summary>adminmode.dat of this computer keeps the Stats tab, and Reload fills it: home 0/1 on the power play (the minor ended at 24:30 by the goal added and deleted), away 2/3.</summary>
     <Fact>
     Public Sub StatsTabIsKeptInAdminModeAndShowsThePowerplay()
         Assert.Equal("True", Line("STATS-TAB"))
-        Assert.StartsWith("PowerPlay ", Line("STATS"))
+        Assert.Equal("PowerPlay 0/1 2/3", Line("STATS"))
     End Sub
 
     ''' <summary>Team colour, the ruleset dialog (two periods) and About.</summary>

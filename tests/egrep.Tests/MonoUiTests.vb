@@ -3,9 +3,9 @@ Imports System.Windows.Forms
 Imports e_grep
 
 ''' <summary>
-''' Starts e_grep once (through Splash, with the LOS stand-in) and runs the main window's jobs that
-''' failed only under Mono: captions and the databoard clock that Mono drew blank, and the shootout
-''' check boxes clicked as a user does.
+''' Starts e_grep once (through Splash, with the LOS stand-in) and runs the main window's job that
+''' failed only under Mono: captions and the databoard clock that Mono drew blank. (The shootout
+''' check boxes clicked as a user does are in LiveEntryTests.)
 ''' </summary>
 Public Class MonoUiRun
     Inherits ScenarioRun
@@ -48,41 +48,13 @@ Public Class MonoUiTests
 
     ''' <summary>Runs in e_grep's process (LaunchHost) after the launch.</summary>
     Public Shared Sub RunMonoUiJobs(form As Form1, args As String())
-        StartAnsweringDialogs(Function(f)
-                                  If f.GetType().Name <> "ShotsOnGoalToSavesForm" Then Return False
-                                  Invoke(f, "btnOK_Click", Nothing, EventArgs.Empty)
-                                  Return True
-                              End Function)
         Console.WriteLine("DRAWN " & String.Join(" ", {"cmdConnect", "cmdSend", "lblDBmmss", "lblDBperiod"}.Select(Function(n) PaintsText(CType(Member(form, n), Control)))))
-
-        ' Shootout: a home goal, an away goal and the away goal taken back, each a click on a check box
-        ' as the grid hands it on when the mouse button is released; then the deciding shot.
-        CType(Member(form, "tabBottom"), TabControl).SelectedTab = CType(Member(form, "tabGameWinningShots"), TabPage)
-        Application.DoEvents()
-        Dim gws = CType(Member(form, "dgvGWS2"), DataGridView)
-        gws.Rows(0).Cells(1).Value = "9" : gws.Rows(0).Cells(2).Value = "30"
-        gws.Rows(1).Cells(2).Value = "1" : gws.Rows(1).Cells(3).Value = "46"
-        For Each box In {New Point(0, 0), New Point(4, 1), New Point(4, 1)}
-            gws.CurrentCell = gws.Rows(box.Y).Cells(box.X)
-            GetType(DataGridView).GetMethod("OnCellContentClick", Flags).Invoke(gws, {New DataGridViewCellEventArgs(box.X, box.Y)})
-            Application.DoEvents()
-        Next
-        Dim goals = Function() Session.Current.Data.Gamereport.goals
-        Dim before = goals().Count
-        Click(form, "btnAutoWriteDeceisiveGwsShot")
-        Console.WriteLine("SHOOTOUT {0} {1} {2} {3}", gws.Rows(1).Cells(5).Value, goals().Count - before, goals().Last().scoredBy, goals().Last().isPShot)
     End Sub
 
     ''' <summary>The timing-beacon buttons and the databoard clock draw their text.</summary>
     <Fact>
     Public Sub CaptionsAndDataboardClockAreDrawn()
         Assert.Equal("True True True True", Line("DRAWN"))
-    End Sub
-
-    ''' <summary>Clicked shootout check boxes give the running score and the deciding goal.</summary>
-    <Fact>
-    Public Sub ClickedShootoutGoalsGiveRunningScoreAndDecidingGoal()
-        Assert.Equal("1:0 1 9 True", Line("SHOOTOUT"))
     End Sub
 
 End Class

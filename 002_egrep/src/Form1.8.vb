@@ -53,6 +53,11 @@ Partial Public Class Form1
         End If
     End Sub
 
+    Private Sub numPeriod_ValueChanged(sender As Object, e As EventArgs) Handles numPeriod.ValueChanged
+        ' The designer's start value is set before the window exists and is not sent.
+        If Me.Created Then SendPeriodCommand(numPeriod.Value.ToString())
+    End Sub
+
     Private Sub SendTimeCorrectionCommand(dummi As Integer)
         If wskClient.State <> Winsock_Orcas.WinsockStates.Connected Then
             Dim frm As New ui.Forms.MessageForm()

@@ -105,6 +105,10 @@ Public Class ClockSyncTests
         PumpUntil(Function() Text(form, "lblPenHeim1") = "0200", 10)
         Console.WriteLine("TIMING {0} | {1} {2} | {3} {4} | {5}", String.Join(",", users.Items.Cast(Of Object)()), Text(form, "lblDBmmss"), Text(form, "lblDBperiod"),
                           Text(form, "lblPenHeim1"), Text(form, "lblPenGast1"), Text(form, "tsslPPC"))
+        ' The period box of the Game info tab sends the period; the server's packets then report it.
+        CType(Member(form, "numPeriod"), NumericUpDown).Value = 2
+        PumpUntil(Function() Text(form, "lblDBperiod") = "2", 10)
+        Console.WriteLine("PERIOD {0}", Text(form, "lblDBperiod"))
         socket.Close()
 
         ' The live-score information clears after its countdown (2 s here).
@@ -223,6 +227,12 @@ Public Class ClockSyncTests
     <Fact>
     Public Sub TimingBeaconTabLogsInAndShowsTheDataboard()
         Assert.Equal("TIMING scorer | 00:00 1 | 0200 0000 | POWERPLAY GAST  0200", Line("TIMING"))
+    End Sub
+
+    ''' <summary>Setting the period box to 2 makes the server's clock packets report period 2.</summary>
+    <Fact>
+    Public Sub PeriodBoxSendsThePeriodToTheTimingBeacon()
+        Assert.Equal("PERIOD 2", Line("PERIOD"))
     End Sub
 
     ''' <summary>The upload information is shown, timerInfo counts it down and then clears it.</summary>

@@ -248,6 +248,17 @@ Public Class OnlineTests
         Assert.Contains("<gamename>RSF - HCS</gamename>", run.ReadArrived(Path.Combine("uploads", "game-5002-v1.xml")))
     End Sub
 
+    ''' <summary>
+    ''' The errors the check form listed and the user confirmed arrive with the upload; an upload
+    ''' without errors sends none.
+    ''' </summary>
+    <Fact>
+    Public Sub ConfirmedErrorsArriveWithTheUpload()
+        Dim errors = Function(file As String) CStr(Newtonsoft.Json.Linq.JObject.Parse(run.ReadArrived(Path.Combine("uploads", file)))("errors"))
+        Assert.StartsWith("[""Actual game start is missing"",", errors("game-5002-v1.json"))
+        Assert.Equal("null", errors("game-5001-v2.json"))
+    End Sub
+
     ''' <summary>Ctrl+G: the game's access code shows in the EGA tab.</summary>
     <Fact>
     Public Sub GameAccessCodeShowsInTheEgaTab()

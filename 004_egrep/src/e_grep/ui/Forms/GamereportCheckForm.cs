@@ -39,13 +39,14 @@ namespace e_grep.ui.Forms
         private Panel pButtons;
         private Button btnOk;
         private Button btnCancel;
+        private bool hasErrors;
 
         public GamereportCheckForm()
         {
             InitializeComponent();
         }
 
-        public bool UserConfirmsErrors => chkConfirmErrors.Visible && chkConfirmErrors.Checked;
+        public bool UserConfirmsErrors => hasErrors && chkConfirmErrors.Checked;
 
         public void SetValues(GameReportCheckBundle bundle)
         {
@@ -69,7 +70,7 @@ namespace e_grep.ui.Forms
             lisErrors.Items.Clear();
             foreach (string error in bundle.ErrorList ?? new List<string>())
                 lisErrors.Items.Add(error);
-            bool hasErrors = lisErrors.Items.Count > 0;
+            hasErrors = lisErrors.Items.Count > 0;
             lisErrors.Visible = hasErrors;
             chkConfirmErrors.Visible = hasErrors;
             chkConfirmErrors.Checked = false;

@@ -448,16 +448,13 @@ Partial Public Class Form1
         ' Only an explicit No aborts. Any other dialog result goes on to clear the report.
         If userAnswer = DialogResult.No Then Exit Sub
 
-        Try
-            ' Drawing is suspended while the form is cleared. Finally resumes it even if
-            ' ClearAndSetup throws.
-            Me.SuspendDrawing()
-            Me.ClearAndSetup(True, True, True, True, True, True, _
-                             True, True, True, True, True, True, _
-                             True, True, True, True, True)
-        Finally
-            Me.ResumeDrawing(True)
-        End Try
+        ' The session gets a new report, read as an import reads one (game id 0, the game rules in
+        ' effect, no quick-save file), and the form is filled from it.
+        Me.LoadGameReport("", True, True, True, True, True, True, True, True, True, True, True, True, _
+                          True, True, True, True, True, True, _
+                          "<game><gamedata><creator></creator></gamedata><livetime>0000</livetime></game>", True, Nothing)
+        PlayersOnIceHomeHistory = New SortedDictionary(Of Integer, List(Of Integer))
+        PlayersOnIceAwayHistory = New SortedDictionary(Of Integer, List(Of Integer))
     End Sub
 
     Private Sub AboutToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AboutToolStripMenuItem.Click

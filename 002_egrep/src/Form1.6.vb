@@ -46,8 +46,11 @@ Partial Public Class Form1
             Me.ClearAndSetup(True, True, True, True, True, True, True, True, True, True, True, True, True, True, True, True, True)
             Me.txtEventName.Text = calrafen.gamedata.eventName
             Me.txtVenueName.Text = calrafen.gamedata.venueNameOnGR
-            Me.txtGameDate.Text = calrafen.gamedata.ScheduledGameStart.ToShortDateString
-            Me.txtGameStart.Text = calrafen.gamedata.ScheduledGameStart.ToString("HH:mm")
+            ' A report without a scheduled start (a new one, F6) leaves date and start empty.
+            If calrafen.gamedata.ScheduledGameStart <> Date.MinValue Then
+                Me.txtGameDate.Text = calrafen.gamedata.ScheduledGameStart.ToShortDateString
+                Me.txtGameStart.Text = calrafen.gamedata.ScheduledGameStart.ToString("HH:mm")
+            End If
             Me.txtGameSpectators.Text = calrafen.gamedata.Attendance.ToString
             Me.txtGameNo.Text = calrafen.gamedata.gamename
 

@@ -382,6 +382,9 @@ Partial Public Class Form1
             ' This is set to False on every tick before the save, and nothing here sets it back.
             Session.Current.Settings.SETT_DO_UPLOAD = False
 
+            ' Quick settings > Auto save (UseAutosave in userOptions.dat) switches the save off.
+            If Not AutoSaveEach60SecondsToolStripMenuItem.Checked Then Return
+
             Dim startupPath As String = Application.StartupPath
             'check for autosave directory
             If Not Directory.Exists(startupPath + "\autosave") Then

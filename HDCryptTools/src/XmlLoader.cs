@@ -1,3 +1,4 @@
+using System;
 using System.Net;
 using System.Security;
 using System.Text;
@@ -15,26 +16,37 @@ namespace HDCryptTools
 
         public static SecureString MAGIC_COLOR { get; set; }
 
+        /// <summary>
+        /// Text that is not XML, or cannot be decrypted or uncompressed, gives an empty document
+        /// (no root element) instead of an exception.
+        /// </summary>
         public static XmlDocument LoadXmlDoc(string xml, bool allowEncrypted, bool allowCompressed)
         {
-            string text = xml.TrimStart('\uFEFF', ' ', '\r', '\n', '\t');
-            if (allowEncrypted && text.StartsWith(EncryptedMarker))
+            try
             {
-                byte[] key = Encoding.UTF8.GetBytes(new NetworkCredential("", MAGIC_COLOR).Password);
-                text = HDCrypt.Decrypt(text.Substring(EncryptedMarker.Length), key);
-            }
+                string text = xml.TrimStart('\uFEFF', ' ', '\r', '\n', '\t');
+                if (allowEncrypted && text.StartsWith(EncryptedMarker))
+                {
+                    byte[] key = Encoding.UTF8.GetBytes(new NetworkCredential("", MAGIC_COLOR).Password);
+                    text = HDCrypt.Decrypt(text.Substring(EncryptedMarker.Length), key);
+                }
 
-            var compressed = new clsCompressedString(new UTF8Encoding(false), "HD");
-            if (allowCompressed && text.StartsWith(compressed.PrefixForCompressedString))
+                var compressed = new clsCompressedString(new UTF8Encoding(false), "HD");
+                if (allowCompressed && text.StartsWith(compressed.PrefixForCompressedString))
+                {
+                    compressed.Compressed = text;
+                    text = compressed.UnCompressed;
+                }
+
+                var doc = new XmlDocument();
+                doc.XmlResolver = null;
+                doc.LoadXml(text.TrimStart('\uFEFF'));
+                return doc;
+            }
+            catch (Exception)
             {
-                compressed.Compressed = text;
-                text = compressed.UnCompressed;
+                return new XmlDocument();
             }
-
-            var doc = new XmlDocument();
-            doc.XmlResolver = null;
-            doc.LoadXml(text.TrimStart('\uFEFF'));
-            return doc;
         }
     }
 }

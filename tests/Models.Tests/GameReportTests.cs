@@ -140,7 +140,8 @@ namespace Models.Tests
                 var wrongKey = new SecureString();
                 wrongKey.AppendChar('x');
                 XmlLoader.MAGIC_COLOR = wrongKey;
-                Assert.ThrowsAny<Exception>(() => XmlLoader.LoadXmlDoc(saved, true, true));
+                // A file it cannot decrypt gives an empty document, which the session ignores.
+                Assert.Equal("", XmlLoader.LoadXmlDoc(saved, true, true).InnerXml);
             }
             finally
             {

@@ -448,11 +448,18 @@ Partial Public Class Form1
         ' Only an explicit No aborts. Any other dialog result goes on to clear the report.
         If userAnswer = DialogResult.No Then Exit Sub
 
-        ' The session gets a new report, read as an import reads one (game id 0, the game rules in
-        ' effect, no quick-save file), and the form is filled from it.
-        Me.LoadGameReport("", True, True, True, True, True, True, True, True, True, True, True, True, _
-                          True, True, True, True, True, True, _
-                          "<game><gamedata><creator></creator></gamedata><livetime>0000</livetime></game>", True, Nothing)
+        Try
+            ' Drawing is suspended while the form is cleared. Finally resumes it even if
+            ' loading the new report throws.
+            Me.SuspendDrawing()
+            ' The session gets a new report, read as an import reads one (game id 0, the game rules
+            ' in effect, no quick-save file), and the form is cleared and filled from it.
+            Me.LoadGameReport("", True, True, True, True, True, True, True, True, True, True, True, True, _
+                              True, True, True, True, True, True, _
+                              "<game><gamedata><creator></creator></gamedata><livetime>0000</livetime></game>", True, Nothing)
+        Finally
+            Me.ResumeDrawing(True)
+        End Try
         PlayersOnIceHomeHistory = New SortedDictionary(Of Integer, List(Of Integer))
         PlayersOnIceAwayHistory = New SortedDictionary(Of Integer, List(Of Integer))
     End Sub

@@ -223,95 +223,89 @@ Public Class LiveEntryTests
         responder.Stop()
     End Sub
 
-    Private Function Line(tag As String) As String
-        Dim found = run.Output.Split({vbLf}, StringSplitOptions.None).FirstOrDefault(Function(l) l.StartsWith(tag & " "))
-        Assert.True(found IsNot Nothing, tag & " missing in:" & vbLf & run.Output)
-        Return found.Substring(tag.Length + 1).Trim()
-    End Function
-
     ''' <summary>A power-play goal on the quick line (count-down clock) ends the running minor, counts in score and summary; delete asks and removes it.</summary>
     <Fact>
     Public Sub GoalIsAddedToScoreAndSummaryAndDeletedAfterTheQuestion()
-        Assert.Equal("2430 2430", Line("PENALTY-ENDED"))
-        Assert.Equal("4:2 2:0 2:0", Line("GOAL-ADDED"))
+        Assert.Equal("2430 2430", run.Line("PENALTY-ENDED"))
+        Assert.Equal("4:2 2:0 2:0", run.Line("GOAL-ADDED"))
         Assert.Contains("MESSAGE Goal @ 2430, Scorer #9", run.Output)
-        Assert.Equal("3:2 5", Line("GOAL-DELETED"))
+        Assert.Equal("3:2 5", run.Line("GOAL-DELETED"))
     End Sub
 
     ''' <summary>The joined quick settings reach the grids and are stored.</summary>
     <Fact>
     Public Sub QuickSettingsReachTheGridsAndAreStored()
-        Assert.Equal("True False False True", Line("QUICK-SETTINGS"))
+        Assert.Equal("True False False True", run.Line("QUICK-SETTINGS"))
     End Sub
 
     ''' <summary>A game misconduct fills the supplementary report; the empty row adds a penalty; F8 sorts.</summary>
     <Fact>
     Public Sub PenaltiesFillTheSupplementaryReportAndGridsResort()
-        Assert.Equal("GAMI 48 True 1", Line("PENALTY"))
-        Assert.Equal("4", Line("EMPTY-ROW"))
-        Assert.Equal("0712,2435,3000,5840", Line("RESORTED"))
+        Assert.Equal("GAMI 48 True 1", run.Line("PENALTY"))
+        Assert.Equal("4", run.Line("EMPTY-ROW"))
+        Assert.Equal("0712,2435,3000,5840", run.Line("RESORTED"))
     End Sub
 
     ''' <summary>The JNR header sorts; a cleared jersey number leaves the game and the eye hides the player.</summary>
     <Fact>
     Public Sub RosterSortsAndHidesPlayersWhoDoNotTakePart()
-        Assert.Equal("1,6,8", Line("ROSTER-SORTED"))
-        Dim hidden = Line("ROSTER-HIDDEN").Split(" "c)
+        Assert.Equal("1,6,8", run.Line("ROSTER-SORTED"))
+        Dim hidden = run.Line("ROSTER-HIDDEN").Split(" "c)
         Assert.Equal({"True", "1"}, hidden.Take(2))
     End Sub
 
     ''' <summary>Phase menu with its real-time stamp, double Ctrl, the live-time box and +1 minute.</summary>
     <Fact>
     Public Sub ClockPhaseStopwatchAndLiveTimeFollowTheUser()
-        Assert.Equal("START-OVT True", Line("PHASE"))
-        Assert.Equal("True", Line("STOPWATCH-RUNNING"))
-        Assert.Equal("True False 2800", Line("LIVETIME"))
+        Assert.Equal("START-OVT True", run.Line("PHASE"))
+        Assert.Equal("True", run.Line("STOPWATCH-RUNNING"))
+        Assert.Equal("True False 2800", run.Line("LIVETIME"))
     End Sub
 
     ''' <summary>F12 adds an away shot; the Highlight button reaches the league server.</summary>
     <Fact>
     Public Sub SummaryShotKeyAndHighlightButtonWork()
-        Assert.Equal("1", Line("SHOT-AWAY"))
+        Assert.Equal("1", run.Line("SHOT-AWAY"))
         Assert.Contains("""HIGHLIGHT""", run.Highlights)
     End Sub
 
     ''' <summary>The added row, the running score of the clicked check boxes and the deciding shot that ends the game.</summary>
     <Fact>
     Public Sub ShootoutDecidingShotIsWrittenAndEndsTheGame()
-        Dim rows = Line("SHOOTOUT-ROWS").Split(" "c)
+        Dim rows = run.Line("SHOOTOUT-ROWS").Split(" "c)
         Assert.Equal(CInt(rows(0)) + 1, CInt(rows(1)))
-        Assert.Equal("2:0 1 9 True END-GAME", Line("SHOOTOUT"))
+        Assert.Equal("2:0 1 9 True END-GAME", run.Line("SHOOTOUT"))
     End Sub
 
     <Fact>
     Public Sub AnnouncerIsRebuiltInTheChosenFontSize()
-        Assert.Equal("1 True True True", Line("ANNOUNCER"))
+        Assert.Equal("1 True True True", run.Line("ANNOUNCER"))
     End Sub
 
     <Fact>
     Public Sub GameInfoFieldsSetTheTabAndTheScheduledStart()
-        Assert.Equal("G-42 2027-01-09 19:45", Line("GAMEINFO"))
+        Assert.Equal("G-42 2027-01-09 19:45", run.Line("GAMEINFO"))
     End Sub
 
     ''' <summary>F2 lists the one error, the scorer sitting his game misconduct.</summary>
     <Fact>
     Public Sub ErrorCheckListsTheFaults()
-        Assert.Equal("1 True", Line("ERRORLOG"))
-        Assert.Equal("5840", Line("ERROR-MARKED"))
+        Assert.Equal("1 True", run.Line("ERRORLOG"))
+        Assert.Equal("5840", run.Line("ERROR-MARKED"))
     End Sub
 
     ''' <summary>adminmode.dat of this computer keeps the Stats tab, and Reload fills it: home 0/1 on the power play (the minor ended at 24:30 by the goal added and deleted), away 2/3.</summary>
     <Fact>
     Public Sub StatsTabIsKeptInAdminModeAndShowsThePowerplay()
-        Assert.Equal("True", Line("STATS-TAB"))
-        Assert.Equal("PowerPlay 0/1 2/3", Line("STATS"))
+        Assert.Equal("True", run.Line("STATS-TAB"))
+        Assert.Equal("PowerPlay 0/1 2/3", run.Line("STATS"))
     End Sub
 
     ''' <summary>Team colour, the ruleset dialog (two periods) and About.</summary>
     <Fact>
     Public Sub ColourRulesetAndAboutTakeEffect()
-        Assert.Equal("139 True", Line("COLOUR"))
-        Assert.Equal("2 2", Line("RULESET"))
+        Assert.Equal("139 True", run.Line("COLOUR"))
+        Assert.Equal("2 2", run.Line("RULESET"))
         Assert.Contains("ABOUT-SHOWN", run.Output)
     End Sub
 

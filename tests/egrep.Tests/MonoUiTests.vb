@@ -26,12 +26,6 @@ Public Class MonoUiTests
         Me.run = run
     End Sub
 
-    Private Function Line(tag As String) As String
-        Dim found = run.Output.Split({vbLf}, StringSplitOptions.None).FirstOrDefault(Function(l) l.StartsWith(tag & " "))
-        Assert.True(found IsNot Nothing, tag & " missing in:" & vbLf & run.Output)
-        Return found.Substring(tag.Length + 1).Trim()
-    End Function
-
     ''' <summary>Whether the control's own painting leaves dark (text) pixels inside its border.</summary>
     Private Shared Function PaintsText(c As Control) As Boolean
         Using bmp As New Bitmap(c.Width, c.Height), g = Graphics.FromImage(bmp)
@@ -54,7 +48,7 @@ Public Class MonoUiTests
     ''' <summary>The timing-beacon buttons and the databoard clock draw their text.</summary>
     <Fact>
     Public Sub CaptionsAndDataboardClockAreDrawn()
-        Assert.Equal("True True True True", Line("DRAWN"))
+        Assert.Equal("True True True True", run.Line("DRAWN"))
     End Sub
 
 End Class

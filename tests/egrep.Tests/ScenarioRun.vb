@@ -42,6 +42,13 @@ Public Class ScenarioRun
         Return If(IO.File.Exists(file), IO.File.ReadAllText(file), "")
     End Function
 
+    ''' <summary>The rest of the first line that the scenario printed after "tag ".</summary>
+    Public Function Line(tag As String) As String
+        Dim found = Output.Split({vbLf}, StringSplitOptions.None).FirstOrDefault(Function(l) l.StartsWith(tag & " "))
+        Assert.True(found IsNot Nothing, tag & " missing in:" & vbLf & Output)
+        Return found.Substring(tag.Length + 1).Trim()
+    End Function
+
     ''' <summary>
     ''' Starts the LOS stand-in and the other stand-ins (name in stubs/ → arguments), runs whenServersRun,
     ''' then e_grep with the scenario arguments for at most timeoutSeconds; stops the stand-ins.

@@ -64,34 +64,28 @@ Public Class SummaryStatsTests
         Next
     End Sub
 
-    Private Function Line(tag As String) As String
-        Dim found = run.Output.Split({vbLf}, StringSplitOptions.None).FirstOrDefault(Function(l) l.StartsWith(tag & " "))
-        Assert.True(found IsNot Nothing, tag & " missing in:" & vbLf & run.Output)
-        Return found.Substring(tag.Length + 1).Trim()
-    End Function
-
     ''' <summary>
     ''' Saves are shots less the period's goals and empty-net goals: the home empty-net goal of 58:40
     ''' is taken off the away keeper's saves in period 3 only.
     ''' </summary>
     <Fact>
     Public Sub SavesLoseOnlyThePeriodsEmptyNetGoals()
-        Assert.EndsWith("saves 8:13", Line("PERIOD1"))
-        Assert.EndsWith("saves 10:11", Line("PERIOD2"))
-        Assert.EndsWith("saves 12:7", Line("PERIOD3"))
+        Assert.EndsWith("saves 8:13", run.Line("PERIOD1"))
+        Assert.EndsWith("saves 10:11", run.Line("PERIOD2"))
+        Assert.EndsWith("saves 12:7", run.Line("PERIOD3"))
     End Sub
 
     ''' <summary>The shots typed in the dialog stay in the cell after its edit ends.</summary>
     <Fact>
     Public Sub TypedShotsStayInTheCell()
-        Assert.StartsWith("14:9 ", Line("PERIOD1"))
+        Assert.StartsWith("14:9 ", run.Line("PERIOD1"))
     End Sub
 
     ''' <summary>Lead, draw and trail add up to the 60 minutes and follow a moved goal.</summary>
     <Fact>
     Public Sub StatsShowLeadDrawAndTrailTimes()
-        Assert.Equal("26:03 33:57 00:00", Line("LEADDRAWTRAIL"))
-        Assert.Equal("18:12 39:36 02:12", Line("LEADDRAWTRAIL-MOVED"))
+        Assert.Equal("26:03 33:57 00:00", run.Line("LEADDRAWTRAIL"))
+        Assert.Equal("18:12 39:36 02:12", run.Line("LEADDRAWTRAIL-MOVED"))
     End Sub
 
 End Class

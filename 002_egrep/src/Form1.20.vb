@@ -89,6 +89,7 @@ Partial Public Class Form1
         Dim status As Integer = If(Session.Current.Settings.SETT_DO_UPLOAD_NOLIVE, 0, 1)
         Dim result As String
         Using uploader As New SyveRa.GameReportUploadForm
+            uploader.SetValues(report, GameReportXmlForUpload(report), Session.Current.LiveSituation.GametimeAsText, txtMyName.Text, status, Nothing)
             result = uploader.DoLiveScoring(report.gamedata.gameid, GameReportXmlForUpload(report), status, Nothing)
         End Using
         If result = "-3" OrElse result = "-1" Then

@@ -54,8 +54,10 @@ Partial Public Class Form1
     End Sub
 
     Private Sub numPeriod_ValueChanged(sender As Object, e As EventArgs) Handles numPeriod.ValueChanged
-        ' The designer's start value is set before the window exists and is not sent.
-        If Me.Created Then SendPeriodCommand(numPeriod.Value.ToString())
+        ' The designer's start value is set before the window exists and is not sent. The send is
+        ' posted: a message box opened inside the spinner's click would keep the spinner repeating.
+        Dim period As String = numPeriod.Value.ToString()
+        If Me.Created Then Me.BeginInvoke(New MethodInvoker(Sub() SendPeriodCommand(period)))
     End Sub
 
     Private Sub SendTimeCorrectionCommand(dummi As Integer)

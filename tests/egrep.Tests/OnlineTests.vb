@@ -278,13 +278,20 @@ Public Class OnlineTests
         Assert.Contains("ADDON SOG9=1 SOG76=1 FO48=1/1", run.Output)
     End Sub
 
-    ''' <summary>F4 on a game not live yet: the user is asked, the report is saved and sent as live.</summary>
+    ''' <summary>
+    ''' F4 on a game not live yet: the user is asked, the report is saved and sent as live, with the
+    ''' user name and version a Ctrl+U upload sends.
+    ''' </summary>
     <Fact>
     Public Sub QuickSaveSetsTheGameLive()
         Assert.Contains("SET-LIVE-ASKED", run.Output)
         Assert.Contains("QUICKSAVE 5001.xml True", run.Output)
         Assert.Contains("GetGameRosterAndLiveStatus?gameId=5001", run.Requests)
-        Assert.Equal(1, CInt(Newtonsoft.Json.Linq.JObject.Parse(run.ReadArrived(Path.Combine("uploads", "game-5001-v1.json")))("status")))
+        Dim live = Newtonsoft.Json.Linq.JObject.Parse(run.ReadArrived(Path.Combine("uploads", "game-5001-v1.json")))
+        Dim upload = Newtonsoft.Json.Linq.JObject.Parse(run.ReadArrived(Path.Combine("uploads", "game-5002-v1.json")))
+        Assert.Equal(1, CInt(live("status")))
+        Assert.Equal(CStr(upload("UploadUsername")) & "|" & CStr(upload("EgrepVersion")), CStr(live("UploadUsername")) & "|" & CStr(live("EgrepVersion")))
+        Assert.EndsWith("[e-grep]", CStr(live("UploadUsername")))
     End Sub
 
     ''' <summary>A goal, its deletion, a penalty and a period start arrive at the stand-in as highlights.</summary>

@@ -87,10 +87,11 @@ Partial Public Class Form1
     Private Sub DoLos6LiveUpload()
         Dim report As Gamereport.CompleteGameReport = Session.Current.Data.Gamereport
         Dim status As Integer = If(Session.Current.Settings.SETT_DO_UPLOAD_NOLIVE, 0, 1)
+        Dim xml As String = GameReportXmlForUpload(report)
         Dim result As String
         Using uploader As New SyveRa.GameReportUploadForm
-            uploader.SetValues(report, GameReportXmlForUpload(report), Session.Current.LiveSituation.GametimeAsText, txtMyName.Text, status, Nothing)
-            result = uploader.DoLiveScoring(report.gamedata.gameid, GameReportXmlForUpload(report), status, Nothing)
+            uploader.SetValues(report, xml, Session.Current.LiveSituation.GametimeAsText, txtMyName.Text, status, Nothing)
+            result = uploader.DoLiveScoring(report.gamedata.gameid, xml, status, Nothing)
         End Using
         If result = "-3" OrElse result = "-1" Then
             DisplayLivescoreLogInformation(String.Format("{0:HH:mm:ss} {1}", Now, langData("586")), Color.White, Color.Red)

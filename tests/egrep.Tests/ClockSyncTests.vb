@@ -17,8 +17,7 @@ Public Class ClockSyncRun
         MyBase.New("clocksync")
         ' The scenario starts its sync master on a free port, not on 25125.
         Dim beaconPort = FreePort(), timingPort = FreePort(), syncPort = FreePort()
-        Run(String.Format("ClockSyncTests.RunClockAndSyncJobs {0} {1} {2} ""{3}""", beaconPort, timingPort, syncPort,
-                          Path.Combine(ProgramDir, "samples", "sample-gamereport.xml")), 180,
+        Run(String.Format("ClockSyncTests.RunClockAndSyncJobs {0} {1} {2} ""{3}""", beaconPort, timingPort, syncPort, SamplePath), 180,
             otherStandIns:=New Dictionary(Of String, String) From {{"ClockBeacon", String.Format("127.0.0.1 {0} tsr 20 3", beaconPort)},
                                                                    {"TimingBeaconServer", String.Format("--port {0}", timingPort)}})
     End Sub

@@ -16,7 +16,7 @@ Public Class ImportTimesRun
 
     Public Sub New()
         MyBase.New("importtimes")
-        Run(String.Format("ImportTimesTests.ImportAndSave ""{0}"" ""{1}""", Path.Combine(ProgramDir, "samples", "sample-gamereport.xml"), SavedPath), 120)
+        Run(String.Format("ImportTimesTests.ImportAndSave ""{0}"" ""{1}""", SamplePath, SavedPath), 120)
     End Sub
 
 End Class

@@ -18,7 +18,7 @@ Public Class LiveEntryRun
         Dim admin As New HDCryptTools.clsCompressedString(New Text.UTF8Encoding(False), "HD")
         admin.UnCompressed = "{""ComputerName"": """ & SystemInformation.ComputerName & """}"
         File.WriteAllText(Path.Combine(ProgramDir, "adminmode.dat"), admin.Compressed)
-        Run(String.Format("LiveEntryTests.RunLiveJobs ""{0}""", Path.Combine(ProgramDir, "samples", "sample-gamereport.xml")), 180)
+        Run(String.Format("LiveEntryTests.RunLiveJobs ""{0}""", SamplePath), 180)
         Highlights = ReadArrived("highlights.jsonl")
     End Sub
 

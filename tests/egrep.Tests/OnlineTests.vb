@@ -21,7 +21,7 @@ Public Class OnlineRun
     Public Sub New()
         MyBase.New("online")
         ' The shipped sample without its players' birthdates.
-        Dim sample = File.ReadAllText(Path.Combine(ProgramDir, "samples", "sample-gamereport.xml"))
+        Dim sample = File.ReadAllText(SamplePath)
         Dim noBirthdates = Path.Combine(ProgramDir, "samples", "no-birthdates.xml")
         File.WriteAllText(noBirthdates, Regex.Replace(sample, "<birthdate>[^<]*</birthdate>", ""))
 

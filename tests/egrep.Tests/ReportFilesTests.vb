@@ -9,12 +9,6 @@ Imports e_grep
 Public Class ReportFilesRun
     Inherits ScenarioRun
 
-    Public ReadOnly Property SamplePath As String
-        Get
-            Return Path.Combine(ProgramDir, "samples", "sample-gamereport.xml")
-        End Get
-    End Property
-
     Public ReadOnly Property SavedPath As String
         Get
             Return Path.Combine(ProgramDir, "xml", "after-new.xml")

@@ -29,7 +29,7 @@ Public Class RosterToolsRun
                           "{""Category"": ""MATCH"", ""SettingsId"": null, ""TemplateText"": ""all customers""}," &
                           "{""Category"": ""MATCH"", ""SettingsId"": ""demo"", ""TemplateText"": ""demo only""}," &
                           "{""Category"": ""MATCH"", ""SettingsId"": ""OTHER"", ""TemplateText"": ""other only""}]}")
-        Run(String.Format("RosterToolsTests.RunRosterTools ""{0}"" ""{1}""", Path.Combine(ProgramDir, "samples", "sample-gamereport.xml"), SavedPath), 180)
+        Run(String.Format("RosterToolsTests.RunRosterTools ""{0}"" ""{1}""", SamplePath, SavedPath), 180)
     End Sub
 
 End Class

@@ -37,6 +37,13 @@ Public Class ScenarioRun
         End Get
     End Property
 
+    ''' <summary>The sample report shipped beside egrep.exe.</summary>
+    Public ReadOnly Property SamplePath As String
+        Get
+            Return Path.Combine(ProgramDir, "samples", "sample-gamereport.xml")
+        End Get
+    End Property
+
     Public Function ReadArrived(name As String) As String
         Dim file = Path.Combine(ArrivedDir, name)
         Return If(IO.File.Exists(file), IO.File.ReadAllText(file), "")

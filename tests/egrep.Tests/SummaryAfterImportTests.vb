@@ -11,7 +11,7 @@ Public Class SummaryAfterImportRun
 
     Public Sub New()
         MyBase.New("summaryimport")
-        Run(String.Format("SummaryAfterImportTests.ImportAndAssignShots ""{0}""", Path.Combine(ProgramDir, "samples", "sample-gamereport.xml")), 120)
+        Run(String.Format("SummaryAfterImportTests.ImportAndAssignShots ""{0}""", SamplePath), 120)
     End Sub
 
 End Class

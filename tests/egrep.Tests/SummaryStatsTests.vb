@@ -14,7 +14,7 @@ Public Class SummaryStatsRun
         Dim admin As New HDCryptTools.clsCompressedString(New Text.UTF8Encoding(False), "HD")
         admin.UnCompressed = "{""ComputerName"": """ & SystemInformation.ComputerName & """}"
         File.WriteAllText(Path.Combine(ProgramDir, "adminmode.dat"), admin.Compressed)
-        Run(String.Format("SummaryStatsTests.TypeShotsAndReloadStats ""{0}""", Path.Combine(ProgramDir, "samples", "sample-gamereport.xml")), 120)
+        Run(String.Format("SummaryStatsTests.TypeShotsAndReloadStats ""{0}""", SamplePath), 120)
     End Sub
 
 End Class

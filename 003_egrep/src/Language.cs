@@ -57,7 +57,7 @@ namespace e_grep
             }
             catch (Exception)
             {
-                new FileNotFoundException();
+                throw new FileNotFoundException();
             }
         }
     }

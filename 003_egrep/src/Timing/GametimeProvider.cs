@@ -44,7 +44,7 @@ namespace e_grep.Timing
                 // Each further full overtime length past regulation adds one.
                 for (int i = 12; i <= 98; i++)
                 {
-                    if (secs - (periodNum * periodLengthSec) >= overtimeLengthSec * (i - 10))
+                    if (secs - (periodNum * periodLengthSec) >= overtimeLengthSec * (i - 11))
                         period++;
                 }
 

@@ -260,8 +260,10 @@ namespace e_grep.UpdateManager
                     pens.Add(1200, "GAMI");
                     pens.Add(1500, "MATCH");
                     // The order matters here: offence must be copied into offenceReason before it
-                    // is overwritten.
-                    updateWith.offenceReason = updateWith.offence;
+                    // is overwritten. An offence that already is one of these codes, as on a second
+                    // update, leaves the kept reason alone.
+                    if (!pens.ContainsValue(updateWith.offence))
+                        updateWith.offenceReason = updateWith.offence;
                     updateWith.offence = pens[updateWith.penaltyLengthSeconds];
                 }
             }

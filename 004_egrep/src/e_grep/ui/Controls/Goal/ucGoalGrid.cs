@@ -688,7 +688,7 @@ namespace e_grep.ui.Controls.Goal
                     }
                     else if (transferedGametime > settings.PeriodLengthInSeconds && transferedPeriod < 11)
                     {
-                        returnValue.RelativeMMSS = GameTime.FromSeconds(transferedGametime - (transferedPeriod * settings.PeriodLengthInSeconds)).MMSS;
+                        returnValue.RelativeMMSS = GameTime.FromSeconds(transferedGametime - ((transferedPeriod - 1) * settings.PeriodLengthInSeconds)).MMSS;
                         returnValue.AbsoluteMMSS = GameTime.FromSeconds(transferedGametime).MMSS;
                     }
                     else if (transferedGametime > settings.OvertimeLengthInSeconds && transferedPeriod >= 11 && transferedPeriod < 99)

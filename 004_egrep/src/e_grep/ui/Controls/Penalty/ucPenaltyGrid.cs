@@ -288,7 +288,7 @@ namespace e_grep.ui.Controls.Penalty
                     // after upper-casing are dropped. Keys are upper-case so the case-insensitive
                     // match can be looked up.
                     string pelromex = _session.PELROMEXNames.Penalties.Where(w => w.local == local).First().pelromex;
-                    if (!shorEngNames.ContainsKey(local.ToUpper())) shorEngNames.Add(local.ToUpper(), pelromex.ToUpper());
+                    if (!shorEngNames.ContainsKey(local.ToUpper())) shorEngNames.Add(local.ToUpper(), (pelromex ?? "").ToUpper());
                 }
 
 
@@ -538,7 +538,7 @@ namespace e_grep.ui.Controls.Penalty
                     }
                     else if (sec > periodDefinition.PeriodLengthInSeconds && currentPeriod < 11)
                     {
-                        pt.RelativeMMSS = GameTime.FromSeconds(sec - (currentPeriod * periodDefinition.PeriodLengthInSeconds)).MMSS;
+                        pt.RelativeMMSS = GameTime.FromSeconds(sec - ((currentPeriod - 1) * periodDefinition.PeriodLengthInSeconds)).MMSS;
                         pt.AbsoluteMMSS = GameTime.FromSeconds(sec).MMSS;
                     }
                     else if (sec > periodDefinition.OvertimeLengthInSeconds && currentPeriod >= 11 && currentPeriod < 99)

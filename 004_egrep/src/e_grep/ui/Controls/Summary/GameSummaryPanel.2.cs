@@ -79,10 +79,10 @@ namespace e_grep.ui.Controls.Summary
                     {
                         var homeGk = GetTheGoalkeeperOnIceAtGameTime(true, GameTime.FromSeconds(csec));
                         
-                        // The starter found above is dereferenced without a null check, unlike the
-                        // backup. The roster must hold a goalkeeper on line 1 with a jersey number
-                        // above zero.
-                        if (homeLineup.playerJerseyNr == homeGk)
+                        // The starter found above is checked for null, like the backup. Without a
+                        // goalkeeper on line 1 with a jersey number above zero, the lookup falls
+                        // through to the later branches.
+                        if (homeLineup != null && homeLineup.playerJerseyNr == homeGk)
                         {
                             colNr = 0;
                             gkName = "#" + homeLineup.playerJerseyNr + " " + homeLineup.lastName + " " + homeLineup.firstName + " [PRIMARY]";
@@ -104,7 +104,7 @@ namespace e_grep.ui.Controls.Summary
                     if (ge.Team == EvsaRen.TeamSide.Home)
                     {
                         var awayGk = GetTheGoalkeeperOnIceAtGameTime(false, GameTime.FromSeconds(csec));
-                        if (awayLineup.playerJerseyNr == awayGk)
+                        if (awayLineup != null && awayLineup.playerJerseyNr == awayGk)
                         {
                             colNr = 3;
                             gkName = "#" + awayLineup.playerJerseyNr + " " + awayLineup.lastName + " " + awayLineup.firstName + " [PRIMARY]";

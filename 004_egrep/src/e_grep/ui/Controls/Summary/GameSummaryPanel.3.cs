@@ -371,6 +371,7 @@ namespace e_grep.ui.Controls.Summary
             }
 
             // calculate goals against based on goals (in GWS games only goals before the end of overtime count)
+            if (goals != null)
             foreach (var goal in goals)
             {
                 // A home goal counts against the away goalkeeper on ice at that moment; empty-net

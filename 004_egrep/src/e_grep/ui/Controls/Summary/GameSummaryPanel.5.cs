@@ -264,7 +264,7 @@ namespace e_grep.ui.Controls.Summary
 
             GoalkeeperChangeDataPackage gk = new GoalkeeperChangeDataPackage
             {
-                GametimeMMSS = Session.Current.LiveSituation.Gametime.MMSS,
+                GametimeMMSS = requestedGametime.MMSS,
                 GkHome1 = gk1h,
                 GkHome2 = gk1a,
                 GkHomeE = gk1e,
@@ -305,10 +305,13 @@ namespace e_grep.ui.Controls.Summary
                     .FirstOrDefault();
         }
 
+        private bool _timeoutCancelled;
+
         private void HandleTimeoutEnterEvent()
         {
             // Without the time wizard no dialog opens, and the callers then use whatever
             // TimeWizard.AbsoluteGametime already holds.
+            _timeoutCancelled = false;
             if (!_useTimeWizard) return;
 
             GametimeRuleset ruleset = new GametimeRuleset(Session.Current.Settings.PERIOD_NUM, (Session.Current.Settings.PERIOD_LENGTH * 60 + Session.Current.Settings.PERIOD_LENGTH_ADDSEC), Session.Current.Settings.OVT_NUM, Session.Current.Settings.OVT_LENGTH * 60);
@@ -324,6 +327,7 @@ namespace e_grep.ui.Controls.Summary
 
             frm.SetFormValues(ablesene_spielzeit);
             frm.ShowDialog();
+            _timeoutCancelled = frm.ReturnValue == TimeInputFormReturnValue.CANCEL;
 
 
         }
@@ -335,6 +339,7 @@ namespace e_grep.ui.Controls.Summary
             if (string.IsNullOrEmpty(txtTOA.Text))
             {
                 HandleTimeoutEnterEvent();
+                if (_timeoutCancelled) return;
                 txtTOA.Text = TimeWizard.AbsoluteGametime.MMSS;
                 Session.Current.LiveSituation.SetCurrentGameTimeAsMMSS(TimeWizard.AbsoluteGametime.MMSS,false);
                 // Moves the live time to the captured timeout time after it has been stored in the
@@ -348,6 +353,7 @@ namespace e_grep.ui.Controls.Summary
             if (string.IsNullOrEmpty(txtTOB.Text))
             {
                 HandleTimeoutEnterEvent();
+                if (_timeoutCancelled) return;
                 txtTOB.Text = TimeWizard.AbsoluteGametime.MMSS;
                 Session.Current.LiveSituation.SetCurrentGameTimeAsMMSS(TimeWizard.AbsoluteGametime.MMSS, false);
                 RaiseChangeLivetime((GameTime)txtTOB.Text);
@@ -359,6 +365,7 @@ namespace e_grep.ui.Controls.Summary
             if (string.IsNullOrEmpty(txtTOA2.Text))
             {
                 HandleTimeoutEnterEvent();
+                if (_timeoutCancelled) return;
                 txtTOA2.Text = TimeWizard.AbsoluteGametime.MMSS;
                 Session.Current.LiveSituation.SetCurrentGameTimeAsMMSS(TimeWizard.AbsoluteGametime.MMSS, false);
                 RaiseChangeLivetime((GameTime)txtTOA2.Text);
@@ -370,6 +377,7 @@ namespace e_grep.ui.Controls.Summary
             if (string.IsNullOrEmpty(txtTOB2.Text))
             {
                 HandleTimeoutEnterEvent();
+                if (_timeoutCancelled) return;
                 txtTOB2.Text = TimeWizard.AbsoluteGametime.MMSS;
                 Session.Current.LiveSituation.SetCurrentGameTimeAsMMSS(TimeWizard.AbsoluteGametime.MMSS, false);
                 RaiseChangeLivetime((GameTime)txtTOB2.Text);
@@ -381,6 +389,7 @@ namespace e_grep.ui.Controls.Summary
             if (string.IsNullOrEmpty(txtTOA3.Text))
             {
                 HandleTimeoutEnterEvent();
+                if (_timeoutCancelled) return;
                 txtTOA3.Text = TimeWizard.AbsoluteGametime.MMSS;
                 Session.Current.LiveSituation.SetCurrentGameTimeAsMMSS(TimeWizard.AbsoluteGametime.MMSS, false);
                 RaiseChangeLivetime((GameTime)txtTOA3.Text);
@@ -392,6 +401,7 @@ namespace e_grep.ui.Controls.Summary
             if (string.IsNullOrEmpty(txtTOB3.Text))
             {
                 HandleTimeoutEnterEvent();
+                if (_timeoutCancelled) return;
                 txtTOB3.Text = TimeWizard.AbsoluteGametime.MMSS;
                 Session.Current.LiveSituation.SetCurrentGameTimeAsMMSS(TimeWizard.AbsoluteGametime.MMSS, false);
                 RaiseChangeLivetime((GameTime)txtTOB3.Text);

@@ -373,11 +373,12 @@ namespace e_grep.ui.Controls.Summary
                         clsGkRecord rec = new clsGkRecord();
                         rec.isHome = col == 0;
                         // int.Parse throws on a jersey or goals-against value that is not a plain
-                        // integer, such as an empty goals cell next to a filled jersey cell. That
-                        // exception is not caught here.
+                        // integer; an empty goals cell counts as 0. That exception is not caught
+                        // here.
                         rec.goalKeeper = int.Parse(dgvGKrecords[col, row].Value.ToString());
                         rec.secondsPlayed = GameTime.MMSSToSec(dgvGKrecords[col + 1, row].Value.ToString());
-                        rec.goalsAgainst = int.Parse(dgvGKrecords[col + 2, row].Value.ToString());
+                        string goalsText = dgvGKrecords[col + 2, row].Value.ToString().Trim();
+                        rec.goalsAgainst = goalsText == "" ? 0 : int.Parse(goalsText);
                         theList.Add(rec);
                     }
                 }

@@ -542,11 +542,11 @@ namespace e_grep.ui.Controls.Timeline
         {
             // Space left for timed blocks after all fixed-width blocks and their gaps. Each break
             // costs a gap on both sides plus BreakWidth. The start/end term counts three fixed
-            // blocks (warm-up, pre-game, end-game) even though pre-game is always created. The
-            // final 2 pixels keep the right border of the last block inside the region. Example:
-            // width 800, 3 periods, 1 OT, shootout, start/end shown gives 800 - 3*40 - 50 - 120 -
-            // 2 = 508.
-            get => RegionWidth - BreakCount * (2 * BlockGap + BreakWidth) - (HasShootout ? ShootoutWidth + BlockGap : 0) - (ShowStartEndBlock ? 3 * (StartEndWidth + BlockGap) : 0) - 2;
+            // blocks (warm-up, pre-game, end-game) when shown, else only pre-game, which is always
+            // created. The final 2 pixels keep the right border of the last block inside the
+            // region. Example: width 800, 3 periods, 1 OT, shootout, start/end shown gives 800 -
+            // 3*40 - 50 - 120 - 2 = 508.
+            get => RegionWidth - BreakCount * (2 * BlockGap + BreakWidth) - (HasShootout ? ShootoutWidth + BlockGap : 0) - (ShowStartEndBlock ? 3 : 1) * (StartEndWidth + BlockGap) - 2;
         }
         /// <summary>
         /// Gibt die Breite der Timeline für eine Periode an 

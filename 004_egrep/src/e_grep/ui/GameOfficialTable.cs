@@ -46,10 +46,12 @@ namespace e_grep.ui
             mainForm.Controls.Add(gof);
             gof.SetBounds(0, 0, mainForm.ClientRectangle.Width, mainForm.ClientRectangle.Height);
 
-            // The paddings computed at open are reused as they are, so a resize changes only the
-            // overlay bounds, not the centring.
+            // The paddings are recomputed on each resize in the same way as at open, so the
+            // content stays centred.
             EventHandler resize = (sender, e) => {
                 gof.SetBounds(0, 0, mainForm.ClientRectangle.Width, mainForm.ClientRectangle.Height);
+                paddingLeftRight = mainForm.ClientRectangle.Width > 1920 ? (mainForm.ClientRectangle.Width - 1920) / 2 : 20;
+                paddingTopBottom = mainForm.ClientRectangle.Height > 600 ? (mainForm.ClientRectangle.Height - 600) / 2 : 20;
                 gof.pAllControls.Padding = new Padding(paddingLeftRight, paddingTopBottom, paddingLeftRight, paddingTopBottom);
             };
             mainForm.Resize += resize;

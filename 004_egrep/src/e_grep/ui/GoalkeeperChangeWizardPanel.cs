@@ -67,7 +67,15 @@ namespace e_grep.ui
             GametimeConverter gtc = new GametimeConverter(calc);
             var timeToUse = timeForm.CalculateRelativeTimeToUse();
             timeForm.SetFormValues(timeToUse);
-            timeForm.ShowDialog();
+            txtGametimeMMSSForGkChange.LostFocus -= HandleGametimeWasEntered;
+            try
+            {
+                timeForm.ShowDialog();
+            }
+            finally
+            {
+                txtGametimeMMSSForGkChange.LostFocus += HandleGametimeWasEntered;
+            }
             if (timeForm.ReturnValue == TimeInputFormReturnValue.GAMETIME)
             {
                 // The text box is only overwritten when the dialog returns GAMETIME. Any other

@@ -76,10 +76,10 @@ namespace e_grep.ui
                 LosConnectionData data = JsonConvert.DeserializeObject<LosConnectionData>(strjson);
                 try
                 {
-                    // Replace rewrites every "/api" in the prefix, not only the trailing one. For
+                    // Only the trailing "/api" of the prefix is rewritten. For
                     // example, ".../api" becomes ".../dp".
                     if (data.ApiServerUrlPrefix.EndsWith("/api")) {
-                        data.ApiServerUrlPrefix = data.ApiServerUrlPrefix.Replace("/api", "/dp");
+                        data.ApiServerUrlPrefix = data.ApiServerUrlPrefix.Substring(0, data.ApiServerUrlPrefix.Length - "/api".Length) + "/dp";
                     }
                     string jsonString = client.DownloadString($"{data.ApiServerUrlPrefix}/GetGameReportRefereeForEgrep?gameId={_gameId}&homeId={_homeId}&awayId={_awayId}");
                     GamereportRefereeFullStatus gamereportRefereeFullStatus = JsonConvert.DeserializeObject<GamereportRefereeFullStatus>(jsonString);

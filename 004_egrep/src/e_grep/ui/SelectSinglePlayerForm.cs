@@ -50,6 +50,7 @@ namespace e_grep.ui
 
             // Clearing the data source first makes a repeated SetRoster call rebind from scratch
             // instead of keeping the old list.
+            lisPlayers.SelectedIndexChanged -= LisPlayers_SelectedIndexChanged;
             lisPlayers.DataSource = null;
             lisPlayers.DataSource = this.myRoster.OrderBy(p => p.Lastname).ThenBy(p => p.Firstname).ToList();
             lisPlayers.DisplayMember = "Fullname";

@@ -145,7 +145,7 @@ namespace e_grep.ui
         /// Calculates the absolute gametime from the combination of the period selected and the relative time 
         /// in the corresponding period.
         /// </summary>
-        private GameTime CalcAbsoluteGametimeFromRelativeTime(string relativeTimeMMSS)
+        private string CalcAbsoluteGametimeFromRelativeTime(string relativeTimeMMSS)
         {
             // A parse failure, a failed cast or a null period is swallowed by the catch, and the
             // result stays at zero seconds.

@@ -64,8 +64,11 @@ namespace complement.sync
                 {
                     lock (globalInprocCountLock)
                     {
-                        inprocCount = globalInprocCount;
-                        globalInprocCount++;
+                        if (inprocCount == 0)
+                        {
+                            inprocCount = globalInprocCount;
+                            globalInprocCount++;
+                        }
                     }
                 }
                 return inprocCount;
@@ -142,6 +145,7 @@ namespace complement.sync
                     }
                 }
             }
+            controlReceiverSock.Dispose();
             stopEvent.Reset();
         }
     }

@@ -150,7 +150,7 @@ namespace complement.sync
 
                     logger.Debug("  sending {0} Bytes to all clients (Thread: {1})", keyValueBytes.Length, Thread.CurrentThread.ManagedThreadId);
 
-                    foreach (var kvp in clients)
+                    foreach (var kvp in clients.ToList())
                     {
                         logger.Debug("  Send msg to client {0}", SenderToString(kvp.Key));
                         ZMessage zMessage = new ZMessage();

@@ -85,11 +85,11 @@ namespace complement.sync
                             return null;
                         }
                         store.SendChangeMessage(message);
+                        // Broadcast to every client, including the sender, which applies its own
+                        // change only when this echo arrives. Queued under storeLock like local
+                        // changes, so clients receive changes in the order the master applied them.
+                        SendMessageToAll(message);
                     }
-                    // Broadcast to every client, including the sender, which applies its own
-                    // change only when this echo arrives. Sent immediately because this runs on
-                    // the loop thread.
-                    SendMessageToAll(message, true);
                     version++;
                     break;
                 case SyncMessageType.RequestAll:

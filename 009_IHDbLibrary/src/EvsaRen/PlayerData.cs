@@ -3,9 +3,10 @@ using System;
 namespace EvsaRen
 {
     /// <summary>
-    /// Unlike the entity classes, this type is not marked serializable, though the report package
-    /// that holds it is.
+    /// Like the entity classes, this type is marked serializable, as is the report package
+    /// that holds it.
     /// </summary>
+    [Serializable]
     public class PlayerData
     {
         /// <summary>

@@ -1112,8 +1112,8 @@ namespace e_grep.Gamereport
                 middleName = middleName,
                 captain = captain,
                 dateOfBirth = dob,
-                shotsOnGoal = !string.IsNullOrEmpty(shotsOnGoalString) || !CalculationHelper.IsAnInteger(shotsOnGoalString) ? CalculationHelper.IsAnInteger(shotsOnGoalString) ? int.Parse(shotsOnGoalString) : 0 : (int?)null,
-                sogOnGameReport = !string.IsNullOrEmpty(shotsOnGoalString) || !CalculationHelper.IsAnInteger(shotsOnGoalString) ? CalculationHelper.IsAnInteger(shotsOnGoalString) ? int.Parse(shotsOnGoalString) : 0 : (int?)null,
+                shotsOnGoal = !string.IsNullOrEmpty(shotsOnGoalString) ? CalculationHelper.IsAnInteger(shotsOnGoalString) ? int.Parse(shotsOnGoalString) : 0 : (int?)null,
+                sogOnGameReport = !string.IsNullOrEmpty(shotsOnGoalString) ? CalculationHelper.IsAnInteger(shotsOnGoalString) ? int.Parse(shotsOnGoalString) : 0 : (int?)null,
 
                 extra1 = extra1,
                 extra2 = extra2,

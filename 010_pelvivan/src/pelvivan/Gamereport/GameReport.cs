@@ -101,10 +101,10 @@ namespace e_grep.Gamereport
         [DataMember]
         public int timeoutTakenAt 
         {
-            // Only the first timeout is reported. An empty array yields 0.
+            // Only the first timeout is reported. An empty or missing array yields 0.
             get
             {
-                return (this.arrayOfTimeouts.Length == 0 ? 0 : this.arrayOfTimeouts[0]);
+                return (this.arrayOfTimeouts == null || this.arrayOfTimeouts.Length == 0 ? 0 : this.arrayOfTimeouts[0]);
             } 
         }
         [DataMember]
@@ -204,7 +204,7 @@ namespace e_grep.Gamereport
 
         public void resetSOG()
         {
-            this.shotsOnGoalTotal = this.shotsOnGoalPerOVT = this.shotsOnGoalPer4 = this.shotsOnGoalPer3 = this.shotsOnGoalPer2 = this.shotsOnGoalPer1 = 0;
+            this.shotsOnGoalTotal = this.shotsOnGoalGWS = this.shotsOnGoalPerOVT = this.shotsOnGoalPer4 = this.shotsOnGoalPer3 = this.shotsOnGoalPer2 = this.shotsOnGoalPer1 = 0;
         }
 
         public void resetFaceoffs()

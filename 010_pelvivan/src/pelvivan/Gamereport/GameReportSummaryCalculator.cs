@@ -89,7 +89,7 @@ namespace e_grep.Gamereport
 
                 for (int i = 12; i <= 98; i++)
                 {
-                    if (seconds - gamedata.periodNum * gamedata.periodLengthSec >= gamedata.overtimeLengthSec * (i - 10)) period++;
+                    if (seconds - gamedata.periodNum * gamedata.periodLengthSec >= gamedata.overtimeLengthSec * (i - 11)) period++;
                 }
                 // Without a shootout, time after the last overtime stays in that overtime.
                 if (!gamedata.hasGWS && period > 10 + gamedata.overtimeNum) period = 10 + gamedata.overtimeNum;
@@ -125,7 +125,7 @@ namespace e_grep.Gamereport
 
                 for (int i = 12; i <= 98; i++)
                 {
-                    if (seconds - gamedata.periodNum * gamedata.periodLengthSec >= gamedata.overtimeLengthSec * (i - 10)) period++;
+                    if (seconds - gamedata.periodNum * gamedata.periodLengthSec >= gamedata.overtimeLengthSec * (i - 11)) period++;
                 }
                 if (!gamedata.hasGWS && period > 10 + gamedata.overtimeNum) period = 10 + gamedata.overtimeNum;
             }

@@ -517,14 +517,13 @@ namespace pelvivan.Gamereport.V1
             xlist = game.SelectNodes("GKRecords/GKrecordB");
             foreach (XmlNode node in xlist.OfType<XmlNode>())
             {
-                // Unlike the GKrecordA branch, a missing or non-numeric goalkeeper or ga here
-                // throws InvalidOperationException from .Value, because ReadInt has no default in
-                // this call.
+                // As in the GKrecordA branch, a missing or non-numeric goalkeeper or ga here
+                // reads as 0.
                 clsGkRecord record = new clsGkRecord
                 {
-                    goalKeeper = ReadInt(node, "goalkeeper").Value,
+                    goalKeeper = ReadInt(node, "goalkeeper") ?? 0,
                     secondsPlayed = GameTime.FromMMSS(ReadString(node, "time")).Seconds,
-                    goalsAgainst = ReadInt(node, "ga").Value,
+                    goalsAgainst = ReadInt(node, "ga") ?? 0,
                     isHome = false
                 };
                 lst.Add(record);

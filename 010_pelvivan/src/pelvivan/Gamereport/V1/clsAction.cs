@@ -91,9 +91,9 @@ namespace pelvivan.Gamereport.V1
                 string cActionType = FormatActionType();
                 string cActionSubType = FormatShotType();
                 string isVideo = hasVideo ? "V" : " ";
-                // Column padding goes negative, and throws, if the type, subtype and score
+                // Column padding stays at zero if the type, subtype and score
                 // together exceed 15 characters.
-                int actionTypePadding = 15 - cActionType.Length - actiontype.Length - currentScore.Length; // determines how many spaces to display between an actiontype and its subtype
+                int actionTypePadding = Math.Max(0, 15 - cActionType.Length - actiontype.Length - (currentScore ?? "").Length); // determines how many spaces to display between an actiontype and its subtype
                 int actionSubtypePadding = 7 - cActionSubType.Length;
                 string inclPositions = withError ? "[inc.]" : "";
                 return ms2mmss(gametimeMS) + " " + idSTR + " " + isVideo + " " + teamID + direction + " " + actiontype + " " + cActionType + currentScore

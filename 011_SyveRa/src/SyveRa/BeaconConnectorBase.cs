@@ -146,6 +146,7 @@ namespace SyveRa
         stopLoop = true;
         loopThread.Join();
         loopThread = null;
+        stopLoop = false;
       }
     }
 

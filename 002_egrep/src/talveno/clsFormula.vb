@@ -175,7 +175,7 @@ Public Class clsFormula
             If secs - (periodNum * periodLengthSec) >= 0 Then period = 11
             For i As Integer = 12 To 98
 
-                If secs - (periodNum * periodLengthSec) >= ovtLengthSec * (i - 10) Then period += 1
+                If secs - (periodNum * periodLengthSec) >= ovtLengthSec * (i - 11) Then period += 1
             Next
 
             If hasGWS = False And period > (10 + ovtNum) Then period = 10 + ovtNum

@@ -168,7 +168,7 @@ namespace e_grep.Print
 
 				for (int i = 12; i <= 98; i++)
 				{
-					if (gameTime - gamedata.periodNum * gamedata.periodLengthSec >= gamedata.overtimeLengthSec * (i - 10))
+					if (gameTime - gamedata.periodNum * gamedata.periodLengthSec >= gamedata.overtimeLengthSec * (i - 11))
 						period++;
 				}
 

@@ -133,7 +133,7 @@ namespace pelvivan.Gamereport.V1
 
                 //Add number of OVT (since when overtime prolongs many we canŖt set single specific no of OVT)
                 for (int i = 12; i <= 98; ++i)
-                    if (seconds - gamedata.periodNum * gamedata.periodLengthSec >= gamedata.overtimeLengthSec * (i - 10))
+                    if (seconds - gamedata.periodNum * gamedata.periodLengthSec >= gamedata.overtimeLengthSec * (i - 11))
                         period++;
 
                 //If overtime has ended == direct to SO
@@ -183,7 +183,7 @@ namespace pelvivan.Gamereport.V1
 
                 //Add number of OVT (since when overtime prolongs many we canŖt set single specific no of OVT)
                 for (int i = 12; i <= 98; ++i)
-                    if (seconds - gamedata.periodNum * gamedata.periodLengthSec >= gamedata.overtimeLengthSec * (i - 10))
+                    if (seconds - gamedata.periodNum * gamedata.periodLengthSec >= gamedata.overtimeLengthSec * (i - 11))
                         period++;
 
                 //If overtime has ended == direct to SO

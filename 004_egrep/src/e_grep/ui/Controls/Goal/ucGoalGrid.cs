@@ -483,7 +483,7 @@ namespace e_grep.ui.Controls.Goal
                     // A match counts against both the local and the PELROMEX name. A flag is set only
                     // when the goal names list holds an entry with that PELROMEX code and a non-empty
                     // local name.
-                    if (tagMatch.Value.ToUpper() == info.local.ToUpper() || tagMatch.Value.ToUpper() == info.pelromex.ToUpper())
+                    if (tagMatch.Value.ToUpper() == info.local.ToUpper() || tagMatch.Value.ToUpper() == (info.pelromex ?? "").ToUpper())
                     {
                         if (info.pelromex == "AG")
                         {

@@ -654,13 +654,12 @@ namespace e_grep.Gamereport
 
             foreach (XmlNode node in nodes.OfType<XmlNode>())
             {
-                // Away records use .Value, so a missing or non-numeric goalkeeper or ga element
-                // throws, unlike the home records above.
+                // Away records default missing numbers to 0, like the home records above.
                 clsGkRecord record = new clsGkRecord()
                 {
-                    goalKeeper = ReadInt(node, "goalkeeper").Value,
+                    goalKeeper = ReadInt(node, "goalkeeper").GetValueOrDefault(),
                     secondsPlayed = GameTime.FromMMSS(ReadString(node, "time")).Seconds,
-                    goalsAgainst = ReadInt(node, "ga").Value,
+                    goalsAgainst = ReadInt(node, "ga").GetValueOrDefault(),
                     isHome = false
                 };
 

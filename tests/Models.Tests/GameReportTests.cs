@@ -34,6 +34,7 @@ namespace Models.Tests
     <penalty><time>0430</time><player>1</player><pim>2</pim><offence>HOOK</offence><start>0430</start><end>0512</end><extra5>1</extra5><extra6>X</extra6></penalty>
   </penaltiesB>
   <timeouta>1234</timeouta>
+  <GKRecords><GKrecordB><goalkeeper>1</goalkeeper><time>6000</time><ga></ga></GKrecordB></GKRecords>
 </game>";
 
         private static void AssertReportContent(CompleteGameReport gr)
@@ -56,9 +57,13 @@ namespace Models.Tests
             var scorer = gr.playersHome.GetPlayerByJersey("17");
             Assert.Equal(7, scorer.faceoffSuccess);
             Assert.Equal(12, scorer.faceoffOpp);
+            // no shots recorded stays null, not 0
+            Assert.Null(scorer.shotsOnGoal);
             var goalie = gr.playersAway.Single();
             Assert.False(goalie.isHomeTeam);
             Assert.Equal(new DateTime(1999, 3, 15), goalie.dateOfBirth);
+            // an away record with an empty ga reads as 0, as a home one does
+            Assert.Equal(0, gr.gkRecords.Single(r => !r.isHome && r.goalKeeper == 1).goalsAgainst);
 
             var goal = gr.goals.Single();
             Assert.True(goal.scoredByHomeTeam);

@@ -35,6 +35,23 @@ namespace egreplib.Tests
         }
     }
 
+    public class PeriodTests
+    {
+        /// <summary>
+        /// Three periods of 20 minutes and two overtimes of 5: the second overtime (12) starts at
+        /// 65:00, one overtime length after the first (11) at 60:00.
+        /// </summary>
+        [Fact]
+        public void SecondOvertimeStartsOneOvertimeLengthAfterTheFirst()
+        {
+            Assert.Equal(11, e_grep.Timing.PeriodCalcExtensions.GetPeriodFromGametime(3899, 3, 1200, 2, 300, false));
+            Assert.Equal(12, e_grep.Timing.PeriodCalcExtensions.GetPeriodFromGametime(3900, 3, 1200, 2, 300, false));
+            var gamedata = new CompleteGameReport().gamedata;
+            gamedata.periodNum = 3; gamedata.periodLengthSec = 1200; gamedata.overtimeNum = 2; gamedata.overtimeLengthSec = 300;
+            Assert.Equal(12, new GameReportSummaryCalculator().GetPeriodFromGametime(3900, gamedata));
+        }
+    }
+
     public class LiveSituationTests
     {
         private static LiveSituation NewLiveSituation()

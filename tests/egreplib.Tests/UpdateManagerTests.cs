@@ -75,6 +75,24 @@ namespace egreplib.Tests
             Assert.Single(errorChecks);
         }
 
+        /// <summary>
+        /// In the IJS design a 10-minute penalty becomes MISC with the entered offence as reason; a
+        /// second update of the same penalty, as the penalty grid sends it, keeps that reason.
+        /// </summary>
+        [Fact]
+        public void IjsMisconductKeepsItsReasonOnTheNextUpdate()
+        {
+            session.Settings.OUTPUT_DESIGN = "IJS";
+            session.PenaltyUpdateManager.AddPenalty(new PenaltyData { offender = 10, gametimeSec = 620, starttime = 620, penaltyLengthSeconds = 600, offence = "HOOK" });
+            clsPenalty penalty = Assert.Single(session.Data.Gamereport.penalties);
+
+            session.PenaltyUpdateManager.Update(penalty, new PenaltyData { offender = 10, gametimeSec = 620, starttime = 620, penaltyLengthSeconds = 600, offence = "HOOK" });
+            Assert.Equal("MISC;HOOK", penalty.penaltyType);
+
+            session.PenaltyUpdateManager.Update(penalty, new PenaltyData { offender = 11, gametimeSec = 620, starttime = 620, penaltyLengthSeconds = 600, offence = "MISC", offenceReason = "HOOK" });
+            Assert.Equal("MISC;HOOK", penalty.penaltyType);
+        }
+
         [Fact]
         public void RosterAddSkipsADuplicateAndKeepsTheSide()
         {

@@ -13,7 +13,7 @@ using Xunit;
 namespace LOSServer.Tests
 {
     /// <summary>
-    /// The online jobs of e_grep (issue 8) through 011's LOS6WebApi, as the program calls it, against the league server
+    /// The online jobs of e_grep through 011's LOS6WebApi, as the program calls it, against the league server
     /// stand-in started on a free loopback port for each test; the session is started from the shipped DEMO settings.
     /// </summary>
     public class LOS6WebApiTests : IDisposable

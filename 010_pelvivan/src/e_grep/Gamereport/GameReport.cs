@@ -416,12 +416,12 @@ namespace e_grep.Gamereport
             foreach (var result in shotResults)
             {
                 TeamRoster teamRoster = result.IsHome ? playersHome : playersAway;
-                var clsSinglePlayer = teamRoster.GetPlayerByJersey(result.JerseyNr);
+                var player = teamRoster.GetPlayerByJersey(result.JerseyNr);
                 // Results whose jersey is not on the roster are skipped.
-                if (clsSinglePlayer != null)
+                if (player != null)
                 {
-                    clsSinglePlayer.shotsAgainst = result.ShotsAgainst;
-                    clsSinglePlayer.goalsAgainst = result.GoalsAgainst;
+                    player.shotsAgainst = result.ShotsAgainst;
+                    player.goalsAgainst = result.GoalsAgainst;
                 }
             }
         }

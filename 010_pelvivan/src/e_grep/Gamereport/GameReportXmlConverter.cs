@@ -196,7 +196,7 @@ namespace e_grep.Gamereport
 
         private List<SupplementaryReport> ReadSupplementaryReports(XmlNode game)
         {
-            var gwss = new List<SupplementaryReport>();
+            var reports = new List<SupplementaryReport>();
             var nodes = game.SelectNodes("supplementaryReports/supplementaryReport");
             foreach (XmlNode node in nodes.OfType<XmlNode>())
             {
@@ -228,7 +228,7 @@ namespace e_grep.Gamereport
 
                     report.AffectedPersons = GetAffectedPersons(node);
 
-                    gwss.Add(report);
+                    reports.Add(report);
                 } else
                 {
                     var ssr = new SupplementaryReport
@@ -239,11 +239,11 @@ namespace e_grep.Gamereport
                     };
                     ssr.AffectedPersons = GetAffectedPersons(node);
 
-                    gwss.Add(ssr);
+                    reports.Add(ssr);
                 }
                 
             }
-            return gwss;
+            return reports;
         }
 
         private List<AffectedPerson> GetAffectedPersons(XmlNode node)

@@ -89,19 +89,18 @@ namespace ZallaRex
         }
 
         /// <summary>
-        /// sog holds the home team. Each period's shots are written as "home:away", for example
-        /// "12:9".
+        /// Each period's shots are written as "home:away", for example "12:9".
         /// </summary>
         private void WriteShotsOnGoal(XmlWriter writer, CompleteGameReport gr)
         {
-            var sog = gr.HomeTeam;
+            var home = gr.HomeTeam;
             var away = gr.AwayTeam;
             writer.WriteStartElement("shotsongoal");
-            WriteShotsOnGoalPeriod(writer, "1", sog.shotsOnGoalPer1, away.shotsOnGoalPer1);
-            WriteShotsOnGoalPeriod(writer, "2", sog.shotsOnGoalPer2, away.shotsOnGoalPer2);
-            WriteShotsOnGoalPeriod(writer, "3", sog.shotsOnGoalPer3, away.shotsOnGoalPer3);
-            WriteShotsOnGoalPeriod(writer, "OVT", sog.shotsOnGoalPerOVT, away.shotsOnGoalPerOVT);
-            WriteShotsOnGoalPeriod(writer, "GWS", sog.shotsOnGoalGWS, away.shotsOnGoalGWS);
+            WriteShotsOnGoalPeriod(writer, "1", home.shotsOnGoalPer1, away.shotsOnGoalPer1);
+            WriteShotsOnGoalPeriod(writer, "2", home.shotsOnGoalPer2, away.shotsOnGoalPer2);
+            WriteShotsOnGoalPeriod(writer, "3", home.shotsOnGoalPer3, away.shotsOnGoalPer3);
+            WriteShotsOnGoalPeriod(writer, "OVT", home.shotsOnGoalPerOVT, away.shotsOnGoalPerOVT);
+            WriteShotsOnGoalPeriod(writer, "GWS", home.shotsOnGoalGWS, away.shotsOnGoalGWS);
             writer.WriteEndElement();
         }
 

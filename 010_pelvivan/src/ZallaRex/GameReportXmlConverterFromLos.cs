@@ -381,11 +381,11 @@ namespace ZallaRex
 
         private void WriteTeamPlayers(XmlWriter writer, List<clsSinglePlayer> playerList) {
             foreach (var player in playerList) {
-                WriterSinglePlayer(writer, player);
+                WriteSinglePlayer(writer, player);
             }
         }
 
-        private void WriterSinglePlayer(XmlWriter writer, clsSinglePlayer player) {
+        private void WriteSinglePlayer(XmlWriter writer, clsSinglePlayer player) {
             writer.WriteStartElement("player");
             var extra1 = player.faceoffSuccess;
             // extra2 is faceoffOpp minus faceoffSuccess, or 0 when faceoffOpp is 0. Example: 12

@@ -992,11 +992,11 @@ namespace e_grep.Gamereport
         {
             foreach (var player in playerList)
             {
-                WriterSinglePlayer(writer, player);
+                WriteSinglePlayer(writer, player);
             }
         }
 
-        private void WriterSinglePlayer(XmlWriter writer, clsSinglePlayer player)
+        private void WriteSinglePlayer(XmlWriter writer, clsSinglePlayer player)
         {
             writer.WriteStartElement("player");
 

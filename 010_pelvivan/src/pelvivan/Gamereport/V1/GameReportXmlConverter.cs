@@ -818,11 +818,11 @@ namespace pelvivan.Gamereport.V1
         {
             foreach (var player in playerList)
             {
-                WriterSinglePlayer(writer, player);
+                WriteSinglePlayer(writer, player);
             }
         }
 
-        private void WriterSinglePlayer(XmlWriter writer, clsSinglePlayer player)
+        private void WriteSinglePlayer(XmlWriter writer, clsSinglePlayer player)
         {
             writer.WriteStartElement("player");
             int fosucc = player.faceoffSuccess ?? 0;

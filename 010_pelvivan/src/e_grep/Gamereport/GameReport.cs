@@ -687,7 +687,7 @@ namespace e_grep.Gamereport
 
             // The licence is pulled out before the first name is joined, so it does not end up in
             // the name.
-            result.goffNr = TryExctractNumber(splitted);
+            result.goffNr = TryExtractNumber(splitted);
 
             if (splitted.Count > 0)
             {
@@ -703,7 +703,7 @@ namespace e_grep.Gamereport
             var result = new clsGameOfficial() { personName = "", personFirstName = "", goffNr = "" };
             // The licence is extracted before the last name is picked. This way a leading "(123)"
             // is not taken as the name.
-            result.goffNr = TryExctractNumber(splitted);
+            result.goffNr = TryExtractNumber(splitted);
 
             if (splitted.Count > 0)
             {
@@ -723,7 +723,7 @@ namespace e_grep.Gamereport
         /// Scans from the end and removes only the last token that looks like a licence, mutating
         /// parts. Returns "" when none is found.
         /// </summary>
-        private string TryExctractNumber(List<string> parts)
+        private string TryExtractNumber(List<string> parts)
         {
             for (int i = parts.Count - 1; i >= 0; i--)
             {

@@ -40,12 +40,12 @@ namespace e_grep.ErrorCheck
             // repeat between teams.
             var homeMISC = gameReport.penalties.Where(w => w.penaltyType.Contains("MISC") && !w.penaltyType.Contains(";MISC") && w.isHomeTeam).GroupBy(g => g.offender, g => g);
 
-            foreach (var MPP in homeMISC)
+            foreach (var playerMisconducts in homeMISC)
             {
                 var count = 0;
                 // The first misconduct of each player is allowed; every later one is reported on
                 // its own penalty. Example: three misconducts give two results.
-                foreach (var penalty in MPP)
+                foreach (var penalty in playerMisconducts)
                 {
                     count++;
                     if (count > 1)
@@ -55,10 +55,10 @@ namespace e_grep.ErrorCheck
 
             var awayMISC = gameReport.penalties.Where(w => w.penaltyType.Contains("MISC") && !w.penaltyType.Contains(";MISC") && !w.isHomeTeam).GroupBy(g => g.offender, g => g);
 
-            foreach (var MPP in awayMISC)
+            foreach (var playerMisconducts in awayMISC)
             {
                 var count = 0;
-                foreach (var penalty in MPP)
+                foreach (var penalty in playerMisconducts)
                 {
                     count++;
                     if (count > 1)

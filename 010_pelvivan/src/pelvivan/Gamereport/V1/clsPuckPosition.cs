@@ -69,43 +69,43 @@ namespace pelvivan.Gamereport.V1
         [DataMemberAttribute]
         public string displayedtype 
         { get {
-            string aa = "";
+            string exitString = "";
             string timefrom = ms2mmss(timeBeginMS);
             // An end time of 0 is shown as still open.
             string timeto = (timeEndMS == 0) ? "--:--" : ms2mmss(timeEndMS);
             string diff =  (timeEndMS-timeBeginMS >= 0) ? ms2mmss(timeEndMS-timeBeginMS) : "--:--";
-            string p = "";
-            string dd = "";
+            string besetzung = "";
+            string play_direction = "";
             // Zone numbers count from the left, so this maps them to the home team's point of
             // view.
             if (homeTeamPlayedLeft)
             {
                 // Home attacks right: zone 0 is home defense and zone 2 is home offense.
-                dd = ">LEFT2right>";
-                if (zone == 0) p = "homeDEF";
-                if (zone == 1) p = "homeNEU";
-                if (zone == 2) p = "homeOFF";
-                if (exitZone == -1) aa = "";
-                if (zone == 0 && exitZone == 1) aa = ">NEUTRAL";
-                if (zone == 0 && exitZone == 2) aa = ">CLEARING";
-                if (zone == 1 && exitZone == 2) aa = ">ON ATTACK";
-                if (zone == 1 && exitZone == 0) aa = ">ON DEFENSE";
+                play_direction = ">LEFT2right>";
+                if (zone == 0) besetzung = "homeDEF";
+                if (zone == 1) besetzung = "homeNEU";
+                if (zone == 2) besetzung = "homeOFF";
+                if (exitZone == -1) exitString = "";
+                if (zone == 0 && exitZone == 1) exitString = ">NEUTRAL";
+                if (zone == 0 && exitZone == 2) exitString = ">CLEARING";
+                if (zone == 1 && exitZone == 2) exitString = ">ON ATTACK";
+                if (zone == 1 && exitZone == 0) exitString = ">ON DEFENSE";
             }
             else
             {
                 // Home attacks left: the zone meaning is reversed, so zone 0 is home offense.
-                dd = "<RIGHT2left<";
-                if (zone == 0) p = "homeOFF";
-                if (zone == 1) p = "homeNEU";
-                if (zone == 2) p = "homeDEF";
-                if (exitZone == -1) aa = "";
-                if (zone == 2 && exitZone == 1) aa = ">NEUTRAL";
-                if (zone == 2 && exitZone == 0) aa = ">CLEARING";
-                if (zone == 1 && exitZone == 0) aa = ">ON ATTACK";
-                if (zone == 1 && exitZone == 2) aa = ">ON DEFENSE";
+                play_direction = "<RIGHT2left<";
+                if (zone == 0) besetzung = "homeOFF";
+                if (zone == 1) besetzung = "homeNEU";
+                if (zone == 2) besetzung = "homeDEF";
+                if (exitZone == -1) exitString = "";
+                if (zone == 2 && exitZone == 1) exitString = ">NEUTRAL";
+                if (zone == 2 && exitZone == 0) exitString = ">CLEARING";
+                if (zone == 1 && exitZone == 0) exitString = ">ON ATTACK";
+                if (zone == 1 && exitZone == 2) exitString = ">ON DEFENSE";
             }
 
-            return timefrom + " " + timeto + " " + diff + " " + dd + " " + p + aa;
+            return timefrom + " " + timeto + " " + diff + " " + play_direction + " " + besetzung + exitString;
 
         }
         set { }

@@ -673,7 +673,7 @@ namespace e_grep.Gamereport
 			{
 				// The result has no separator, so 754 seconds gives "1234", meaning minutes 12 and
 				// seconds 34. A negative gametime such as the default -1 gives "00-01".
-				return ((int)(this.gametime / 60)).ToString("00") + (this.gametime % 60).ToString("00");
+				return (this.gametime / 60).ToString("00") + (this.gametime % 60).ToString("00");
 			}
 		}
 

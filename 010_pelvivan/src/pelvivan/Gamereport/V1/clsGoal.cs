@@ -136,7 +136,7 @@ namespace pelvivan.Gamereport.V1
             get
             {
                 // No separator: 125 seconds gives "0205". A -1 game time gives "00-1".
-                return ((int)gametime / 60).ToString("00") + ((int)gametime % 60).ToString("00");
+                return (gametime / 60).ToString("00") + (gametime % 60).ToString("00");
                 
             }
         }

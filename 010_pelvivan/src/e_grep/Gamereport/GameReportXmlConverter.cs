@@ -1553,7 +1553,7 @@ namespace e_grep.Gamereport
 
                                     // Regulation periods are one-based. Example: 1500 s with 1200
                                     // s periods gives floor(1.25) + 1 = 2.
-                                    return Convert.ToInt32(Math.Floor((decimal)(time / (decimal)gr.gamedata.periodLengthSec))) + 1;
+                                    return Convert.ToInt32(Math.Floor(time / (decimal)gr.gamedata.periodLengthSec)) + 1;
                                 }
 
                                 if (gr.gamedata.overtimeNum == 1 && gametime < (gr.gamedata.periodLengthSec * gr.gamedata.periodNum + gr.gamedata.overtimeLengthSec))

@@ -23,14 +23,13 @@ namespace e_grep
             {
                 // A new dictionary is built on each read, so callers can change it without
                 // affecting others.
-                Dictionary<int, string> lookup = new Dictionary<int, string>(){
+                return new Dictionary<int, string>(){
                     {0, "EQ"},
                     {1, "+1"},
                     {2, "+2"},
                     {-1, "-1"},
                     {-2, "-2"},
                 };
-                return lookup;
             }
         }
 
@@ -434,9 +433,7 @@ namespace e_grep
 
             sb.AppendLine("</body></html>");
 
-            string result = sb.ToString();
-
-            return result;
+            return sb.ToString();
         }
 
 

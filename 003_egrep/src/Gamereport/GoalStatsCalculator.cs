@@ -19,7 +19,7 @@ namespace e_grep.Gamereport
 							 where allowedShotSubActions.Contains(a.ActionSubType)
 							 select a).ToList();
 
-			var shotResults =
+			return
 				(from sa in shotActions
 				 let data = new
 				 {
@@ -37,7 +37,6 @@ namespace e_grep.Gamereport
 				 }
 				)
 				.ToList();
-			return shotResults;
 		}
 
 

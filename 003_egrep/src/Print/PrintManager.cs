@@ -105,13 +105,12 @@ namespace e_grep.Print
 			// die Zeilen davor dienen nur der besseren Anzeige im VisualStudio
 			string templateToCompile = PrintManager.PrepareForEgrep(template);
 
-			string result = engine.Parse(
+			return engine.Parse(
 				templateToCompile,
 				model,
 				null,
 				template
 				);
-			return result;
 		}
 
 		private static string PrepareForEgrep(string templateData)

@@ -787,7 +787,7 @@ namespace e_grep.Gamereport
             }
 
 
-            clsPenalty theNewPenalty = new clsPenalty()
+            return new clsPenalty()
             {
                 gametime = (int)(ReadGametimeMMSS(node, "time") ?? 0),
                 offender = ReadInt(node, "player") ?? -1,
@@ -799,8 +799,6 @@ namespace e_grep.Gamereport
                 isHomeTeam = isHome,
                 timestamp = timestamp
             };
-
-            return theNewPenalty;
         }
 
         #endregion
@@ -1338,9 +1336,7 @@ namespace e_grep.Gamereport
             // The lambda reuses its index parameter as the TryParse output, and unparsable entries
             // become 0. An empty element still gives one entry, so "" reads as [0] and "3;;5"
             // reads as [3,0,5].
-            int[] timeouts = timeoutString.Split(';').Select((s, i) => int.TryParse(s, out i) ? i : 0).ToArray();
-
-            return timeouts;
+            return timeoutString.Split(';').Select((s, i) => int.TryParse(s, out i) ? i : 0).ToArray();
         }
 
         private static string ReadString(XmlNode baseNode, string selector, string defaultValue = "")

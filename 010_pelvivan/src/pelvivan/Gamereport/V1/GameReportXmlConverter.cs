@@ -635,7 +635,7 @@ namespace pelvivan.Gamereport.V1
             {
                 penaltyType = String.Format("{0};{1}", ReadString(node, "offence"), ReadString(node, "extra6"));
             }
-            clsPenalty p = new clsPenalty()
+            return new clsPenalty()
             {
                 gametime = (int)(ReadGametimeMMSS(node, "time") ?? 0),
                 offender = ReadInt(node, "player") ?? -1,
@@ -647,7 +647,6 @@ namespace pelvivan.Gamereport.V1
                 isHomeTeam = isHome,
                 timestamp = date
             };
-            return p;
 
         }
 

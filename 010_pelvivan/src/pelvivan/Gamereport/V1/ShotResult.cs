@@ -40,8 +40,7 @@ namespace pelvivan.Gamereport.V1
             // The converter gets a null first argument and a placeholder creator name.
             GameReportXmlConverter converter = new GameReportXmlConverter(null, "<default creator>");
             XmlDocument doc = HDCryptTools.XmlLoader.LoadXmlDoc(xmlString, true, true);
-            var report = converter.ReadGameReport(doc);
-            return report;
+            return converter.ReadGameReport(doc);
         }
 
     }

@@ -252,7 +252,7 @@ namespace e_grep
             // Default ruleset: 3 periods of 1200 seconds and 1 overtime of 300 seconds, replaced
             // when a report loads.
             this.LiveSituation = new LiveSituation();
-            var rs = new GametimeRuleset(3, 1200, 1, 300);
+            var rs = GametimeRuleset.DefaultRuleset;
             this.LiveSituation.SetRuleset(rs);
             this.LiveSituation.LiveSituationChanged += HandleLiveSituationHasChanged;
             this.LiveSituation.LiveSituationChangeRejected += HandleLiveSituationChangeReject;

@@ -191,7 +191,7 @@ namespace e_grep
                 var penaltyMMSS = GameTime.SecToMMSS(entry.starttime,"");
                 // Any text after the first ';' in the penalty type is used as the reason of a new
                 // report.
-                var penaltyJNR = pentype.Length > 1 ? pentype[1] : "";
+                var penaltyReason = pentype.Length > 1 ? pentype[1] : "";
 
                 // build supplementary report 
                 //supplementary report name = "SCHV 17:00 #1 HOME"
@@ -214,7 +214,7 @@ namespace e_grep
                         {
                             ReportName = reportname,
                             Category = penalty,
-                            Reason = penaltyJNR
+                            Reason = penaltyReason
                         };
 
                         AffectedPerson ap = new AffectedPerson

@@ -269,19 +269,19 @@ namespace e_grep
             foreach (SupplementaryReport reportMatch in matchedSupplReports)
             {
 
-                var x = reportMatch.ReportName.Split(' ');
-                if (x.Count() == 4)
+                var nameParts = reportMatch.ReportName.Split(' ');
+                if (nameParts.Count() == 4)
                 {
-                    if (x[2].Contains("#"))
+                    if (nameParts[2].Contains("#"))
                     {
-                        GameTime timeSeconds = GameTime.FromMMSS(x[1]);
+                        GameTime timeSeconds = GameTime.FromMMSS(nameParts[1]);
 
                         // When there is no affected person the team is unknown, so nothing can
                         // match and the report is removed.
                         bool? ishome = (reportMatch.AffectedPersons?.Count > 0) ? reportMatch.AffectedPersons.First().IsHomeTeam: (bool?)null;
                         int jerseynr = 0;
                         // A number that cannot be parsed is left at 0.
-                        int.TryParse(x[2].Trim('#'), out jerseynr);
+                        int.TryParse(nameParts[2].Trim('#'), out jerseynr);
                        
                         var gamipenalty = report.penalties.Any(
                                   w => ((w.penaltyType.Contains("MATCH") || w.penaltyType.Contains("GAMI") || w.penaltyType.Contains("GA-MI")) &&

@@ -279,7 +279,7 @@ namespace e_grep.Gamereport
             {
                 var gkA = ReadInt(node, "gkA").GetValueOrDefault();
                 var gkB = ReadInt(node, "gkB").GetValueOrDefault();
-                var player = ReadInt(node, "playerA").GetValueOrDefault();
+                var playerA = ReadInt(node, "playerA").GetValueOrDefault();
                 var playerB = ReadInt(node, "playerB").GetValueOrDefault();
                 var score = ReadString(node, "gfga");
 
@@ -297,7 +297,7 @@ namespace e_grep.Gamereport
                 clsGameWinningShot theShot = new clsGameWinningShot()
                 {
                     gwsShotOrder = ReadInt(node, "shotOrder").GetValueOrDefault(),
-                    player = player > 0 ? player : playerB,
+                    player = playerA > 0 ? playerA : playerB,
                     goalie = gkA > 0 ? gkA : gkB,
                     isHomeTeam = gkB > 0,
                     hasScored = hasScored

@@ -44,15 +44,15 @@ namespace ZallaRex
 
             // StringWriter reports UTF-16 by default, so the XML declaration would say utf-16.
             // This subclass makes the returned text declare UTF-8, like the file.
-            using (var sb = new Utf8StringWriter())
+            using (var sw = new Utf8StringWriter())
             {
-                using (var xmlStringWriter = XmlWriter.Create(sb))
+                using (var xmlStringWriter = XmlWriter.Create(sw))
                 {
                     WriteXmlData(xmlStringWriter, gr);
                     xmlStringWriter.Flush();
                     xmlStringWriter.Close();
                 }
-                return sb.ToString();
+                return sw.ToString();
             }
         }
 

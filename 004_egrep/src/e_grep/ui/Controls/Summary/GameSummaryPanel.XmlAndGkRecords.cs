@@ -447,47 +447,47 @@ namespace e_grep.ui.Controls.Summary
             SetGkRecords(gkRecordsHome, gkRecordsAway);
         }
 
-        public void SetGameReport(CompleteGameReport calrafen)
+        public void SetGameReport(CompleteGameReport gameReport)
         {
             // The goalkeeper changes must be in the grid before the records are calculated,
             // because the calculation reads them back from it.
-            SetGkChanges(calrafen.gkChanges);
+            SetGkChanges(gameReport.gkChanges);
 
             CalculateAndSetGkRecords();
 
-            dgvGameSummary[2, 0].Value = calrafen.HomeTeam.shotsOnGoalPer1 + _separatorChar + calrafen.AwayTeam.shotsOnGoalPer1;
-            dgvGameSummary[2, 1].Value = calrafen.HomeTeam.shotsOnGoalPer2 + _separatorChar + calrafen.AwayTeam.shotsOnGoalPer2;
-            dgvGameSummary[2, 2].Value = calrafen.HomeTeam.shotsOnGoalPer3 + _separatorChar + calrafen.AwayTeam.shotsOnGoalPer3;
-            dgvGameSummary[2, 3].Value = calrafen.HomeTeam.shotsOnGoalPer4 + _separatorChar + calrafen.AwayTeam.shotsOnGoalPer4;
-            dgvGameSummary[2, 4].Value = calrafen.HomeTeam.shotsOnGoalPerOVT + _separatorChar + calrafen.AwayTeam.shotsOnGoalPerOVT;
-            dgvGameSummary[2, 5].Value = calrafen.HomeTeam.shotsOnGoalGWS + _separatorChar + calrafen.AwayTeam.shotsOnGoalGWS;
+            dgvGameSummary[2, 0].Value = gameReport.HomeTeam.shotsOnGoalPer1 + _separatorChar + gameReport.AwayTeam.shotsOnGoalPer1;
+            dgvGameSummary[2, 1].Value = gameReport.HomeTeam.shotsOnGoalPer2 + _separatorChar + gameReport.AwayTeam.shotsOnGoalPer2;
+            dgvGameSummary[2, 2].Value = gameReport.HomeTeam.shotsOnGoalPer3 + _separatorChar + gameReport.AwayTeam.shotsOnGoalPer3;
+            dgvGameSummary[2, 3].Value = gameReport.HomeTeam.shotsOnGoalPer4 + _separatorChar + gameReport.AwayTeam.shotsOnGoalPer4;
+            dgvGameSummary[2, 4].Value = gameReport.HomeTeam.shotsOnGoalPerOVT + _separatorChar + gameReport.AwayTeam.shotsOnGoalPerOVT;
+            dgvGameSummary[2, 5].Value = gameReport.HomeTeam.shotsOnGoalGWS + _separatorChar + gameReport.AwayTeam.shotsOnGoalGWS;
 
             // The flag is true when the period's shots cell reads 0 for both teams; the shots
             // cells must therefore be filled first and must not be null.
-            WriteGkSaveEntryToGridLine(calrafen.gkSaves.Where(x => x.period == "1").FirstOrDefault(),
+            WriteGkSaveEntryToGridLine(gameReport.gkSaves.Where(x => x.period == "1").FirstOrDefault(),
                                        0,
                                        dgvGameSummary[2, 0].Value.ToString() == "0" + _separatorChar + "0");
-            WriteGkSaveEntryToGridLine(calrafen.gkSaves.Where(x => x.period == "2").FirstOrDefault(),
+            WriteGkSaveEntryToGridLine(gameReport.gkSaves.Where(x => x.period == "2").FirstOrDefault(),
                                        1,
                                        dgvGameSummary[2, 1].Value.ToString() == "0" + _separatorChar + "0");
-            WriteGkSaveEntryToGridLine(calrafen.gkSaves.Where(x => x.period == "3").FirstOrDefault(),
+            WriteGkSaveEntryToGridLine(gameReport.gkSaves.Where(x => x.period == "3").FirstOrDefault(),
                                        2,
                                        dgvGameSummary[2, 2].Value.ToString() == "0" + _separatorChar + "0");
-            WriteGkSaveEntryToGridLine(calrafen.gkSaves.Where(x => x.period == "4").FirstOrDefault(),
+            WriteGkSaveEntryToGridLine(gameReport.gkSaves.Where(x => x.period == "4").FirstOrDefault(),
                                        3,
                                        dgvGameSummary[2, 3].Value.ToString() == "0" + _separatorChar + "0");
-            WriteGkSaveEntryToGridLine(calrafen.gkSaves.Where(x => x.period == "OVT").FirstOrDefault(),
+            WriteGkSaveEntryToGridLine(gameReport.gkSaves.Where(x => x.period == "OVT").FirstOrDefault(),
                                        4,
                                        dgvGameSummary[2, 4].Value.ToString() == "0" + _separatorChar + "0");
-            WriteGkSaveEntryToGridLine(calrafen.gkSaves.Where(x => x.period == "GWS").FirstOrDefault(),
+            WriteGkSaveEntryToGridLine(gameReport.gkSaves.Where(x => x.period == "GWS").FirstOrDefault(),
                                        5,
                                        dgvGameSummary[2, 5].Value.ToString() == "0" + _separatorChar + "0");
 
             // The sum row is recomputed after every period row has been written.
             CalcAndWriteGkSavesSum();
 
-            txtTOA.Text = GameTime.SecToMMSS(calrafen.HomeTeam.timeoutTakenAt);
-            txtTOB.Text = GameTime.SecToMMSS(calrafen.AwayTeam.timeoutTakenAt);
+            txtTOA.Text = GameTime.SecToMMSS(gameReport.HomeTeam.timeoutTakenAt);
+            txtTOB.Text = GameTime.SecToMMSS(gameReport.AwayTeam.timeoutTakenAt);
             // A stored timeout time of 0 is formatted as "0000" and shown as an empty box, meaning
             // no timeout was taken.
             if (txtTOA.Text == "0000")
@@ -497,10 +497,10 @@ namespace e_grep.ui.Controls.Summary
 
             // Later timeouts come from positions 1 and 2 of the array; a shorter array is treated
             // as 0 and therefore shows as empty.
-            txtTOA2.Text = GameTime.SecToMMSS(calrafen.HomeTeam.arrayOfTimeouts.Length > 1 ? calrafen.HomeTeam.arrayOfTimeouts[1] : 0);
-            txtTOB2.Text = GameTime.SecToMMSS(calrafen.AwayTeam.arrayOfTimeouts.Length > 1 ? calrafen.AwayTeam.arrayOfTimeouts[1] : 0);
-            txtTOA3.Text = GameTime.SecToMMSS(calrafen.HomeTeam.arrayOfTimeouts.Length > 2 ? calrafen.HomeTeam.arrayOfTimeouts[2] : 0);
-            txtTOB3.Text = GameTime.SecToMMSS(calrafen.AwayTeam.arrayOfTimeouts.Length > 2 ? calrafen.AwayTeam.arrayOfTimeouts[2] : 0);
+            txtTOA2.Text = GameTime.SecToMMSS(gameReport.HomeTeam.arrayOfTimeouts.Length > 1 ? gameReport.HomeTeam.arrayOfTimeouts[1] : 0);
+            txtTOB2.Text = GameTime.SecToMMSS(gameReport.AwayTeam.arrayOfTimeouts.Length > 1 ? gameReport.AwayTeam.arrayOfTimeouts[1] : 0);
+            txtTOA3.Text = GameTime.SecToMMSS(gameReport.HomeTeam.arrayOfTimeouts.Length > 2 ? gameReport.HomeTeam.arrayOfTimeouts[2] : 0);
+            txtTOB3.Text = GameTime.SecToMMSS(gameReport.AwayTeam.arrayOfTimeouts.Length > 2 ? gameReport.AwayTeam.arrayOfTimeouts[2] : 0);
             if (txtTOA2.Text == "0000")
                 txtTOA2.Text = "";
             if (txtTOB2.Text == "0000")

@@ -21,9 +21,9 @@ namespace SyveRa
 {
     public partial class GameReportUploadForm : Form
     {
-        private CompleteGameReport _calrafen;
+        private CompleteGameReport _gameReport;
 
-        private string _calrafenXML;
+        private string _gameReportXml;
         private int _myGameId;
         private string _livetime;
         private string _currentUser;
@@ -72,9 +72,9 @@ namespace SyveRa
         {
             _langdata = Language.Current;
 
-            _calrafen = savedata;
+            _gameReport = savedata;
             _egrepVersion = savedata.gamedata.createdBy;
-            _calrafenXML = xmlstring;
+            _gameReportXml = xmlstring;
             _errorList = errorList;
             _userConfirmsErrors = userConfirmsErrors;
             _myGameId = savedata.gamedata.gameid;
@@ -255,7 +255,7 @@ namespace SyveRa
             // serializes to "null".
             if (!_userConfirmsErrors) _errorList = null;
 
-            string data = DoLiveScoring(_calrafen.gamedata.gameid, _calrafenXML, 3, _errorList, txtBlueConfirmation.Text, txtRedConfirmation.Text);
+            string data = DoLiveScoring(_gameReport.gamedata.gameid, _gameReportXml, 3, _errorList, txtBlueConfirmation.Text, txtRedConfirmation.Text);
 
             _showGameReportAfterClose = false;
 

@@ -81,8 +81,8 @@ namespace SyveRa
             _livetime = livetime;
             _currentUser = user;
 
-            var rteamid = Convert.ToInt32(savedata.HomeTeam.teamid);
-            var rlagid = Convert.ToInt32(savedata.AwayTeam.teamid);
+            var homeTeamId = Convert.ToInt32(savedata.HomeTeam.teamid);
+            var awayTeamId = Convert.ToInt32(savedata.AwayTeam.teamid);
 
             lblHeader.Text = Language.Current["59"];
             lblGameNameHeader.Text = Language.Current["65"];
@@ -103,7 +103,7 @@ namespace SyveRa
                 try
                 {
                     var data = wc.DownloadString(string.Format("{0}/CheckGameOkStatusBeforeUpload?gameId={1}&homeId={2}&awayId={3}",
-                        losConnectionData.ApiServerUrlPrefix, _myGameId, rteamid, rlagid));
+                        losConnectionData.ApiServerUrlPrefix, _myGameId, homeTeamId, awayTeamId));
 
                     EgrepUploadPreCheckData rd = JsonConvert.DeserializeObject<EgrepUploadPreCheckData>(data);
 

@@ -207,13 +207,13 @@ namespace SyveRa
                         // A drawn score is allowed only when the server reports no overtimes and
                         // no shootout shots. For example, 3:3 with NumberOfOvertimes 1 disables
                         // upload, while 3:3 with neither passes.
-                        var heVsShe = true;
-                        if (rd.NumberOfOvertimes > 0 || rd.NumberOfShootoutShots > 0) heVsShe = false;
+                        var drawAllowed = true;
+                        if (rd.NumberOfOvertimes > 0 || rd.NumberOfShootoutShots > 0) drawAllowed = false;
 
                         int hg = savedata.goals.Where(g => g.scoredByHomeTeam).Count();
                         int ag = savedata.goals.Where(g => !g.scoredByHomeTeam).Count();
 
-                        if (hg == ag && !heVsShe)
+                        if (hg == ag && !drawAllowed)
                         {
                             AddLog($"{_langdata["590"]} {hg}:{ag} {_langdata["591"]}");
                             btnUpload.Enabled = false;

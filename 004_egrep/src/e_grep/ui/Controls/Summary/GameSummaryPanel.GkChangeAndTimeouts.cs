@@ -123,18 +123,18 @@ namespace e_grep.ui.Controls.Summary
 
 
             // line 1 goalkeeper home
-            string gk1h = roster.HomePlayers.Where(x => x.JerseyNumberInt > 0 && x.LineupLine == 1 && x.positionAsString == "G").Select(x => x.playerJerseyNr).FirstOrDefault();
+            string gkHome1 = roster.HomePlayers.Where(x => x.JerseyNumberInt > 0 && x.LineupLine == 1 && x.positionAsString == "G").Select(x => x.playerJerseyNr).FirstOrDefault();
             // line 2 goalkeeper home
-            string gk1a = roster.HomePlayers.Where(x => x.JerseyNumberInt > 0 && x.LineupLine == 2 && x.positionAsString == "G").Select(x => x.playerJerseyNr).FirstOrDefault();
+            string gkHome2 = roster.HomePlayers.Where(x => x.JerseyNumberInt > 0 && x.LineupLine == 2 && x.positionAsString == "G").Select(x => x.playerJerseyNr).FirstOrDefault();
             // line 3 goalkeeper home
-            string gk1e = roster.HomePlayers.Where(x => x.JerseyNumberInt > 0 && x.LineupLine == 3 && x.positionAsString == "G").Select(x => x.playerJerseyNr).FirstOrDefault();
+            string gkHomeE = roster.HomePlayers.Where(x => x.JerseyNumberInt > 0 && x.LineupLine == 3 && x.positionAsString == "G").Select(x => x.playerJerseyNr).FirstOrDefault();
 
             // line 1 goalkeeper away
-            string gk2h = roster.AwayPlayers.Where(x => x.JerseyNumberInt > 0 && x.LineupLine == 1 && x.positionAsString == "G").Select(x => x.playerJerseyNr).FirstOrDefault();
+            string gkAway1 = roster.AwayPlayers.Where(x => x.JerseyNumberInt > 0 && x.LineupLine == 1 && x.positionAsString == "G").Select(x => x.playerJerseyNr).FirstOrDefault();
             // line 2 goalkeeper away
-            string gk2a = roster.AwayPlayers.Where(x => x.JerseyNumberInt > 0 && x.LineupLine == 2 && x.positionAsString == "G").Select(x => x.playerJerseyNr).FirstOrDefault();
+            string gkAway2 = roster.AwayPlayers.Where(x => x.JerseyNumberInt > 0 && x.LineupLine == 2 && x.positionAsString == "G").Select(x => x.playerJerseyNr).FirstOrDefault();
             // line 3 goalkeeper away
-            string gk2e = roster.AwayPlayers.Where(x => x.JerseyNumberInt > 0 && x.LineupLine == 3 && x.positionAsString == "G").Select(x => x.playerJerseyNr).FirstOrDefault();
+            string gkAwayE = roster.AwayPlayers.Where(x => x.JerseyNumberInt > 0 && x.LineupLine == 3 && x.positionAsString == "G").Select(x => x.playerJerseyNr).FirstOrDefault();
 
             // Only changes strictly before the requested second count, so a change logged at
             // exactly that second still reports the goalkeeper who was in goal before it. Newest
@@ -183,12 +183,12 @@ namespace e_grep.ui.Controls.Summary
             e.DataPackage = new GoalkeeperChangeDataPackage
             {
                 GametimeMMSS = e.Gametime.MMSS,
-                GkHome1 = gk1h,
-                GkHome2 = gk1a,
-                GkHomeE = gk1e,
-                GkAway1 = gk2h,
-                GkAway2 = gk2a,
-                GkAwayE = gk2e,
+                GkHome1 = gkHome1,
+                GkHome2 = gkHome2,
+                GkHomeE = gkHomeE,
+                GkAway1 = gkAway1,
+                GkAway2 = gkAway2,
+                GkAwayE = gkAwayE,
                 Title = langData["80"],
                 ShotsOnGoalHome = (int)numSogHome.Value,
                 ShotsOnGoalAway = (int)numSogAway.Value,
@@ -216,18 +216,18 @@ namespace e_grep.ui.Controls.Summary
 
 
             // line 1 goalkeeper home
-            string gk1h = roster.HomePlayers.Where(x => x.JerseyNumberInt > 0 && x.LineupLine == 1 && x.positionAsString == "G").Select(x => x.playerJerseyNr).FirstOrDefault();
+            string gkHome1 = roster.HomePlayers.Where(x => x.JerseyNumberInt > 0 && x.LineupLine == 1 && x.positionAsString == "G").Select(x => x.playerJerseyNr).FirstOrDefault();
             // line 2 goalkeeper home
-            string gk1a = roster.HomePlayers.Where(x => x.JerseyNumberInt > 0 && x.LineupLine == 2 && x.positionAsString == "G").Select(x => x.playerJerseyNr).FirstOrDefault();
+            string gkHome2 = roster.HomePlayers.Where(x => x.JerseyNumberInt > 0 && x.LineupLine == 2 && x.positionAsString == "G").Select(x => x.playerJerseyNr).FirstOrDefault();
             // line 3 goalkeeper home
-            string gk1e = roster.HomePlayers.Where(x => x.JerseyNumberInt > 0 && x.LineupLine == 3 && x.positionAsString == "G").Select(x => x.playerJerseyNr).FirstOrDefault();
+            string gkHomeE = roster.HomePlayers.Where(x => x.JerseyNumberInt > 0 && x.LineupLine == 3 && x.positionAsString == "G").Select(x => x.playerJerseyNr).FirstOrDefault();
 
             // line 1 goalkeeper away
-            string gk2h = roster.AwayPlayers.Where(x => x.JerseyNumberInt > 0 && x.LineupLine == 1 && x.positionAsString == "G").Select(x => x.playerJerseyNr).FirstOrDefault();
+            string gkAway1 = roster.AwayPlayers.Where(x => x.JerseyNumberInt > 0 && x.LineupLine == 1 && x.positionAsString == "G").Select(x => x.playerJerseyNr).FirstOrDefault();
             // line 2 goalkeeper away
-            string gk2a = roster.AwayPlayers.Where(x => x.JerseyNumberInt > 0 && x.LineupLine == 2 && x.positionAsString == "G").Select(x => x.playerJerseyNr).FirstOrDefault();
+            string gkAway2 = roster.AwayPlayers.Where(x => x.JerseyNumberInt > 0 && x.LineupLine == 2 && x.positionAsString == "G").Select(x => x.playerJerseyNr).FirstOrDefault();
             // line 3 goalkeeper away
-            string gk2e = roster.AwayPlayers.Where(x => x.JerseyNumberInt > 0 && x.LineupLine == 3 && x.positionAsString == "G").Select(x => x.playerJerseyNr).FirstOrDefault();
+            string gkAwayE = roster.AwayPlayers.Where(x => x.JerseyNumberInt > 0 && x.LineupLine == 3 && x.positionAsString == "G").Select(x => x.playerJerseyNr).FirstOrDefault();
 
             // Same strict-before rule as the event handler, so both report the same goalkeepers on
             // ice for the same time.
@@ -265,12 +265,12 @@ namespace e_grep.ui.Controls.Summary
             GoalkeeperChangeDataPackage gk = new GoalkeeperChangeDataPackage
             {
                 GametimeMMSS = requestedGametime.MMSS,
-                GkHome1 = gk1h,
-                GkHome2 = gk1a,
-                GkHomeE = gk1e,
-                GkAway1 = gk2h,
-                GkAway2 = gk2a,
-                GkAwayE = gk2e,
+                GkHome1 = gkHome1,
+                GkHome2 = gkHome2,
+                GkHomeE = gkHomeE,
+                GkAway1 = gkAway1,
+                GkAway2 = gkAway2,
+                GkAwayE = gkAwayE,
                 Title = langData["80"],
                 ShotsOnGoalHome = (int)numSogHome.Value,
                 ShotsOnGoalAway = (int)numSogAway.Value,

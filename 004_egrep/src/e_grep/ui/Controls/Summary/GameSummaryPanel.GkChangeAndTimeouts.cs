@@ -262,7 +262,7 @@ namespace e_grep.ui.Controls.Summary
             int currentPeriod = settings.GetPeriodFromGametime(requestedGametime);
             List<GoalkeeperInfo> gkInThisPeriod = CalculateAllGoalkeepersInThisPeriod(currentPeriod);
 
-            GoalkeeperChangeDataPackage gk = new GoalkeeperChangeDataPackage
+            return new GoalkeeperChangeDataPackage
             {
                 GametimeMMSS = requestedGametime.MMSS,
                 GkHome1 = gkHome1,
@@ -284,8 +284,6 @@ namespace e_grep.ui.Controls.Summary
                 Goals = RaiseFetchGoalsAndPenalties().Goals,
                 GoalsAgainstInThisPeriod = gkInThisPeriod.Select(l => l.GoalsAgainst).ToList<int>()
             };
-
-            return gk;
 
         }
 

@@ -418,8 +418,7 @@ namespace e_grep.ui.Controls.Summary
             }
 
             // Returns the stored set itself, not a copy.
-            var ret = calcForHome ? goaliesAtHomePerPeriod[arrayPeriod] : goaliesAtAwayPerPeriod[arrayPeriod];
-            return ret;
+            return calcForHome ? goaliesAtHomePerPeriod[arrayPeriod] : goaliesAtAwayPerPeriod[arrayPeriod];
         }
 
         private GoalkeepersOnIcePerPeriodObject GetGoalkeepersOnIcePerPeriodData(bool calcForHome, int period)

@@ -477,11 +477,11 @@ namespace e_grep.ui.Controls.Goal
             // gives 1200, and OVT_LENGTH 5 gives 300.
             e_grep.Gamereport.GametimeRuleset gametimerules = new e_grep.Gamereport.GametimeRuleset(e_grep.Session.Current.Settings.PERIOD_NUM, e_grep.Session.Current.Settings.PERIOD_LENGTH * 60 + e_grep.Session.Current.Settings.PERIOD_LENGTH_ADDSEC, e_grep.Session.Current.Settings.OVT_NUM, e_grep.Session.Current.Settings.OVT_LENGTH * 60);
             e_grep.Gamereport.GametimeConverter converter = new e_grep.Gamereport.GametimeConverter(gametimerules);
-            string downCountingMMSS = e_grep.Gamereport.GameTime.SecToMMSS(converter.RelativeTimeOf(e_grep.Session.Current.LiveSituation.Gametime), "");
-            string upCountingMMSS = e_grep.Gamereport.GameTime.SecToMMSS(converter.DownCountingTimeOf(e_grep.Session.Current.LiveSituation.Gametime), "");
+            string relativeUpcountMMSS = e_grep.Gamereport.GameTime.SecToMMSS(converter.RelativeTimeOf(e_grep.Session.Current.LiveSituation.Gametime), "");
+            string relativeDowncountMMSS = e_grep.Gamereport.GameTime.SecToMMSS(converter.DownCountingTimeOf(e_grep.Session.Current.LiveSituation.Gametime), "");
             // When SETT_TIME_UPCOUNT is set, the suggestion is the RelativeTimeOf value, otherwise
-            // the DownCountingTimeOf value. The local names follow neither rule.
-            string suggestedValueMMSS = e_grep.Session.Current.Settings.SETT_TIME_UPCOUNT ? downCountingMMSS : upCountingMMSS;
+            // the DownCountingTimeOf value.
+            string suggestedValueMMSS = e_grep.Session.Current.Settings.SETT_TIME_UPCOUNT ? relativeUpcountMMSS : relativeDowncountMMSS;
 
             // A relative time already typed takes precedence over the live suggestion.
             tif.SetFormValues(string.IsNullOrEmpty(this.txtGametime.Text) ? suggestedValueMMSS : this.txtGametime.Text);

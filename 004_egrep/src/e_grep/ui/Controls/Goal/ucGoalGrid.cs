@@ -541,7 +541,7 @@ namespace e_grep.ui.Controls.Goal
             string pattern2remove;
             if (timeMatch.Success)
             {
-                _gametimeRelative = (string)timeMatch.Value;
+                _gametimeRelative = timeMatch.Value;
                 _gametimeAbsolute = string.Empty;
                 // Only that first run is cut out, and the player search sees the rest. A player
                 // number written against the time without a space becomes part of the time.

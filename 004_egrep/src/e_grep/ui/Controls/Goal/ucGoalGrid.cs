@@ -538,18 +538,18 @@ namespace e_grep.ui.Controls.Goal
             // Only the first run of three to five digits is taken as the time. In "7 1530 12" that
             // is "1530".
             Match timeMatch = Regex.Match(eingabeGamestrengthTags, threeDigitTimePattern);
-            string pattern2remove;
+            string eingabeWithoutTime;
             if (timeMatch.Success)
             {
                 _gametimeRelative = timeMatch.Value;
                 _gametimeAbsolute = string.Empty;
                 // Only that first run is cut out, and the player search sees the rest. A player
                 // number written against the time without a space becomes part of the time.
-                pattern2remove = eingabeGamestrengthTags.Remove(timeMatch.Index, timeMatch.Value.Length);
+                eingabeWithoutTime = eingabeGamestrengthTags.Remove(timeMatch.Index, timeMatch.Value.Length);
             }
             else
             {
-                pattern2remove = eingabeGamestrengthTags;
+                eingabeWithoutTime = eingabeGamestrengthTags;
             }
 
             // Fourth pattern: Recognize players e.g. 7 A1 A2
@@ -557,7 +557,7 @@ namespace e_grep.ui.Controls.Goal
             // Runs of one or two digits are taken in order as scorer, first assist and second
             // assist, and further ones are ignored. A longer run splits into two-digit pieces, so
             // "123" gives 12 and 3.
-            var numberMatches = Regex.Matches(pattern2remove, twoDigitNumberPattern);
+            var numberMatches = Regex.Matches(eingabeWithoutTime, twoDigitNumberPattern);
 
             _scorer = numberMatches.Count > 0 ? numberMatches[0].Value : string.Empty;
             _firstAssist = numberMatches.Count > 1 ? numberMatches[1].Value : string.Empty;
@@ -592,7 +592,7 @@ namespace e_grep.ui.Controls.Goal
 
             string pattern5 = @"\#|\?";
             // A "#" or "?" anywhere marks an entry to be completed in the wizard.
-            if (Regex.Match(pattern2remove, pattern5).Success)
+            if (Regex.Match(eingabeWithoutTime, pattern5).Success)
             {
                 needsGoalWizard = true;
             }

@@ -281,14 +281,14 @@ namespace e_grep.ui.Controls.Penalty
                 var pelromexNames = _session.PELROMEXNames.Penalties.Where(w => !string.IsNullOrEmpty(w.pelromex)).Select(s => s.pelromex ?? "").ToList(); //PELROMEX Shortnames
                 var localName = _session.PELROMEXNames.Penalties.Where(w => !string.IsNullOrEmpty(w.local)).Select(s => s.local ?? "").ToList(); // Loaclnames
 
-                Dictionary<string, string> shorEngNames = new Dictionary<string, string>();
+                Dictionary<string, string> shortNamesByLocalName = new Dictionary<string, string>();
                 foreach (var local in localName)
                 {
                     // The first entry per local name supplies the PELROMEX name; later names equal
                     // after upper-casing are dropped. Keys are upper-case so the case-insensitive
                     // match can be looked up.
                     string pelromex = _session.PELROMEXNames.Penalties.Where(w => w.local == local).First().pelromex;
-                    if (!shorEngNames.ContainsKey(local.ToUpper())) shorEngNames.Add(local.ToUpper(), (pelromex ?? "").ToUpper());
+                    if (!shortNamesByLocalName.ContainsKey(local.ToUpper())) shortNamesByLocalName.Add(local.ToUpper(), (pelromex ?? "").ToUpper());
                 }
 
 
@@ -310,7 +310,7 @@ namespace e_grep.ui.Controls.Penalty
                 }
                 else if (matchTypeOfPenaltyLocal.Success)
                 {
-                    _penalty = shorEngNames[matchTypeOfPenaltyLocal.Value.ToUpper()];
+                    _penalty = shortNamesByLocalName[matchTypeOfPenaltyLocal.Value.ToUpper()];
                     expInput = Regex.Replace(eingabe, regexLocalName, String.Empty, RegexOptions.IgnoreCase);
                 }
 

@@ -601,10 +601,10 @@ namespace e_grep.ui.Controls.Penalty
                 f.SetupMultiLanguage();
                 // Up-count shows RelativeTimeOf, count-down shows DownCountingTimeOf of the cell
                 // value.
-                var absoluteTime = GameTime.SecToMMSS(tc.RelativeTimeOf(GameTime.FromMMSS(dgvPenalties.CurrentCell.Value.ToString())));
+                var upCountTime = GameTime.SecToMMSS(tc.RelativeTimeOf(GameTime.FromMMSS(dgvPenalties.CurrentCell.Value.ToString())));
                 var downCountTime = GameTime.SecToMMSS(tc.DownCountingTimeOf(GameTime.FromMMSS(dgvPenalties.CurrentCell.Value.ToString())));
 
-                string currentGameTime = Session.Current.Settings.SETT_TIME_UPCOUNT ? absoluteTime : downCountTime;
+                string currentGameTime = Session.Current.Settings.SETT_TIME_UPCOUNT ? upCountTime : downCountTime;
                 f.SetFormValues(currentGameTime);
                 f.ShowDialog();
 

@@ -480,8 +480,8 @@ namespace e_grep.ui
         public void SetEasyRefGoff(EasyRefGameOfficialData data, string jobname, string panelname)
         {
             // If a job name repeats, only the first match is used.
-            var sr1 = data.Data.Where(x => x.Jobname == jobname).FirstOrDefault();
-            if (sr1 != null)
+            var jobEntry = data.Data.Where(x => x.Jobname == jobname).FirstOrDefault();
+            if (jobEntry != null)
             {
                 // Panels are found by their Tag, so DrawInterface must have run first. Otherwise
                 // nothing is written, although ValidateChildren still runs.
@@ -491,14 +491,14 @@ namespace e_grep.ui
                     var textbox = panel.Controls.OfType<TextBox>().Where(x => x.Tag != null && x.Tag.ToString() == panelname).FirstOrDefault();
                     if (textbox != null)
                     {
-                        textbox.Text = $"{sr1.Lastname}, {sr1.Firstname}";
+                        textbox.Text = $"{jobEntry.Lastname}, {jobEntry.Firstname}";
                         // The old entry is replaced by a fresh object, so any goffNr or nation it
                         // held is dropped, not merged.
                         clsGameOfficial go = new clsGameOfficial
                         {
                             functionName = panelname,
-                            personName = sr1.Lastname,
-                            personFirstName = sr1.Firstname
+                            personName = jobEntry.Lastname,
+                            personFirstName = jobEntry.Firstname
                         };
                         var go1 = gameOfficials.Where(x => x.functionName == panelname).FirstOrDefault();
                         if (go1 != null)

@@ -214,9 +214,9 @@ namespace e_grep.ui
                 };
             // Only empty-net goals are counted, and only those that fall in the same period as the
             // entered change time.
-            IEnumerable<clsGoal> goalsInThisPeriodEML = gdp.Goals.Where(g => g.isEmptyNet && settings.GetPeriodFromGametime(g.GameTimeMMSS) == period);
-            IEnumerable<clsGoal> goalsAgainstHomeIn_EN_SO_PS_Lists = goalsInThisPeriodEML.Where(g => !g.scoredByHomeTeam);
-            IEnumerable<clsGoal> goalsAgainstAwayIn_EN_SO_PS_Lists = goalsInThisPeriodEML.Where(g => g.scoredByHomeTeam);
+            IEnumerable<clsGoal> emptyNetGoalsInThisPeriod = gdp.Goals.Where(g => g.isEmptyNet && settings.GetPeriodFromGametime(g.GameTimeMMSS) == period);
+            IEnumerable<clsGoal> emptyNetGoalsAgainstHome = emptyNetGoalsInThisPeriod.Where(g => !g.scoredByHomeTeam);
+            IEnumerable<clsGoal> emptyNetGoalsAgainstAway = emptyNetGoalsInThisPeriod.Where(g => g.scoredByHomeTeam);
             List<GoalkeeperInfo> gkInfo = new List<GoalkeeperInfo>();
             clsSinglePlayer pHome = gdp.PlayersHome.Where(p => p.playerJerseyNr == gdp.GoalkeeperOnIceHome).FirstOrDefault();
             GoalKeeperHierarchy hierarchyHome;
@@ -252,7 +252,7 @@ namespace e_grep.ui
             // empty-net goals against home in this period, minus saves and goals already booked to
             // the other home goalkeepers. For example, 20 shots, 1 empty-net goal, 5 other saves
             // and 2 other goals gives 12. The result can be negative.
-            int savesCalculatedHome = (int)(numSogAway.Value - goalsAgainstHomeIn_EN_SO_PS_Lists.Count() - savesOfOtherGkHome - goalsAgainstOtherGkHome);
+            int savesCalculatedHome = (int)(numSogAway.Value - emptyNetGoalsAgainstHome.Count() - savesOfOtherGkHome - goalsAgainstOtherGkHome);
             lblSavesHome.Text = savesCalculatedHome.ToString();
             // Goalkeeper is left null when nobody on ice was found, no new goalkeeper was entered,
             // or the entered number equals the one on ice. Callers can therefore read a null
@@ -300,7 +300,7 @@ namespace e_grep.ui
 
             // This mirrors the home formula: the away goalkeeper faces the home team's shots, so
             // numSogHome is used here.
-            int savesCalculatedAway = (int)(numSogHome.Value - goalsAgainstAwayIn_EN_SO_PS_Lists.Count() - savesOfOtherGkAway - goalsAgainstOtherGkAway);
+            int savesCalculatedAway = (int)(numSogHome.Value - emptyNetGoalsAgainstAway.Count() - savesOfOtherGkAway - goalsAgainstOtherGkAway);
             lblSavesAway.Text = savesCalculatedAway.ToString();
             _lastGoalkeeperAway = (pAway == null || String.IsNullOrEmpty(txtGoalkeeperAway.Text) || pAway.playerJerseyNr == txtGoalkeeperAway.Text) ?
                                       new GoalkeeperInfo

@@ -206,8 +206,7 @@ namespace e_grep.ui
             if (timer == null) return;
             TIMER_TICK++;
             if (TIMER_TICK > TIMER_TICK_MAXIMUM) TIMER_TICK = TIMER_TICK_MAXIMUM;
-            int x = (TIMER_TICK_MAXIMUM - TIMER_TICK);
-            proProgress.Value = x;
+            proProgress.Value = TIMER_TICK_MAXIMUM - TIMER_TICK;
 
             if (TIMER_TICK >= TIMER_TICK_MAXIMUM)
             {

@@ -48,8 +48,7 @@ namespace SyveRa
         public List<string> GetValues() {
             // The order is server, port, username, password, action. Until a connect button is
             // pressed, the first four stay "", "0", "", "".
-            List<string> a = new List<string> { _serverName, _portNr.ToString(), _myUsername, _beaconPassword, _resultingAction };
-            return a;
+            return new List<string> { _serverName, _portNr.ToString(), _myUsername, _beaconPassword, _resultingAction };
         }
 
         private void btnConnect_Click(object sender, EventArgs e)

@@ -106,12 +106,12 @@ namespace e_grep.ui
 
             // With separator ":" the string "12:9" gives home 12 and away 9. A missing part,
             // non-numeric text or a value above 999 lands in the catch and sets both totals to 0.
-            string[] sottl = sogString.Split(SETT_SEPARATOR_CHAR[0]);
+            string[] sogTotals = sogString.Split(SETT_SEPARATOR_CHAR[0]);
 
             try
             {
-                numSogHome.Value = Convert.ToInt32(sottl[0]);
-                numSogAway.Value = Convert.ToInt32(sottl[1]);
+                numSogHome.Value = Convert.ToInt32(sogTotals[0]);
+                numSogAway.Value = Convert.ToInt32(sogTotals[1]);
             }
             catch
             {

@@ -503,9 +503,9 @@ namespace e_grep.ui.Controls.Summary
             var eh = FetchRosters;
             if (eh != null)
             {
-                var FWE = new FetchRostersEventArgs();
-                eh.Invoke(this, FWE);
-                return FWE;
+                var args = new FetchRostersEventArgs();
+                eh.Invoke(this, args);
+                return args;
             }
             else
             {
@@ -519,10 +519,10 @@ namespace e_grep.ui.Controls.Summary
             var eh = ChangeLivetime;
             if (eh != null)
             {
-                var FWE = new ChangeLivetimeEventArgs();
-                FWE.Gametime = gametime;
-                eh.Invoke(this, FWE);
-                return FWE;
+                var args = new ChangeLivetimeEventArgs();
+                args.Gametime = gametime;
+                eh.Invoke(this, args);
+                return args;
             }
             else
             {
@@ -535,10 +535,10 @@ namespace e_grep.ui.Controls.Summary
             var eh = ImportSavesFromEga;
             if (eh != null)
             {
-                var FWE = new ImportSavesFromEgaEventArgs();
-                FWE.Log = log;
-                eh.Invoke(this, FWE);
-                return FWE;
+                var args = new ImportSavesFromEgaEventArgs();
+                args.Log = log;
+                eh.Invoke(this, args);
+                return args;
             }
             else
             {

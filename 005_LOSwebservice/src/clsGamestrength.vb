@@ -16,7 +16,7 @@ Public Class clsGamestrength
     Public zwischenListeAway As List(Of clsPenalty)
     Public homeGoals As List(Of clsGoal)
     Public awayGoals As List(Of clsGoal)
-    Public calrafen As CompleteGameReport
+    Public report As CompleteGameReport
     ''' <summary>
     ''' Penalties being served at the current replay second, in start order. Only the head is
     ''' checked for expiry.
@@ -40,10 +40,10 @@ Public Class clsGamestrength
         awayGoals = New List(Of clsGoal)
         homePenalties = New List(Of clsPenalty)
         awayPenalties = New List(Of clsPenalty)
-        calrafen = gamereport
+        report = gamereport
         preSortPenalties = New List(Of clsPenalty)
 
-        For Each gl As clsGoal In calrafen.goals
+        For Each gl As clsGoal In report.goals
             If gl.scoredByHomeTeam Then
                 homeGoals.Add(gl)
             Else
@@ -52,7 +52,7 @@ Public Class clsGamestrength
         Next
 
         'preselct penalties only with 2 and 5 min
-        For Each pn In calrafen.penalties
+        For Each pn In report.penalties
             ' Reset on every run, because the penalty objects come from the report and are changed
             ' in place.
             pn.hasBeenAdded = False
@@ -71,9 +71,9 @@ Public Class clsGamestrength
             End If
         Next
 
-        Debug.WriteLine(calrafen.penalties.Count.ToString & " penalties in CALRAFEN")
+        Debug.WriteLine(report.penalties.Count.ToString & " penalties in CALRAFEN")
         '2. Arrange Penalties in GroupPart1,2,3
-        For Each pen In calrafen.penalties 'Add 5 min and look for coincidentals
+        For Each pen In report.penalties 'Add 5 min and look for coincidentals
 
             If pen.hasBeenAdded = False And pen.penaltyLengthSeconds = 300 Then 'new 5min Penalty found
                 ' Setting isSearchSource keeps the source itself out of the searchPenaltiesAt
@@ -188,7 +188,7 @@ Public Class clsGamestrength
         Next
         ' Runs after all majors are grouped, so minors tied to a major are already added and
         ' skipped. Every partner found here is a minor.
-        For Each pen In calrafen.penalties 'Add 2 min and look for coincidentals
+        For Each pen In report.penalties 'Add 2 min and look for coincidentals
             If pen.hasBeenAdded = False And pen.penaltyLengthSeconds = 120 Then 'new 2min Penalty found
                 pen.isSearchSource = True
                 zeitgleichePenalties = Me.searchPenaltiesAt(pen.gametime, pen.isHomeTeam, pen.offender)
@@ -1212,21 +1212,21 @@ Public Class clsGamestrength
         Call My.Computer.FileSystem.WriteAllText("d:\egrep.txt", dbgBuilder.ToString, False)
 
 
-        'save to calrafen
-        calrafen.HomeTeam.PowerplaySuccess = ppSucHome
-        calrafen.HomeTeam.PowerPlayOpp = ppOppHome
-        calrafen.HomeTeam.ShorthandedSuccess = pkSucHome
-        calrafen.HomeTeam.ShorthandedOpp = pkOppHome
+        'save to the report
+        report.HomeTeam.PowerplaySuccess = ppSucHome
+        report.HomeTeam.PowerPlayOpp = ppOppHome
+        report.HomeTeam.ShorthandedSuccess = pkSucHome
+        report.HomeTeam.ShorthandedOpp = pkOppHome
 
-        calrafen.AwayTeam.PowerplaySuccess = ppSucAway
-        calrafen.AwayTeam.PowerPlayOpp = ppOppAway
-        calrafen.AwayTeam.ShorthandedSuccess = pkSucAway
-        calrafen.AwayTeam.ShorthandedOpp = pkOppAway
+        report.AwayTeam.PowerplaySuccess = ppSucAway
+        report.AwayTeam.PowerPlayOpp = ppOppAway
+        report.AwayTeam.ShorthandedSuccess = pkSucAway
+        report.AwayTeam.ShorthandedOpp = pkOppAway
         Debug.WriteLine("END")
 
         ' Penalties never started in the replay, such as other lengths or ones after the current
         ' time, get their report time as start and their nominal length added for the end.
-        For Each pp In calrafen.penalties
+        For Each pp In report.penalties
             If pp.calcStartTime = -1 Then
                 pp.calcStartTime = pp.gametime
             End If
@@ -1400,7 +1400,7 @@ Public Class clsGamestrength
 
 
         Dim penList As New List(Of clsPenalty)
-        For Each pen In calrafen.penalties
+        For Each pen In report.penalties
             If Not pen.hasBeenAdded Then
                 If Not pen.isSearchSource Then
                     If pen.isHomeTeam = isHome Then

@@ -865,7 +865,7 @@ Public Class clsGamestrength
 
         'Define all Variables to use:
         Dim ppSucHome, ppOppHome, pkSucHome, pkOppHome, ppSucAway, ppOppAway, pkSucAway, pkOppAway As Integer
-        Dim searchPenalty, outPenalty, foundPenaltyAway As New clsPenalty
+        Dim searchPenalty, outPenalty, foundPenalty As New clsPenalty
 
         Dim mostRecentGoal As Integer
         Dim combiFound As Boolean
@@ -893,8 +893,8 @@ Public Class clsGamestrength
                 ' one, equality is enough, but only the head of the list is tested.
                 If searchPenalty.calcStartTime + searchPenalty.penaltyLengthSeconds = sek Then
                     'remove this penalty...no goal needed
-                    foundPenaltyAway = listPlayersOutHome.Item(0)
-                    foundPenaltyAway.calcEndTime = sek
+                    foundPenalty = listPlayersOutHome.Item(0)
+                    foundPenalty.calcEndTime = sek
                     listPlayersOutHome.RemoveAt(0)
 
                     ' A penalty that runs out without a goal counts as a successful kill for the
@@ -915,8 +915,8 @@ Public Class clsGamestrength
                 searchPenalty = listPlayersOutHome.Item(0)
                 If searchPenalty.calcStartTime + searchPenalty.penaltyLengthSeconds = sek Then
                     'remove this penalty...no goal needed
-                    foundPenaltyAway = listPlayersOutHome.Item(0)
-                    foundPenaltyAway.calcEndTime = sek
+                    foundPenalty = listPlayersOutHome.Item(0)
+                    foundPenalty.calcEndTime = sek
                     listPlayersOutHome.RemoveAt(0)
 
                     pkSucHome = pkSucHome + 1
@@ -936,8 +936,8 @@ Public Class clsGamestrength
                     dbgBuilder.AppendLine("1:Removing AWAY with  " & searchPenalty.calcStartTime.ToString & "+" & searchPenalty.penaltyLengthSeconds.ToString & "/" & searchPenalty.partNr.ToString)
 
 
-                    foundPenaltyAway = listPlayersOutAway.Item(0)
-                    foundPenaltyAway.calcEndTime = sek
+                    foundPenalty = listPlayersOutAway.Item(0)
+                    foundPenalty.calcEndTime = sek
                     listPlayersOutAway.RemoveAt(0)
 
                     pkSucAway = pkSucAway + 1
@@ -954,8 +954,8 @@ Public Class clsGamestrength
                     'remove this penalty...no goal needed
                     dbgBuilder.AppendLine("1:Removing AWAY with  " & searchPenalty.calcStartTime.ToString & "+" & searchPenalty.penaltyLengthSeconds.ToString & "/" & searchPenalty.partNr.ToString)
 
-                    foundPenaltyAway = listPlayersOutAway.Item(0)
-                    foundPenaltyAway.calcEndTime = sek
+                    foundPenalty = listPlayersOutAway.Item(0)
+                    foundPenalty.calcEndTime = sek
                     listPlayersOutAway.RemoveAt(0)
 
                     pkSucAway = pkSucAway + 1
@@ -1009,15 +1009,15 @@ Public Class clsGamestrength
                                 ' A goal counts as a power-play goal only when the away team has
                                 ' more players out. At even strength, or when home is shorthanded,
                                 ' nothing is ended or counted.
-                                foundPenaltyAway = listPlayersOutAway.Item(0)
+                                foundPenalty = listPlayersOutAway.Item(0)
                                 Dim i As Integer = 0
                                 ' A major is never ended by a goal. With exactly two out and a
                                 ' major at the head, the second entry is tried instead. If that
                                 ' one is a major too, or the only one out is a major, nothing is
                                 ' removed.
-                                If foundPenaltyAway.penaltyLengthSeconds = 300 Then
+                                If foundPenalty.penaltyLengthSeconds = 300 Then
                                     If listPlayersOutAway.Count = 2 Then
-                                        foundPenaltyAway = listPlayersOutAway.Item(1)
+                                        foundPenalty = listPlayersOutAway.Item(1)
                                         i = 1
                                     End If
 
@@ -1025,13 +1025,13 @@ Public Class clsGamestrength
                                 Dim foundMajor As Boolean = False
                                 ' foundMajor is set when a 2-minute penalty is ended by the goal,
                                 ' whatever its name suggests.
-                                If foundPenaltyAway.penaltyLengthSeconds = 120 Then
+                                If foundPenalty.penaltyLengthSeconds = 120 Then
                                     foundMajor = True
-                                    foundPenaltyAway.calcEndTime = sek
+                                    foundPenalty.calcEndTime = sek
                                     ' A nonzero partNr marks a combination. Its next part (partNr
                                     ' + 1) starts at the goal second.
-                                    If foundPenaltyAway.partNr > 0 Then
-                                        searchPenalty = searchMyPenalty(foundPenaltyAway.gametime, foundPenaltyAway.offender, foundPenaltyAway.partNr + 1, foundPenaltyAway.isHomeTeam, foundPenaltyAway.kombiTyp)
+                                    If foundPenalty.partNr > 0 Then
+                                        searchPenalty = searchMyPenalty(foundPenalty.gametime, foundPenalty.offender, foundPenalty.partNr + 1, foundPenalty.isHomeTeam, foundPenalty.kombiTyp)
                                     End If
 
 
@@ -1092,21 +1092,21 @@ Public Class clsGamestrength
                             'Remove the first, who is not a major penalty in the penalty list
                             If listPlayersOutAway.Count < listPlayersOutHome.Count Then
                                 ' Mirror of the home goal case with the teams swapped.
-                                foundPenaltyAway = listPlayersOutHome.Item(0)
+                                foundPenalty = listPlayersOutHome.Item(0)
                                 Dim i As Integer = 0
-                                If foundPenaltyAway.penaltyLengthSeconds = 300 Then
+                                If foundPenalty.penaltyLengthSeconds = 300 Then
                                     If listPlayersOutHome.Count = 2 Then
-                                        foundPenaltyAway = listPlayersOutHome.Item(1)
+                                        foundPenalty = listPlayersOutHome.Item(1)
                                         i = 1
                                     End If
 
                                 End If
                                 Dim foundMajor As Boolean = False
-                                If foundPenaltyAway.penaltyLengthSeconds = 120 Then
+                                If foundPenalty.penaltyLengthSeconds = 120 Then
                                     foundMajor = True
-                                    foundPenaltyAway.calcEndTime = sek
-                                    If foundPenaltyAway.partNr > 0 Then
-                                        searchPenalty = searchMyPenalty(foundPenaltyAway.gametime, foundPenaltyAway.offender, foundPenaltyAway.partNr + 1, foundPenaltyAway.isHomeTeam, foundPenaltyAway.kombiTyp)
+                                    foundPenalty.calcEndTime = sek
+                                    If foundPenalty.partNr > 0 Then
+                                        searchPenalty = searchMyPenalty(foundPenalty.gametime, foundPenalty.offender, foundPenalty.partNr + 1, foundPenalty.isHomeTeam, foundPenalty.kombiTyp)
                                     End If
                                     listPlayersOutHome.RemoveAt(i)
 

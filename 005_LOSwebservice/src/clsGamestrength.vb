@@ -1022,11 +1022,10 @@ Public Class clsGamestrength
                                     End If
 
                                 End If
-                                Dim foundMajor As Boolean = False
-                                ' foundMajor is set when a 2-minute penalty is ended by the goal,
-                                ' whatever its name suggests.
+                                Dim endedMinor As Boolean = False
+                                ' endedMinor is set when a 2-minute penalty is ended by the goal.
                                 If foundPenalty.penaltyLengthSeconds = 120 Then
-                                    foundMajor = True
+                                    endedMinor = True
                                     foundPenalty.calcEndTime = sek
                                     ' A nonzero partNr marks a combination. Its next part (partNr
                                     ' + 1) starts at the goal second.
@@ -1071,7 +1070,7 @@ Public Class clsGamestrength
                                 ' A goal that ended a minor adds only a success. Otherwise the
                                 ' success is added together with a power-play opportunity for home
                                 ' and a penalty-kill opportunity for away.
-                                If foundMajor Then
+                                If endedMinor Then
                                     ppSucHome = ppSucHome + 1
                                     dbgBuilder.AppendLine("  ppSucHome = ppSucHome + 1")
 
@@ -1101,9 +1100,9 @@ Public Class clsGamestrength
                                     End If
 
                                 End If
-                                Dim foundMajor As Boolean = False
+                                Dim endedMinor As Boolean = False
                                 If foundPenalty.penaltyLengthSeconds = 120 Then
-                                    foundMajor = True
+                                    endedMinor = True
                                     foundPenalty.calcEndTime = sek
                                     If foundPenalty.partNr > 0 Then
                                         searchPenalty = searchMyPenalty(foundPenalty.gametime, foundPenalty.offender, foundPenalty.partNr + 1, foundPenalty.isHomeTeam, foundPenalty.kombiTyp)
@@ -1139,7 +1138,7 @@ Public Class clsGamestrength
 
                                     End If
                                 End If
-                                If foundMajor Then
+                                If endedMinor Then
                                     ppSucAway = ppSucAway + 1
 
                                     dbgBuilder.AppendLine("ppSucAway = ppSucAway + 1")

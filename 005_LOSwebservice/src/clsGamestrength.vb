@@ -797,48 +797,48 @@ Public Class clsGamestrength
                 'Decide how to use
                 Dim penDiff As Integer = (gcntH + gcntA) - (gcntHDown + gcntADown) 'if up -up 0 and down-down <>0 then decide by down-down
                 ' True selects the UP-UP cancellation, False the DOWN-DOWN one.
-                Dim isUid As Boolean
+                Dim useUpUp As Boolean
                 ' The variant leaving fewer uncancelled penalty groups wins. For example, UP
                 ' leaving 1 group and DOWN leaving 2 gives -1, so UP is used. On a tie, the
                 ' variant splitting fewer combinations wins, and a further tie goes to UP.
                 Select Case penDiff
                     Case Is < 0
-                        isUid = True
+                        useUpUp = True
                     Case Is = 0 'both are 0
                         ' pcnt counts uncancelled parts of combinations that were only partly
                         ' cancelled.
                         Dim majorDiff As Integer = (pcntH + pcntA) - (pcntHDown + pcntADown)
                         Select Case majorDiff
                             Case Is <= 0
-                                isUid = True
+                                useUpUp = True
                             Case Is > 0
-                                isUid = False
+                                useUpUp = False
                         End Select
                     Case Is > 0
-                        isUid = False
+                        useUpUp = False
                 End Select
 
                 ' Penalties not cancelled in the chosen variant go to the team lists. hasBeenAdded
                 ' is cleared so the replay can start them.
                 For Each pk In zwischenListeHome
-                    If Not pk.isCoincidentalUp And isUid Then 'UP-UP
+                    If Not pk.isCoincidentalUp And useUpUp Then 'UP-UP
                         pk.hasBeenAdded = False
                         homePenalties.Add(pk)
                         Debug.WriteLine("HOME PENALTY @" & pk.gametime.ToString & " by " & pk.offender.ToString & "," & pk.kombiTyp & "/" & (pk.penaltyLengthSeconds / 60).ToString & "min")
                     End If
-                    If Not pk.isCoincidentalDown And Not isUid Then 'DOWN DOWN
+                    If Not pk.isCoincidentalDown And Not useUpUp Then 'DOWN DOWN
                         pk.hasBeenAdded = False
                         homePenalties.Add(pk)
                         Debug.WriteLine("HOME PENALTY @" & pk.gametime.ToString & " by " & pk.offender.ToString & "," & pk.kombiTyp & "/" & (pk.penaltyLengthSeconds / 60).ToString & "min")
                     End If
                 Next
                 For Each pg In zwischenListeAway
-                    If Not pg.isCoincidentalUp And isUid Then 'UP-UP
+                    If Not pg.isCoincidentalUp And useUpUp Then 'UP-UP
                         pg.hasBeenAdded = False
                         awayPenalties.Add(pg)
                         Debug.WriteLine("AWAY PENALTY @" & pg.gametime.ToString & " by " & pg.offender.ToString & "," & pg.kombiTyp & "/" & (pg.penaltyLengthSeconds / 60).ToString & "min")
                     End If
-                    If Not pg.isCoincidentalDown And Not isUid Then 'DOWN DOWN
+                    If Not pg.isCoincidentalDown And Not useUpUp Then 'DOWN DOWN
                         pg.hasBeenAdded = False
                         awayPenalties.Add(pg)
                         Debug.WriteLine("AWAY PENALTY @" & pg.gametime.ToString & " by " & pg.offender.ToString & "," & pg.kombiTyp & "/" & (pg.penaltyLengthSeconds / 60).ToString & "min")

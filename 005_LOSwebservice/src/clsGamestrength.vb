@@ -1531,7 +1531,6 @@ Public Class clsGamestrength
         sekunden = sec - (minuten * 60)
         zeit = minuten.ToString("00") & sekunden.ToString("00")
 
-        zeit = zeit
         Return zeit
     End Function
     ''' <summary>
@@ -1559,7 +1558,6 @@ Public Class clsGamestrength
             sec = Int(zeit.Substring(zeit.Length - 2, 2))
         End If
         Dim secCalc As Integer = (min * 60) + sec
-        secCalc = secCalc
         Return secCalc
     End Function
     ''' <summary>

@@ -94,15 +94,14 @@ Public Class clsPlayerHiScore
         Get
             ' Recomputed from shots and goals against on every read. The setter exists so the
             ' serializer accepts this as a data member, and an incoming value is discarded.
-            Dim tshotsAgainst As Integer = shotsAgainst
             ' With no shots, the division below would yield infinity or NaN, so zero is returned
             ' instead.
-            If tshotsAgainst = 0 Then
+            If shotsAgainst = 0 Then
                 Return 0
             Else
                 ' The division is floating-point. For example, 3 goals on 30 shots gives 100 - 10
                 ' = 90, and 7 on 30 gives about 76.67.
-                Return 100 - (goalsAgainst * 100 / tshotsAgainst)
+                Return 100 - (goalsAgainst * 100 / shotsAgainst)
             End If
         End Get
         Set(value As Double)

@@ -44,7 +44,6 @@ Public Class clsPuckPosition
             Dim LRleft As Boolean = True
             Dim LRstring, beginString, endString, durationString, zoneString As String
             Dim moveString As String
-            Dim Zstring As String
             beginString = ms2mmss(Me.timeBeginMS)
 
             ' An end of 0 marks a span not yet closed.
@@ -91,8 +90,7 @@ Public Class clsPuckPosition
                     If zone = 1 And exitZone = 0 Then moveString = ">ON ATTACK"
                     If zone = 1 And exitZone = 2 Then moveString = ">ON DEFENSE"
             End Select
-            Zstring = beginString & " " & endString & " " & durationString & " " & LRstring & " " & zoneString & moveString
-            Return Zstring
+            Return beginString & " " & endString & " " & durationString & " " & LRstring & " " & zoneString & moveString
         End Get
         Set(value As String)
 

@@ -443,14 +443,13 @@ Public Property goalAgainstAverage As Double
     Public Property savePercentage As Double
         Get
             Dim rv As Double
-            Dim att As Integer = shotsAgainst
             ' With no shots against, the result is 0 rather than 100.
-            If att = 0 Then
+            If shotsAgainst = 0 Then
                 rv = 0
             Else
                 ' VB "/" divides as floating point, so there is no integer truncation. For
                 ' example, 30 shots and 3 goals against give 100 - 300/30 = 90.0.
-                rv = 100 - (goalsAgainst * 100) / att
+                rv = 100 - (goalsAgainst * 100) / shotsAgainst
             End If
 
             Return rv

@@ -609,7 +609,7 @@ Public Class Form1
 
     Private Sub Button14_Click(sender As System.Object, e As System.EventArgs) Handles Button14.Click
 
-        Dim teamPrev As Integer = 0
+        Dim valueIndex As Integer = 0
         Dim valuePrev As Integer = -1
         Dim teamColor As Color = Color.Black
         Select Case lisSelectWS.SelectedIndex
@@ -657,9 +657,9 @@ Public Class Form1
                 ' One entry per team. Each entry's feverValues form one line on the chart, drawn
                 ' in that team's color.
                 For Each singleTeam As localWS.clsSingleTeamFeverValues In ws.getFeverValues(222, "WHUAL", 1, 0)
-                    ' teamPrev restarts at -1 for each team, so the first increment puts that
+                    ' valueIndex restarts at -1 for each team, so the first increment puts that
                     ' team's first value at index 0 (x = 0).
-                    teamPrev = -1
+                    valueIndex = -1
                     ' Colors are keyed by teamid. Any id not listed is drawn in black, so a new
                     ' team needs its own case to stand out.
                     Select Case singleTeam.teamid
@@ -689,7 +689,7 @@ Public Class Form1
                     ' The position of a value in feverValues becomes its x step; values are not
                     ' sorted or checked here.
                     For Each val As Integer In singleTeam.feverValues
-                        teamPrev = teamPrev + 1
+                        valueIndex = valueIndex + 1
                         ' valuePrev starts at -1 before the team loop, so the first value received
                         ' draws no segment and only becomes the start point of the next one.
                         If valuePrev > -1 Then
@@ -698,8 +698,8 @@ Public Class Form1
                             ' value 2 and value 4 draws from (30,60) to (45,120). Higher values
                             ' sit lower, because y grows downward.
                             thisGraphics.DrawLine(New Pen(teamColor, 4), _
-                                        New Point((teamPrev - 1) * 15, 30 * valuePrev), _
-                                        New Point((teamPrev) * 15, 30 * val))
+                                        New Point((valueIndex - 1) * 15, 30 * valuePrev), _
+                                        New Point((valueIndex) * 15, 30 * val))
                         End If
                         valuePrev = val
                     Next

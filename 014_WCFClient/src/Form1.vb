@@ -457,18 +457,18 @@ Public Class Form1
                 ' Home/away option sent to the service: 0 for all games (radTABalle, checked by
                 ' default), 1 for home only, 2 for away only. If both home and away were checked,
                 ' away would win because it is tested last.
-                Dim i As Integer
-                i = 0
+                Dim allHomeAway As Integer
+                allHomeAway = 0
                 If radTABhome.Checked = True Then
-                    i = 1
+                    allHomeAway = 1
                 End If
                 If radTABaway.Checked = True Then
-                    i = 2
+                    allHomeAway = 2
                 End If
 
                 ' numRunde and numCompareRunde are passed as the gameday and the compare gameday.
                 ' tableRankImprovement in the result is shown as "change".
-                For Each singleData As localWS.clsSingleTeam In ws.getLeagueTable(222, "WHUAL", 1, numRunde.Value, i, numCompareRunde.Value)
+                For Each singleData As localWS.clsSingleTeam In ws.getLeagueTable(222, "WHUAL", 1, numRunde.Value, allHomeAway, numCompareRunde.Value)
                     MessageBox.Show(singleData.tableRank.ToString & ". " & singleData.seasonalShortName & " " & singleData.Points.ToString & " PTS, change: " & singleData.tableRankImprovement.ToString)
                 Next
 
@@ -497,16 +497,16 @@ Public Class Form1
                 ' use it to call the service
                 Dim ws As zennevik2SYTAVIO.iLOSwebservice = channelFactory.CreateChannel()
 
-                Dim i As Integer
-                i = 0
+                Dim allHomeAway As Integer
+                allHomeAway = 0
                 If radTABhome.Checked = True Then
-                    i = 1
+                    allHomeAway = 1
                 End If
                 If radTABaway.Checked = True Then
-                    i = 2
+                    allHomeAway = 2
                 End If
 
-                For Each singleData As zennevik2SYTAVIO.clsSingleTeam In ws.getLeagueTable(222, "WHUAL", 1, numRunde.Value, i, numCompareRunde.Value)
+                For Each singleData As zennevik2SYTAVIO.clsSingleTeam In ws.getLeagueTable(222, "WHUAL", 1, numRunde.Value, allHomeAway, numCompareRunde.Value)
                     MessageBox.Show(singleData.tableRank.ToString & ". " & singleData.seasonalShortName & " " & singleData.Points.ToString & " PTS, change: " & singleData.tableRankImprovement.ToString)
                 Next
 
@@ -532,20 +532,20 @@ Public Class Form1
                 ' use it to call the service
                 Dim ws As zennevik2EBELtest.iLOSwebservice = channelFactory.CreateChannel()
 
-                Dim i As Integer
-                i = 0
+                Dim allHomeAway As Integer
+                allHomeAway = 0
                 If radTABhome.Checked = True Then
-                    i = 1
+                    allHomeAway = 1
                 End If
                 If radTABaway.Checked = True Then
-                    i = 2
+                    allHomeAway = 2
                 End If
                 Dim j As Integer = 0
                 ' The box is emptied once, and every row is prefixed with a line break, so the
                 ' output starts with an empty line and the rows accumulate in order.
                 TextBox2.Text = ""
                 ' numRunde and numCompareRunde are passed as the gameday and the compare gameday, as above.
-                For Each singleData As zennevik2EBELtest.clsSingleTeam In ws.getLeagueTable(222, "WHUAL", 1, numRunde.Value, i, numCompareRunde.Value)
+                For Each singleData As zennevik2EBELtest.clsSingleTeam In ws.getLeagueTable(222, "WHUAL", 1, numRunde.Value, allHomeAway, numCompareRunde.Value)
                     ' Wins shown include overtime wins, giving W-OTL-L. For example, 20 won + 3
                     ' won in overtime, 4 lost in overtime and 10 lost prints "23-4-10". The goal
                     ' difference is computed here as goalsScored - goalsReceived, e.g. 110:90
@@ -757,19 +757,19 @@ Public Class Form1
                 ' use it to call the service
                 Dim ws As zennevik2EBELtest.iLOSwebservice = channelFactory.CreateChannel()
 
-                Dim i As Integer
-                i = 0
+                Dim allHomeAway As Integer
+                allHomeAway = 0
                 If radTABhome.Checked = True Then
-                    i = 1
+                    allHomeAway = 1
                 End If
                 If radTABaway.Checked = True Then
-                    i = 2
+                    allHomeAway = 2
                 End If
                 Dim j As Integer = 0
                 TextBox2.Text = ""
                 ' The same home/away option and gameday order as the get Table call for case 3,
                 ' but against getLeagueTableFromToGameday.
-                For Each singleData As zennevik2EBELtest.clsSingleTeam In ws.getLeagueTableFromToGameday(222, "WHUAL", 1, numRunde.Value, numCompareRunde.Value, i)
+                For Each singleData As zennevik2EBELtest.clsSingleTeam In ws.getLeagueTableFromToGameday(222, "WHUAL", 1, numRunde.Value, numCompareRunde.Value, allHomeAway)
                     ' The same W-OTL-L and local goal-difference layout as the get Table output,
                     ' so the two can be compared line by line.
                     TextBox2.Text &= vbNewLine & singleData.tableRank.ToString & ". " & singleData.seasonalShortName & " " & singleData.gamesPlayed.ToString & " gp, " & _
@@ -803,17 +803,17 @@ Public Class Form1
                 ' use it to call the service
                 Dim ws As zennevik2EBELtest.iLOSwebservice = channelFactory.CreateChannel()
 
-                Dim i As Integer
-                i = 0
+                Dim allHomeAway As Integer
+                allHomeAway = 0
                 If radTABhome.Checked = True Then
-                    i = 1
+                    allHomeAway = 1
                 End If
                 If radTABaway.Checked = True Then
-                    i = 2
+                    allHomeAway = 2
                 End If
                 Dim j As Integer = 0
                 TextBox2.Text = ""
-                For Each singleData As zennevik2EBELtest.clsSingleTeam In ws.getLeagueTableFromToGameday(222, "WHUAL", 1, numRunde.Value, numCompareRunde.Value, i)
+                For Each singleData As zennevik2EBELtest.clsSingleTeam In ws.getLeagueTableFromToGameday(222, "WHUAL", 1, numRunde.Value, numCompareRunde.Value, allHomeAway)
                     TextBox2.Text &= vbNewLine & singleData.tableRank.ToString & ". " & singleData.seasonalShortName & " " & singleData.gamesPlayed.ToString & " gp, " & _
                                     (singleData.gamesWon + singleData.gamesWonInOvertime).ToString & "-" & singleData.gamesLostInOvertime.ToString & "-" & singleData.gamesLost.ToString & ", " & _
                                     singleData.goalsScored.ToString & ":" & singleData.goalsReceived.ToString & " " & _

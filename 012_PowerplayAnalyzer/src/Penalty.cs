@@ -24,26 +24,22 @@ namespace PowerplayAnalyzer
         {
             // Without an explicit end the penalty lasts the default length, e.g. start 600 gives
             // end 720; clock time defaults to the start.
-            var result = new Penalty { StartTime = start, EndTime = end ?? start + MINOR_LENGTH_SEC, AgainstHomeTeam = true, PenaltyLength = PenaltyLengthEnum.MINOR, ClockTime = clockTime ?? start };
-            return result;
+            return new Penalty { StartTime = start, EndTime = end ?? start + MINOR_LENGTH_SEC, AgainstHomeTeam = true, PenaltyLength = PenaltyLengthEnum.MINOR, ClockTime = clockTime ?? start };
         }
 
         public static Penalty Home_Major(GameTime start, GameTime? end = null, GameTime? clockTime = null)
         {
-            var result = new Penalty { StartTime = start, EndTime = end ?? start + MAJOR_LENGTH_SEC, AgainstHomeTeam = true, PenaltyLength = PenaltyLengthEnum.MAJOR, ClockTime = clockTime ?? start };
-            return result;
+            return new Penalty { StartTime = start, EndTime = end ?? start + MAJOR_LENGTH_SEC, AgainstHomeTeam = true, PenaltyLength = PenaltyLengthEnum.MAJOR, ClockTime = clockTime ?? start };
         }
 
         public static Penalty Away_Minor(GameTime start, GameTime? end = null, GameTime? clockTime = null)
         {
-            var result = new Penalty { StartTime = start, EndTime = end ?? start + MINOR_LENGTH_SEC, AgainstHomeTeam = false, PenaltyLength = PenaltyLengthEnum.MINOR, ClockTime = clockTime ?? start };
-            return result;
+            return new Penalty { StartTime = start, EndTime = end ?? start + MINOR_LENGTH_SEC, AgainstHomeTeam = false, PenaltyLength = PenaltyLengthEnum.MINOR, ClockTime = clockTime ?? start };
         }
 
         public static Penalty Away_Major(GameTime start, GameTime? end = null, GameTime? clockTime = null)
         {
-            var result = new Penalty { StartTime = start, EndTime = end ?? start + MAJOR_LENGTH_SEC, AgainstHomeTeam = false, PenaltyLength = PenaltyLengthEnum.MAJOR, ClockTime = clockTime ?? start };
-            return result;
+            return new Penalty { StartTime = start, EndTime = end ?? start + MAJOR_LENGTH_SEC, AgainstHomeTeam = false, PenaltyLength = PenaltyLengthEnum.MAJOR, ClockTime = clockTime ?? start };
         }
 
         /// <summary>

@@ -79,13 +79,12 @@ namespace QUAVEBEX.Code
 
             // Coincidental detection runs on the combined list, so match penalties can pair with
             // ordinary majors.
-            GameDataPackage gameData = new GameDataPackage
+            return new GameDataPackage
             {
                 Penalties = convertedMinorAndMajorPenalties.DetectCoincidentialPenalties(),
                 Goals = goalPacks,
                 GameEndTime = egrepData.GameEndTime
             };
-            return gameData;
         }
     }
 

@@ -42,7 +42,7 @@ namespace QUAVEBEX.Code
                                        StartTime = GameTime.FromSeconds(pen.starttime),
                                        EndTime = GameTime.FromSeconds(pen.endtime),
                                        AgainstHomeTeam = pen.isHomeTeam,
-                                       PenaltyLength = pen.penaltyLengthSeconds == 120
+                                       PenaltyLength = pen.penaltyLengthSeconds == Penalty.MINOR_LENGTH_SEC
                                                            ? PenaltyLengthEnum.MINOR
                                                            : PenaltyLengthEnum.MAJOR,
                                        ClockTime = pen.gametime
@@ -58,7 +58,7 @@ namespace QUAVEBEX.Code
                                    .Select(pen => new Penalty
                                    {
                                        StartTime = GameTime.FromSeconds(pen.starttime),
-                                       EndTime = GameTime.FromSeconds(pen.starttime + 5*60),
+                                       EndTime = GameTime.FromSeconds(pen.starttime + Penalty.MAJOR_LENGTH_SEC),
                                        AgainstHomeTeam = pen.isHomeTeam,
                                        PenaltyLength = PenaltyLengthEnum.MAJOR,
                                        ClockTime = pen.gametime

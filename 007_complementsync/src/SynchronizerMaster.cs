@@ -97,12 +97,11 @@ namespace complement.sync
                     {
                         // The snapshot is taken under storeLock and is returned only to the
                         // requesting client.
-                        var resp = new SyncMessage
+                        return new SyncMessage
                         {
                             Type = SyncMessageType.SendAll,
                             Value = store.ToBytes()
                         };
-                        return resp;
                     }
                 default:
                     break;

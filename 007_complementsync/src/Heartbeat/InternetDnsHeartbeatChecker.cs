@@ -18,7 +18,7 @@ namespace complement.sync.Heartbeat
         {
             try
             {
-                var result = await Dns.GetHostEntryAsync(HostName);
+                await Dns.GetHostEntryAsync(HostName);
                 return true;
             }
             catch (SocketException)

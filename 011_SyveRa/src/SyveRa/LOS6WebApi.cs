@@ -218,11 +218,9 @@ namespace SyveRa
     {
       try
       {
-        var data = await GetUriBuilder("GetBirthdatesFromPlayerIds")
+        return await GetUriBuilder("GetBirthdatesFromPlayerIds")
           .AddQueryParam("playerIds", string.Join(",", playerIds))
           .DownloadAsJson<List<e_grep.PersonBirthdateInfo>>();
-
-        return data;
       }
       catch (Exception)
       {
@@ -234,11 +232,9 @@ namespace SyveRa
     {
       try
       {
-        var data = await GetUriBuilder("GetAdditionalDataForPrint")
+        return await GetUriBuilder("GetAdditionalDataForPrint")
           .AddQueryParam("theCurrentGameId", gameId.ToString())
           .DownloadAsJson<e_grep.AdditionalPrintData>();
-
-        return data;
       }
       catch (Exception)
       {

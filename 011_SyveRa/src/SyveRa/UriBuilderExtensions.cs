@@ -41,8 +41,7 @@ namespace SyveRa
         {
           string jsonString = await client.GetStringAsync(builder.Uri.ToString());
 
-          var data = JsonConvert.DeserializeObject<T>(jsonString);
-          return data;
+          return JsonConvert.DeserializeObject<T>(jsonString);
         }
       }
       catch(Exception)

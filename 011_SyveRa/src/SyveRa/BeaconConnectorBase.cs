@@ -107,8 +107,7 @@ namespace SyveRa
               if (!match.Success)
                 return "ERRO";
 
-              string period = match.Groups[4].Value;
-              return period;
+              return match.Groups[4].Value;
             }
 
             return "ERRO";

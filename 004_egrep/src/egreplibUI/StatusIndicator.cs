@@ -25,7 +25,7 @@ namespace egreplibUI {
             base.OnHandleCreated(e);
             if (this.DesignMode || this.checker != null) return;
             this.checker = new InternetDnsHeartbeatChecker() {
-                MainCheckIntervaSecondsl = 15,
+                MainCheckIntervalSeconds = 15,
                 WarnCheckIntervalSeconds = 5,
                 WarnCount = 1,
                 ErrorCount = 2,

@@ -12,7 +12,7 @@ namespace egreplibUI {
             // Needs 1 failure for Warn and 3 for Error, rechecking every 2 seconds while warning
             // instead of every 15.
             this.checker = new PingChecker() {
-                MainCheckIntervaSecondsl = 15,
+                MainCheckIntervalSeconds = 15,
                 WarnCheckIntervalSeconds = 2,
                 WarnCount = 1,
                 ErrorCount = 3,

@@ -10,7 +10,7 @@ namespace complement.sync.Heartbeat
     /// </summary>
     public abstract class IntervalChecker : ServiceChecker
     {
-        public int MainCheckIntervaSecondsl { get; set; } = 5;
+        public int MainCheckIntervalSeconds { get; set; } = 5;
         public int WarnCheckIntervalSeconds { get; set; } = 5;
         public int WarnCount { get; set; } = 0;
         public int ErrorCount { get; set; } = 1;
@@ -32,7 +32,7 @@ namespace complement.sync.Heartbeat
             {
                 this.Status = ServiceStatus.CheckStarted;
                 // A due time of zero runs the first check at once.
-                this.timer = new Timer(this.TimerCallback, null, 0, this.MainCheckIntervaSecondsl * 1000);
+                this.timer = new Timer(this.TimerCallback, null, 0, this.MainCheckIntervalSeconds * 1000);
                 this.SynchronizationContext = SynchronizationContext.Current;
             }
         }
@@ -104,7 +104,7 @@ namespace complement.sync.Heartbeat
                 if (this.checkCounter>0)
                 {
                     this.checkCounter = 0;
-                    timer?.Change(this.MainCheckIntervaSecondsl*1000, this.MainCheckIntervaSecondsl * 1000);
+                    timer?.Change(this.MainCheckIntervalSeconds*1000, this.MainCheckIntervalSeconds * 1000);
                 }
             }
         }

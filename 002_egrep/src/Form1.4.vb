@@ -509,9 +509,9 @@ Partial Public Class Form1
         Return sReturn
     End Function
 
-    Public Sub MakeNewStyleXMLSave(calrafen As Gamereport.CompleteGameReport, dateipfad As String)
+    Public Sub MakeNewStyleXMLSave(report As Gamereport.CompleteGameReport, dateipfad As String)
         Dim xmlConverter As New Gamereport.GameReportXmlConverter(Session.Current.Settings.GetGameSettings(), "<default creator>")
-        Dim xmlContent As String = xmlConverter.WriteToFileAndReturnString(calrafen, dateipfad)
+        Dim xmlContent As String = xmlConverter.WriteToFileAndReturnString(report, dateipfad)
 
         ' UTF-8 without a byte order mark, so the compressed data starts directly with the XML
         ' text.

@@ -25,7 +25,7 @@ Imports e_grep.Timing
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Sub PopulateFormFieldsFromGamereport(calrafen As CompleteGameReport)
+    Sub PopulateFormFieldsFromGamereport(report As CompleteGameReport)
 
         ' Drawing is suspended for the whole reload, and the Finally resumes it even if filling a
         ' field throws.
@@ -44,24 +44,24 @@ Partial Public Class Form1
             ' Every section is cleared before filling, so values from a previously loaded report
             ' do not remain.
             Me.ClearAndSetup(True, True, True, True, True, True, True, True, True, True, True, True, True, True, True, True, True)
-            Me.txtEventName.Text = calrafen.gamedata.eventName
-            Me.txtVenueName.Text = calrafen.gamedata.venueNameOnGR
+            Me.txtEventName.Text = report.gamedata.eventName
+            Me.txtVenueName.Text = report.gamedata.venueNameOnGR
             ' A report without a scheduled start (a new one, F6) leaves date and start empty.
-            If calrafen.gamedata.ScheduledGameStart <> Date.MinValue Then
-                Me.txtGameDate.Text = calrafen.gamedata.ScheduledGameStart.ToShortDateString
-                Me.txtGameStart.Text = calrafen.gamedata.ScheduledGameStart.ToString("HH:mm")
+            If report.gamedata.ScheduledGameStart <> Date.MinValue Then
+                Me.txtGameDate.Text = report.gamedata.ScheduledGameStart.ToShortDateString
+                Me.txtGameStart.Text = report.gamedata.ScheduledGameStart.ToString("HH:mm")
             End If
-            Me.txtGameSpectators.Text = calrafen.gamedata.Attendance.ToString
-            Me.txtGameNo.Text = calrafen.gamedata.gamename
+            Me.txtGameSpectators.Text = report.gamedata.Attendance.ToString
+            Me.txtGameNo.Text = report.gamedata.gamename
 
-            Me.theadTeamA.Teamname = calrafen.HomeTeam.teamName
-            Me.theadTeamB.Teamname = calrafen.AwayTeam.teamName
+            Me.theadTeamA.Teamname = report.HomeTeam.teamName
+            Me.theadTeamB.Teamname = report.AwayTeam.teamName
 
-            Me.lblTeamAShort.Text = calrafen.HomeTeam.teamShortName
-            Me.lblTeamBShort.Text = calrafen.AwayTeam.teamShortName
+            Me.lblTeamAShort.Text = report.HomeTeam.teamShortName
+            Me.lblTeamBShort.Text = report.AwayTeam.teamShortName
 
-            Me.txtAlterklasse.Text = calrafen.gamedata.divisionSuffixname
-            Me.txtVeranstalter.Text = calrafen.gamedata.promoter
+            Me.txtAlterklasse.Text = report.gamedata.divisionSuffixname
+            Me.txtVeranstalter.Text = report.gamedata.promoter
 
 
             Me.RosterGridTeamB.LoadRoster()
@@ -73,10 +73,10 @@ Partial Public Class Form1
             Me.PenaltyGridHome.ReloadPenaltiesList(True)
             Me.PenaltyGridAway.ReloadPenaltiesList(False)
 
-            gspGameSummary.SetGameReport(calrafen)
+            gspGameSummary.SetGameReport(report)
             ' The score is counted from the goals list by scoredByHomeTeam, not taken from a
             ' stored field.
-            lblCurrentScore.Text = String.Format("{0}{1}{2}", calrafen.Goals.Where(Function(x) x.scoredByHomeTeam).Count, Session.Current.Settings.SETT_SEPARATOR_CHAR, calrafen.Goals.Where(Function(x) Not x.scoredByHomeTeam).Count)
+            lblCurrentScore.Text = String.Format("{0}{1}{2}", report.Goals.Where(Function(x) x.scoredByHomeTeam).Count, Session.Current.Settings.SETT_SEPARATOR_CHAR, report.Goals.Where(Function(x) Not x.scoredByHomeTeam).Count)
 
             ' ---------------
             ' --- OFFICIALS --
@@ -85,39 +85,39 @@ Partial Public Class Form1
             GameOfficialArea.ResetGameOfficials()
             ' The officials list was reset above, so reloading does not duplicate entries. The
             ' interface is drawn once after all are added.
-            For Each go In calrafen.gameOfficials
+            For Each go In report.gameOfficials
                 GameOfficialArea.AddGameOfficial(go)
             Next
 
-            GameOfficialArea.SetCommercialPermit(calrafen.HomeTeam.CommercialPermit, True)
-            GameOfficialArea.SetCommercialPermit(calrafen.AwayTeam.CommercialPermit, False)
+            GameOfficialArea.SetCommercialPermit(report.HomeTeam.CommercialPermit, True)
+            GameOfficialArea.SetCommercialPermit(report.AwayTeam.CommercialPermit, False)
 
             GameOfficialArea.DrawInterface(False)
 
             ' -------------------------------
             ' --- LIVE SITUATION    ---------
             ' -------------------------------
-            txtComments.Text = calrafen.gamedata.comment
-            Session.Current.LiveSituation.SetCurrentGameTimeAsText(calrafen.gamedata.currentGameTimeAsText, calrafen, True)
+            txtComments.Text = report.gamedata.comment
+            Session.Current.LiveSituation.SetCurrentGameTimeAsText(report.gamedata.currentGameTimeAsText, report, True)
 
 
-            txtGameHasStarted.Text = calrafen.gamedata.RealGameStart
-            txtGameHasEnded.Text = calrafen.gamedata.RealGameEnd
+            txtGameHasStarted.Text = report.gamedata.RealGameStart
+            txtGameHasEnded.Text = report.gamedata.RealGameEnd
 
-            txtB1.Text = calrafen.gamedata.RealStart1
-            txtE1.Text = calrafen.gamedata.RealEnd1
+            txtB1.Text = report.gamedata.RealStart1
+            txtE1.Text = report.gamedata.RealEnd1
 
-            txtB2.Text = calrafen.gamedata.RealStart2
-            txtE2.Text = calrafen.gamedata.RealEnd2
+            txtB2.Text = report.gamedata.RealStart2
+            txtE2.Text = report.gamedata.RealEnd2
 
-            txtB3.Text = calrafen.gamedata.RealStart3
-            txtE3.Text = calrafen.gamedata.RealEnd3
+            txtB3.Text = report.gamedata.RealStart3
+            txtE3.Text = report.gamedata.RealEnd3
 
-            txtBOT.Text = calrafen.gamedata.RealStartOT
-            txtEOT.Text = calrafen.gamedata.RealEndOT
+            txtBOT.Text = report.gamedata.RealStartOT
+            txtEOT.Text = report.gamedata.RealEndOT
 
-            txtBGWS.Text = calrafen.gamedata.RealStartGWS
-            txtEGWS.Text = calrafen.gamedata.RealEndGWS
+            txtBGWS.Text = report.gamedata.RealStartGWS
+            txtEGWS.Text = report.gamedata.RealEndGWS
 
 
             ' ----------------------------------------------------
@@ -130,7 +130,7 @@ Partial Public Class Form1
             dgvGWS2.Rows.Clear()
 
 
-            For Each gk In calrafen.gameWinningShots
+            For Each gk In report.gameWinningShots
                 If gk.isHomeTeam Then
                     ' The counter goes up before the row is added, so the last column shows the
                     ' shootout score including this attempt. For example, a home goal followed by
@@ -153,7 +153,7 @@ Partial Public Class Form1
             RosterGridTeamA.ResetCellStyle()
             RosterGridTeamB.ResetCellStyle()
 
-            ' The checkbox follows the session's report, not the calrafen parameter.
+            ' The checkbox follows the session's report, not the report parameter.
             If Session.Current.Data.Gamereport.supplementaryReports.Count > 0 Then
                 cbxRefereeNotes.Checked = True
             Else

@@ -312,8 +312,8 @@ Partial Public Class Form1
 
     Private Sub lblLivetimeValue_Click(sender As Object, e As EventArgs) Handles lblLivetimeValue.Click
 
-        Dim calraFen As New GametimeRuleset(Session.Current.Settings.PERIOD_NUM, (Session.Current.Settings.PERIOD_LENGTH * 60) + Session.Current.Settings.PERIOD_LENGTH_ADDSEC, Session.Current.Settings.OVT_NUM, Session.Current.Settings.OVT_LENGTH * 60)
-        Dim cGC As New GametimeConverter(calraFen)
+        Dim gameRuleset As New GametimeRuleset(Session.Current.Settings.PERIOD_NUM, (Session.Current.Settings.PERIOD_LENGTH * 60) + Session.Current.Settings.PERIOD_LENGTH_ADDSEC, Session.Current.Settings.OVT_NUM, Session.Current.Settings.OVT_LENGTH * 60)
+        Dim cGC As New GametimeConverter(gameRuleset)
 
         If UseTimeWizardToolStripMenuItem.Checked Then
             Dim cTif = New TimeInputForm

@@ -130,19 +130,19 @@ Partial Public Class Form1
             dgvGWS2.Rows.Clear()
 
 
-            For Each gk In report.gameWinningShots
-                If gk.isHomeTeam Then
+            For Each shot In report.gameWinningShots
+                If shot.isHomeTeam Then
                     ' The counter goes up before the row is added, so the last column shows the
                     ' shootout score including this attempt. For example, a home goal followed by
                     ' an away miss gives "1:0" on both rows.
-                    If gk.hasScored Then cntHome += 1
+                    If shot.hasScored Then cntHome += 1
                     ' In home rows the result goes in column 0 and the player in column 1. Away
                     ' rows mirror this in columns 4 and 3, and the unused side is filled with "0"
                     ' or "".
-                    dgvGWS2.Rows.Add(New Object() {BooleanToString(gk.hasScored), gk.player.ToString, gk.goalie.ToString, "", "0", String.Join(Session.Current.Settings.SETT_SEPARATOR_CHAR, cntHome, cntAway)})
+                    dgvGWS2.Rows.Add(New Object() {BooleanToString(shot.hasScored), shot.player.ToString, shot.goalie.ToString, "", "0", String.Join(Session.Current.Settings.SETT_SEPARATOR_CHAR, cntHome, cntAway)})
                 Else
-                    If gk.hasScored Then cntAway += 1
-                    dgvGWS2.Rows.Add(New Object() {"0", "", gk.goalie.ToString, gk.player.ToString, BooleanToString(gk.hasScored), String.Join(Session.Current.Settings.SETT_SEPARATOR_CHAR, cntHome, cntAway)})
+                    If shot.hasScored Then cntAway += 1
+                    dgvGWS2.Rows.Add(New Object() {"0", "", shot.goalie.ToString, shot.player.ToString, BooleanToString(shot.hasScored), String.Join(Session.Current.Settings.SETT_SEPARATOR_CHAR, cntHome, cntAway)})
                 End If
             Next
 

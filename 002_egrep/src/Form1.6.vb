@@ -307,27 +307,27 @@ Partial Public Class Form1
         ' be compared.
         lblSoGSummary.Text = Me.gspGameSummary.TotalShotsOnGoal
 
-        Dim tmpfoHs = Session.Current.Data.Gamereport.playersHome.
+        Dim homeFaceoffsWon = Session.Current.Data.Gamereport.playersHome.
                Where(Function(x) x.JerseyNumberInt > 0).
                Sum(Function(x) x.faceoffSuccess)
-        Dim tmpfoHo = Session.Current.Data.Gamereport.playersHome.
+        Dim homeFaceoffsTaken = Session.Current.Data.Gamereport.playersHome.
                Where(Function(x) x.JerseyNumberInt > 0).
                Sum(Function(x) x.faceoffOpp)
 
         ' Losses are derived as faceoff opportunities minus faceoffs won. For example, 20
         ' opportunities with 12 wins shows "12", separator, "8".
-        Dim tmpfoA = tmpfoHo - tmpfoHs
+        Dim homeFaceoffsLost = homeFaceoffsTaken - homeFaceoffsWon
 
-        Dim tmpfrAs = Session.Current.Data.Gamereport.playersAway.
+        Dim awayFaceoffsWon = Session.Current.Data.Gamereport.playersAway.
                Where(Function(x) x.JerseyNumberInt > 0).
                Sum(Function(x) x.faceoffSuccess)
-        Dim tmpfrAo = Session.Current.Data.Gamereport.playersAway.
+        Dim awayFaceoffsTaken = Session.Current.Data.Gamereport.playersAway.
                Where(Function(x) x.JerseyNumberInt > 0).
                Sum(Function(x) x.faceoffOpp)
 
-        Dim tmpfrH = tmpfrAo - tmpfrAs
-        lblFaceoffsWLHome.Text = String.Format("{0}{1}{2}", tmpfoHs, Session.Current.Settings.SETT_SEPARATOR_CHAR, tmpfoA)
-        lblFaceoffsWLAway.Text = String.Format("{0}{1}{2}", tmpfrAs, Session.Current.Settings.SETT_SEPARATOR_CHAR, tmpfrH)
+        Dim awayFaceoffsLost = awayFaceoffsTaken - awayFaceoffsWon
+        lblFaceoffsWLHome.Text = String.Format("{0}{1}{2}", homeFaceoffsWon, Session.Current.Settings.SETT_SEPARATOR_CHAR, homeFaceoffsLost)
+        lblFaceoffsWLAway.Text = String.Format("{0}{1}{2}", awayFaceoffsWon, Session.Current.Settings.SETT_SEPARATOR_CHAR, awayFaceoffsLost)
 
     End Sub
 

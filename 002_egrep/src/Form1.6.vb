@@ -383,8 +383,8 @@ Partial Public Class Form1
             Dim files As ReadOnlyCollection(Of String) = My.Computer.FileSystem.GetFiles(tmpstrPath, FileIO.SearchOption.SearchTopLevelOnly, "*.xml")
             For Each foundFile As String In files
                 Dim fi = My.Computer.FileSystem.GetFileInfo(foundFile)
-                Dim created As Date = fi.LastWriteTime
-                If DateDiff(DateInterval.Day, created, DateTime.Now) > 14 Then
+                Dim lastWritten As Date = fi.LastWriteTime
+                If DateDiff(DateInterval.Day, lastWritten, DateTime.Now) > 14 Then
                     My.Computer.FileSystem.DeleteFile(foundFile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
                 End If
 

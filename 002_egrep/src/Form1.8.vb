@@ -60,7 +60,7 @@ Partial Public Class Form1
         If Me.Created Then Me.BeginInvoke(New MethodInvoker(Sub() SendPeriodCommand(period)))
     End Sub
 
-    Private Sub SendTimeCorrectionCommand(dummi As Integer)
+    Private Sub SendTimeCorrectionCommand(correctionMs As Integer)
         If wskClient.State <> Winsock_Orcas.WinsockStates.Connected Then
             Dim frm As New ui.Forms.MessageForm()
             frm.SetOperationMode("You are currently not connected to the timing beacon server (ERROR #4083)", "EGREP", ui.Forms.MessageFormButtonOptions.OK, "", "")
@@ -69,7 +69,7 @@ Partial Public Class Form1
         End If
 
         Dim cmd As String = ""
-        cmd = "/corrtime " & dummi.ToString()
+        cmd = "/corrtime " & correctionMs.ToString()
 
         If cmd <> "" Then
             wskClient.Send(cmd)
@@ -119,19 +119,19 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Label26_MouseUp(sender As Object, e As MouseEventArgs) Handles Label26.MouseUp
-        Dim mmss As Integer = 0
+        Dim correctionMs As Integer = 0
         ' The right button steps 60 times as far as the left. Any other button leaves 0, so
         ' "/corrtime 0" is still sent.
-        If e.Button = MouseButtons.Left Then mmss = -1000
-        If e.Button = MouseButtons.Right Then mmss = -60000
-        SendTimeCorrectionCommand(mmss)
+        If e.Button = MouseButtons.Left Then correctionMs = -1000
+        If e.Button = MouseButtons.Right Then correctionMs = -60000
+        SendTimeCorrectionCommand(correctionMs)
     End Sub
 
     Private Sub Label27_MouseUp(sender As Object, e As MouseEventArgs) Handles Label27.MouseUp
-        Dim mmss As Integer = 0
-        If e.Button = MouseButtons.Left Then mmss = 1000
-        If e.Button = MouseButtons.Right Then mmss = 60000
-        SendTimeCorrectionCommand(mmss)
+        Dim correctionMs As Integer = 0
+        If e.Button = MouseButtons.Left Then correctionMs = 1000
+        If e.Button = MouseButtons.Right Then correctionMs = 60000
+        SendTimeCorrectionCommand(correctionMs)
     End Sub
 
     Private Sub txtNewPen_TextChanged(sender As Object, e As EventArgs) Handles txtNewPen.TextChanged

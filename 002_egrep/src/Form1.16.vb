@@ -25,9 +25,9 @@ Partial Public Class Form1
         Dim _shotsHome As Integer = 0
         Dim _goalsHome As Integer = 0
         Dim _goalsAwayHome As Integer = 0
-        Dim _playersGoalsHome As New Dictionary(Of Integer, Integer)
-        Dim _playersGoalsAwayCounter As New Dictionary(Of Integer, Integer)
-        Dim _playersGoalsHomeCounter As New Dictionary(Of Integer, Integer)
+        Dim _playersShotsOnGoal As New Dictionary(Of Integer, Integer)
+        Dim _playersFaceoffWins As New Dictionary(Of Integer, Integer)
+        Dim _playersFaceoffLosses As New Dictionary(Of Integer, Integer)
         ' Indexed by period number, so every period reaching the loop below must lie in 0..99.
         ' Slot 0 holds the total over all periods.
         Dim _shotsOnGoalPeriods(99) As Integer
@@ -196,10 +196,10 @@ Partial Public Class Form1
                             Dim _playerid = playerHome.playerid.Value
                             ' Shots of both teams share this dictionary keyed by playerid, so home
                             ' and away ids must not collide.
-                            If _playersGoalsHome.ContainsKey(_playerid) Then
-                                _playersGoalsHome.Item(_playerid) += 1
+                            If _playersShotsOnGoal.ContainsKey(_playerid) Then
+                                _playersShotsOnGoal.Item(_playerid) += 1
                             Else
-                                _playersGoalsHome.Add(_playerid, 1)
+                                _playersShotsOnGoal.Add(_playerid, 1)
                             End If
                         End If
 
@@ -216,10 +216,10 @@ Partial Public Class Form1
                                                                                ).FirstOrDefault
                         If playerAway IsNot Nothing Then
                             Dim _playerid = playerAway.playerid.Value
-                            If _playersGoalsHome.ContainsKey(_playerid) Then
-                                _playersGoalsHome.Item(_playerid) += 1
+                            If _playersShotsOnGoal.ContainsKey(_playerid) Then
+                                _playersShotsOnGoal.Item(_playerid) += 1
                             Else
-                                _playersGoalsHome.Add(_playerid, 1)
+                                _playersShotsOnGoal.Add(_playerid, 1)
                             End If
                         End If
 
@@ -233,8 +233,8 @@ Partial Public Class Form1
 
                 _goalsAwayHome = 0
                 shot3 = shot
-                ' _playersGoalsAwayCounter collects faceoff wins (PlayerNr, winning team) and
-                ' _playersGoalsHomeCounter collects faceoff losses (OpponentPlayerNr, other team),
+                ' _playersFaceoffWins collects faceoff wins (PlayerNr, winning team) and
+                ' _playersFaceoffLosses collects faceoff losses (OpponentPlayerNr, other team),
                 ' both for both teams.
                 If shot3.Team = TeamSide.Home Then
                     If shot3.PlayerNr Is Nothing Then
@@ -245,10 +245,10 @@ Partial Public Class Form1
                                                                                   ).FirstOrDefault
                     If playerHomeSuccess IsNot Nothing Then
                         Dim _playeridSuccess = playerHomeSuccess.playerid.Value
-                        If _playersGoalsAwayCounter.ContainsKey(_playeridSuccess) Then
-                            _playersGoalsAwayCounter.Item(_playeridSuccess) += 1
+                        If _playersFaceoffWins.ContainsKey(_playeridSuccess) Then
+                            _playersFaceoffWins.Item(_playeridSuccess) += 1
                         Else
-                            _playersGoalsAwayCounter.Add(_playeridSuccess, 1)
+                            _playersFaceoffWins.Add(_playeridSuccess, 1)
                         End If
                     End If
 
@@ -261,10 +261,10 @@ Partial Public Class Form1
                                                                                ).FirstOrDefault
                     If playerHomeFail IsNot Nothing Then
                         Dim _playeridFail = playerHomeFail.playerid.Value
-                        If _playersGoalsHomeCounter.ContainsKey(_playeridFail) Then
-                            _playersGoalsHomeCounter.Item(_playeridFail) += 1
+                        If _playersFaceoffLosses.ContainsKey(_playeridFail) Then
+                            _playersFaceoffLosses.Item(_playeridFail) += 1
                         Else
-                            _playersGoalsHomeCounter.Add(_playeridFail, 1)
+                            _playersFaceoffLosses.Add(_playeridFail, 1)
                         End If
                     End If
 
@@ -281,10 +281,10 @@ Partial Public Class Form1
                                                                                   ).FirstOrDefault
                     If playerAwaySuccess IsNot Nothing Then
                         Dim _playeridSuccess = playerAwaySuccess.playerid.Value
-                        If _playersGoalsAwayCounter.ContainsKey(_playeridSuccess) Then
-                            _playersGoalsAwayCounter.Item(_playeridSuccess) += 1
+                        If _playersFaceoffWins.ContainsKey(_playeridSuccess) Then
+                            _playersFaceoffWins.Item(_playeridSuccess) += 1
                         Else
-                            _playersGoalsAwayCounter.Add(_playeridSuccess, 1)
+                            _playersFaceoffWins.Add(_playeridSuccess, 1)
                         End If
                     End If
 
@@ -297,10 +297,10 @@ Partial Public Class Form1
                                                                                ).FirstOrDefault
                     If playerAwayFail IsNot Nothing Then
                         Dim _playeridFail = playerAwayFail.playerid.Value
-                        If _playersGoalsHomeCounter.ContainsKey(_playeridFail) Then
-                            _playersGoalsHomeCounter.Item(_playeridFail) += 1
+                        If _playersFaceoffLosses.ContainsKey(_playeridFail) Then
+                            _playersFaceoffLosses.Item(_playeridFail) += 1
                         Else
-                            _playersGoalsHomeCounter.Add(_playeridFail, 1)
+                            _playersFaceoffLosses.Add(_playeridFail, 1)
                         End If
                     End If
                 End If
@@ -331,16 +331,16 @@ Partial Public Class Form1
             Dim objplayerGoalHome As Object = 0
 
 
-            ' Shots come from _playersGoalsHome, wins from _playersGoalsAwayCounter, losses from
-            ' _playersGoalsHomeCounter.
-            If _playersGoalsHome.Any(Function(c) c.Key = player.playerid) Then
-                objplayerGoalHome = _playersGoalsHome.FirstOrDefault(Function(c) c.Key = player.playerid).Value
+            ' Shots come from _playersShotsOnGoal, wins from _playersFaceoffWins, losses from
+            ' _playersFaceoffLosses.
+            If _playersShotsOnGoal.Any(Function(c) c.Key = player.playerid) Then
+                objplayerGoalHome = _playersShotsOnGoal.FirstOrDefault(Function(c) c.Key = player.playerid).Value
             End If
-            If _playersGoalsAwayCounter.Any(Function(c) c.Key = player.playerid) Then
-                objplayerSuccessHome = _playersGoalsAwayCounter.FirstOrDefault(Function(c) c.Key = player.playerid).Value
+            If _playersFaceoffWins.Any(Function(c) c.Key = player.playerid) Then
+                objplayerSuccessHome = _playersFaceoffWins.FirstOrDefault(Function(c) c.Key = player.playerid).Value
             End If
-            If _playersGoalsHomeCounter.Any(Function(c) c.Key = player.playerid) Then
-                objplayerOppHome = _playersGoalsHomeCounter.FirstOrDefault(Function(c) c.Key = player.playerid).Value
+            If _playersFaceoffLosses.Any(Function(c) c.Key = player.playerid) Then
+                objplayerOppHome = _playersFaceoffLosses.FirstOrDefault(Function(c) c.Key = player.playerid).Value
             End If
 
             data.faceoffSuccess = objplayerSuccessHome
@@ -376,14 +376,14 @@ Partial Public Class Form1
 
 
             ' The same shared dictionaries serve the away roster, looked up by playerid.
-            If _playersGoalsHome.Any(Function(c) c.Key = player.playerid) Then
-                objplayerGoal = _playersGoalsHome.FirstOrDefault(Function(c) c.Key = player.playerid).Value
+            If _playersShotsOnGoal.Any(Function(c) c.Key = player.playerid) Then
+                objplayerGoal = _playersShotsOnGoal.FirstOrDefault(Function(c) c.Key = player.playerid).Value
             End If
-            If _playersGoalsAwayCounter.Any(Function(c) c.Key = player.playerid) Then
-                objplayerSuccess = _playersGoalsAwayCounter.FirstOrDefault(Function(c) c.Key = player.playerid).Value
+            If _playersFaceoffWins.Any(Function(c) c.Key = player.playerid) Then
+                objplayerSuccess = _playersFaceoffWins.FirstOrDefault(Function(c) c.Key = player.playerid).Value
             End If
-            If _playersGoalsHomeCounter.Any(Function(c) c.Key = player.playerid) Then
-                objplayerOpp = _playersGoalsHomeCounter.FirstOrDefault(Function(c) c.Key = player.playerid).Value
+            If _playersFaceoffLosses.Any(Function(c) c.Key = player.playerid) Then
+                objplayerOpp = _playersFaceoffLosses.FirstOrDefault(Function(c) c.Key = player.playerid).Value
             End If
 
             data.faceoffSuccess = objplayerSuccess

@@ -173,23 +173,23 @@ Partial Public Class Form1
                 ' Only goals and saves count as shots on goal.
                 If (shot.ActionSubType = "GOAL" Or shot.ActionSubType = "GOAL!" Or shot.ActionSubType = "SAVE") Then
 
-                    Dim shot2 As EvsaRen.ShotAction
+                    Dim shotAction As EvsaRen.ShotAction
                     _goalsAwayHome = 0
-                    shot2 = shot
+                    shotAction = shot
 
                     ' Home shots go to _shotsOnGoalPeriods and away shots to
                     ' _shotsGoalAgainstPeriods. Period must have a value here.
-                    If shot2.Team = TeamSide.Home Then
+                    If shotAction.Team = TeamSide.Home Then
                         objGoalCounterHome = objGoalCounterHome + 1
-                        _shotsOnGoalPeriods(shot2.Period.Value) += 1
+                        _shotsOnGoalPeriods(shotAction.Period.Value) += 1
                         _shotsOnGoalPeriods(0) += 1
                         ' A missing jersey becomes 0, so it only matches a player who wears number
                         ' 0.
-                        If shot2.PlayerNr Is Nothing Then
-                            shot2.PlayerNr = 0
+                        If shotAction.PlayerNr Is Nothing Then
+                            shotAction.PlayerNr = 0
                         End If
                         Dim playerHome As e_grep.Gamereport.clsSinglePlayer = (From c In Session.Current.Data.Gamereport.playersHome
-                                                                               Where If(shot2.PlayerNr Is Nothing, False, c.JerseyNumberInt = shot2.PlayerNr)
+                                                                               Where If(shotAction.PlayerNr Is Nothing, False, c.JerseyNumberInt = shotAction.PlayerNr)
                                                                                ).FirstOrDefault
                         If playerHome IsNot Nothing Then
                             ' A matched player must have a playerid, since .Value is read.
@@ -204,15 +204,15 @@ Partial Public Class Form1
                         End If
 
                     End If
-                    If shot2.Team = TeamSide.Away Then
+                    If shotAction.Team = TeamSide.Away Then
 
-                        _shotsGoalAgainstPeriods(shot2.Period.Value) += 1
+                        _shotsGoalAgainstPeriods(shotAction.Period.Value) += 1
                         _shotsGoalAgainstPeriods(0) += 1
-                        If shot2.PlayerNr Is Nothing Then
-                            shot2.PlayerNr = 0
+                        If shotAction.PlayerNr Is Nothing Then
+                            shotAction.PlayerNr = 0
                         End If
                         Dim playerAway As e_grep.Gamereport.clsSinglePlayer = (From c In Session.Current.Data.Gamereport.playersAway
-                                                                               Where If(shot2.PlayerNr Is Nothing, False, c.JerseyNumberInt = shot2.PlayerNr)
+                                                                               Where If(shotAction.PlayerNr Is Nothing, False, c.JerseyNumberInt = shotAction.PlayerNr)
                                                                                ).FirstOrDefault
                         If playerAway IsNot Nothing Then
                             Dim _playerid = playerAway.playerid.Value
@@ -229,19 +229,19 @@ Partial Public Class Form1
             End If
             If TypeOf shot Is EvsaRen.FaceoffAction Then
 
-                Dim shot3 As EvsaRen.FaceoffAction
+                Dim faceoffAction As EvsaRen.FaceoffAction
 
                 _goalsAwayHome = 0
-                shot3 = shot
+                faceoffAction = shot
                 ' _playersFaceoffWins collects faceoff wins (PlayerNr, winning team) and
                 ' _playersFaceoffLosses collects faceoff losses (OpponentPlayerNr, other team),
                 ' both for both teams.
-                If shot3.Team = TeamSide.Home Then
-                    If shot3.PlayerNr Is Nothing Then
-                        shot3.PlayerNr = 0
+                If faceoffAction.Team = TeamSide.Home Then
+                    If faceoffAction.PlayerNr Is Nothing Then
+                        faceoffAction.PlayerNr = 0
                     End If
                     Dim playerHomeSuccess As e_grep.Gamereport.clsSinglePlayer = (From c In Session.Current.Data.Gamereport.playersHome
-                                                                                  Where If(shot3.PlayerNr Is Nothing, False, c.JerseyNumberInt = shot3.PlayerNr)
+                                                                                  Where If(faceoffAction.PlayerNr Is Nothing, False, c.JerseyNumberInt = faceoffAction.PlayerNr)
                                                                                   ).FirstOrDefault
                     If playerHomeSuccess IsNot Nothing Then
                         Dim _playeridSuccess = playerHomeSuccess.playerid.Value
@@ -252,12 +252,12 @@ Partial Public Class Form1
                         End If
                     End If
 
-                    If shot3.OpponentPlayerNr Is Nothing Then
-                        shot3.OpponentPlayerNr = 0
+                    If faceoffAction.OpponentPlayerNr Is Nothing Then
+                        faceoffAction.OpponentPlayerNr = 0
                     End If
                     ' The loser of a home win is searched in the away roster.
                     Dim playerHomeFail As e_grep.Gamereport.clsSinglePlayer = (From c In Session.Current.Data.Gamereport.playersAway
-                                                                               Where If(shot3.OpponentPlayerNr Is Nothing, False, c.JerseyNumberInt = shot3.OpponentPlayerNr)
+                                                                               Where If(faceoffAction.OpponentPlayerNr Is Nothing, False, c.JerseyNumberInt = faceoffAction.OpponentPlayerNr)
                                                                                ).FirstOrDefault
                     If playerHomeFail IsNot Nothing Then
                         Dim _playeridFail = playerHomeFail.playerid.Value
@@ -271,13 +271,13 @@ Partial Public Class Form1
 
 
                 End If
-                If shot3.Team = TeamSide.Away Then
+                If faceoffAction.Team = TeamSide.Away Then
 
-                    If shot3.PlayerNr Is Nothing Then
-                        shot3.PlayerNr = 0
+                    If faceoffAction.PlayerNr Is Nothing Then
+                        faceoffAction.PlayerNr = 0
                     End If
                     Dim playerAwaySuccess As e_grep.Gamereport.clsSinglePlayer = (From c In Session.Current.Data.Gamereport.playersAway
-                                                                                  Where If(shot3.PlayerNr Is Nothing, False, c.JerseyNumberInt = shot3.PlayerNr)
+                                                                                  Where If(faceoffAction.PlayerNr Is Nothing, False, c.JerseyNumberInt = faceoffAction.PlayerNr)
                                                                                   ).FirstOrDefault
                     If playerAwaySuccess IsNot Nothing Then
                         Dim _playeridSuccess = playerAwaySuccess.playerid.Value
@@ -288,12 +288,12 @@ Partial Public Class Form1
                         End If
                     End If
 
-                    If shot3.OpponentPlayerNr Is Nothing Then
-                        shot3.OpponentPlayerNr = 0
+                    If faceoffAction.OpponentPlayerNr Is Nothing Then
+                        faceoffAction.OpponentPlayerNr = 0
                     End If
                     ' The loser of an away win is searched in the home roster.
                     Dim playerAwayFail As e_grep.Gamereport.clsSinglePlayer = (From c In Session.Current.Data.Gamereport.playersHome
-                                                                               Where If(shot3.OpponentPlayerNr Is Nothing, False, c.JerseyNumberInt = shot3.OpponentPlayerNr)
+                                                                               Where If(faceoffAction.OpponentPlayerNr Is Nothing, False, c.JerseyNumberInt = faceoffAction.OpponentPlayerNr)
                                                                                ).FirstOrDefault
                     If playerAwayFail IsNot Nothing Then
                         Dim _playeridFail = playerAwayFail.playerid.Value

@@ -465,7 +465,6 @@ Partial Public Class Form1
         gspGameSummary.SetupAndClear(_GKsaves, _GKrecords, _GKchanges, _gamesummary, Session.Current.Settings.SETT_SEPARATOR_CHAR, True)
 
         If _gamedata Then
-            'fixed 1058
             txtGameDate.Text = ""
             txtGameStart.Text = ""
             txtGameSpectators.Text = ""
@@ -477,7 +476,7 @@ Partial Public Class Form1
 
     Public Function ReturnNumbersOnly(sString As String) As String
         ' Nothing is treated as an empty string, so the result is "".
-        If IsNothing(sString) Then sString = "" '(PT3W,#752)
+        If IsNothing(sString) Then sString = ""
 
         Dim iC As Integer
         Dim sReturn As String = ""

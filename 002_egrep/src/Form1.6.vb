@@ -205,10 +205,7 @@ Partial Public Class Form1
             isekunden = Int(zeit.Substring(zeit.Length - 2, 2))
         End If
 
-        Dim retVal As Integer = iminutes * 60 + isekunden
-
-        getSecFromTimeAbs = retVal
-        Exit Function
+        Return iminutes * 60 + isekunden
     End Function
 
     Private Sub PrintGameReportToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles PrintGameReportToolStripMenuItem.Click

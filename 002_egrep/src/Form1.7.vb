@@ -340,8 +340,7 @@ Partial Class Form1
       Try
          Dim a = value.Split(CChar(":"))
          ' Example: "12:34" gives (12*60+34)*1000 = 754000 ms. Malformed text returns 0.
-         Dim retVal As Integer = (CInt(a(0)) * 60 + CInt(a(1))) * 1000
-         Return retVal
+         Return (CInt(a(0)) * 60 + CInt(a(1))) * 1000
       Catch
          Return 0
       End Try

@@ -351,9 +351,9 @@ Partial Public Class Form1
             If (sit.AwayTeamPlayersOnBench - sit.HomeTeamPlayersOnBench) = 0 Then
                 siti = "EVEN STRENGTH"
             ElseIf (sit.AwayTeamPlayersOnBench - sit.HomeTeamPlayersOnBench) > 0 Then
-                siti = String.Format("HOME +{0}", CInt(sit.AwayTeamPlayersOnBench - sit.HomeTeamPlayersOnBench))
+                siti = String.Format("HOME +{0}", sit.AwayTeamPlayersOnBench - sit.HomeTeamPlayersOnBench)
             Else
-                siti = String.Format("HOME {0}", CInt(sit.AwayTeamPlayersOnBench - sit.HomeTeamPlayersOnBench))
+                siti = String.Format("HOME {0}", sit.AwayTeamPlayersOnBench - sit.HomeTeamPlayersOnBench)
             End If
             dgvStats.Rows.Add(sit.StartTime.ToMMSS(""), sit.EndTime.ToMMSS(""), siti)
         Next

@@ -44,7 +44,7 @@ Public Class PPPKFormula
         Dim laststatus As Integer = 0
         Dim lasttime As Integer = 0
         Dim calcPeriodTime As Integer
-        Dim i As System.Text.StringBuilder = New System.Text.StringBuilder
+        Dim leadTrailLog As System.Text.StringBuilder = New System.Text.StringBuilder
 
         With Session.Current.Data.Gamereport
             ' A numeric clock is taken as elapsed time; a phase label maps to the seconds at that
@@ -89,14 +89,14 @@ Public Class PPPKFormula
                 End Select
             End If
 
-            i.AppendLine("LIVETIME FROM 0 to " & calcPeriodTime.ToString & " [" & GameTime.SecToMMSS(GetLastGoalTimeSec()) & "]")
+            leadTrailLog.AppendLine("LIVETIME FROM 0 to " & calcPeriodTime.ToString & " [" & GameTime.SecToMMSS(GetLastGoalTimeSec()) & "]")
 
             ' Checks every goal at every second, so goals sharing a second apply in list order and
             ' goals after this range never change the state.
             For startTime = 0 To calcPeriodTime
                 For Each goal As clsGoal In .goals
                     If goal.gametime = startTime Then
-                        i.AppendLine("Goal found at @" & startTime.ToString)
+                        leadTrailLog.AppendLine("Goal found at @" & startTime.ToString)
                         If goal.scoredByHomeTeam Then
                             laststatus += 1
                         Else
@@ -112,7 +112,7 @@ Public Class PPPKFormula
                                     tieTime += delta
                                     status = 1
                                     lasttime = startTime
-                                    i.AppendLine("@" & startTime.ToString & ": " & delta.ToString & " HOME +1 goal")
+                                    leadTrailLog.AppendLine("@" & startTime.ToString & ": " & delta.ToString & " HOME +1 goal")
                                 End If
                             Case 0
                                 If status = 1 Then
@@ -120,14 +120,14 @@ Public Class PPPKFormula
                                     leadTime += delta
                                     status = 0
                                     lasttime = startTime
-                                    i.AppendLine("@" & startTime.ToString & ": " & delta.ToString & " HOME +0 goals, HOME LOSES LEAD")
+                                    leadTrailLog.AppendLine("@" & startTime.ToString & ": " & delta.ToString & " HOME +0 goals, HOME LOSES LEAD")
                                 End If
                                 If status = -1 Then
                                     delta = startTime - lasttime
                                     trailTime += delta
                                     status = 0
                                     lasttime = startTime
-                                    i.AppendLine("@" & startTime.ToString & ": " & delta.ToString & " HOME 0, AWAY LOSES LEAD")
+                                    leadTrailLog.AppendLine("@" & startTime.ToString & ": " & delta.ToString & " HOME 0, AWAY LOSES LEAD")
                                 End If
                             Case -1
                                 If status <> -1 Then
@@ -135,7 +135,7 @@ Public Class PPPKFormula
                                     tieTime += delta
                                     status = -1
                                     lasttime = startTime
-                                    i.AppendLine("@" & startTime.ToString & ": " & delta.ToString & " HOME -1 goal")
+                                    leadTrailLog.AppendLine("@" & startTime.ToString & ": " & delta.ToString & " HOME -1 goal")
                                 End If
                         End Select
                     End If
@@ -153,17 +153,17 @@ Public Class PPPKFormula
             Select Case status
                 Case 1
                     leadTime += delta
-                    i.AppendLine("@END (" & calcPeriodTime.ToString & "): " & delta.ToString & " HOME 1")
+                    leadTrailLog.AppendLine("@END (" & calcPeriodTime.ToString & "): " & delta.ToString & " HOME 1")
                 Case 0
                     tieTime += delta
-                    i.AppendLine("@END (" & calcPeriodTime.ToString & "): " & delta.ToString & " HOME 0")
+                    leadTrailLog.AppendLine("@END (" & calcPeriodTime.ToString & "): " & delta.ToString & " HOME 0")
                 Case -1
                     trailTime += delta
-                    i.AppendLine("@END (" & calcPeriodTime.ToString & "): " & delta.ToString & " HOME -1")
+                    leadTrailLog.AppendLine("@END (" & calcPeriodTime.ToString & "): " & delta.ToString & " HOME -1")
             End Select
 
             ' Overwrites the log in the startup folder on every call.
-            My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\leadtrail.log", i.ToString, False)
+            My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\leadtrail.log", leadTrailLog.ToString, False)
 
             .HomeTeam.timeLeading = leadTime
             .HomeTeam.timeTied = tieTime

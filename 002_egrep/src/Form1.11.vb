@@ -437,7 +437,7 @@ Partial Public Class Form1
 
             If isHome Then
                 ' Home roster is loaded
-                Dim itp = Session.Current.RosterHomeUpdateManager
+                Dim rosterManager = Session.Current.RosterHomeUpdateManager
 
                 For Each player In Session.Current.Data.Gamereport.playersHome
                     Dim buData As New RosterData
@@ -467,13 +467,13 @@ Partial Public Class Form1
                             buData.positionAsString = loadedPlayerData.positionAsString
                             buData.LineupLine = loadedPlayerData.LineupLine
                         End If
-                        itp.Update(player, buData)
+                        rosterManager.Update(player, buData)
                     End If
                 Next
 
             Else
                 ' Away roster
-                Dim itp = Session.Current.RosterAwayUpdateManager
+                Dim rosterManager = Session.Current.RosterAwayUpdateManager
                 For Each player In Session.Current.Data.Gamereport.playersAway
                     Dim buData As New RosterData
                     buData.playerJerseyNr = player.playerJerseyNr
@@ -498,7 +498,7 @@ Partial Public Class Form1
                             buData.LineupLine = loadedPlayerData.LineupLine
                         End If
 
-                        itp.Update(player, buData)
+                        rosterManager.Update(player, buData)
                     End If
                 Next
 

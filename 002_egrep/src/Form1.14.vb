@@ -117,18 +117,18 @@ Partial Public Class Form1
 
             ' This holds the penalised team's roster. Both offender and servedBy are looked up in
             ' it.
-            Dim playersScorerSide = If(e.Penalty.isHomeTeam, Session.Current.Data.Gamereport.playersHome, Session.Current.Data.Gamereport.playersAway)
+            Dim playersPenalisedSide = If(e.Penalty.isHomeTeam, Session.Current.Data.Gamereport.playersHome, Session.Current.Data.Gamereport.playersAway)
             If e.Penalty.offender >= 0 Then
-                Dim playerO = playersScorerSide.Where(Function(x) x.JerseyNumberInt = e.Penalty.offender).FirstOrDefault
+                Dim playerO = playersPenalisedSide.Where(Function(x) x.JerseyNumberInt = e.Penalty.offender).FirstOrDefault
                 If playerO IsNot Nothing Then
                     highlightData.Offender = New HighlightPlayerData(playerO.playerJerseyNr, playerO.playerid)
                 End If
             End If
 
             If e.Penalty.servedBy >= 0 Then
-                Dim playerA = playersScorerSide.Where(Function(x) x.JerseyNumberInt = e.Penalty.servedBy).FirstOrDefault
-                If playerA IsNot Nothing Then
-                    highlightData.ServedBy = New HighlightPlayerData(playerA.playerJerseyNr, playerA.playerid)
+                Dim playerServing = playersPenalisedSide.Where(Function(x) x.JerseyNumberInt = e.Penalty.servedBy).FirstOrDefault
+                If playerServing IsNot Nothing Then
+                    highlightData.ServedBy = New HighlightPlayerData(playerServing.playerJerseyNr, playerServing.playerid)
                 End If
             End If
 

@@ -225,11 +225,11 @@ Public Class GoalPenaltyDatagridView
 
         '### Feldhalbung für Zeit (P02)
         If e.RowIndex >= 0 And e.ColumnIndex = 21 Then
-            Dim rect As Brush
-            rect = New SolidBrush(Color.Red)
+            Dim redBrush As Brush
+            redBrush = New SolidBrush(Color.Red)
 
-            e.Graphics.FillRectangle(rect, e.CellBounds())
-            rect.Dispose()
+            e.Graphics.FillRectangle(redBrush, e.CellBounds())
+            redBrush.Dispose()
 
             ' Paints every part except the plain content background, then draws a 3-pixel left
             ' border in the grid colour.

@@ -448,7 +448,7 @@ Partial Public Class Form1
 
                 Try
                     Environment.Exit(Environment.ExitCode)
-                Catch example As Exception
+                Catch ex As Exception
                 End Try
             Else
                 ' Answering No keeps the form open.

@@ -321,9 +321,9 @@ Partial Public Class Form1
     ''' </summary>
     Public Function getHighestGametimeValue() As String
         Dim highestGtValue As Integer = 0
-        Dim liveDataCopy As CompleteGameReport = Session.Current.Data.Gamereport
-        If liveDataCopy.goals.Count > 0 Then
-            highestGtValue = liveDataCopy.goals.Max(Function(g) g.gametime)
+        Dim report As CompleteGameReport = Session.Current.Data.Gamereport
+        If report.goals.Count > 0 Then
+            highestGtValue = report.goals.Max(Function(g) g.gametime)
         End If
 
         Return GameTime.FromSeconds(highestGtValue).ToMMSS()

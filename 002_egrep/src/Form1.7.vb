@@ -81,15 +81,15 @@ Partial Class Form1
          End If
       End If
 
-      Dim rf = SessionExtensions.GetReferee(Session.Current, Session.Current.Data.Gamereport)
-      Dim a = SessionExtensions.GetAttendance(Session.Current, Session.Current.Data.Gamereport)
-      Dim sk = SessionExtensions.GetScoreKeeper(Session.Current, Session.Current.Data.Gamereport)
+      Dim referee = SessionExtensions.GetReferee(Session.Current, Session.Current.Data.Gamereport)
+      Dim attendance = SessionExtensions.GetAttendance(Session.Current, Session.Current.Data.Gamereport)
+      Dim scoreKeeper = SessionExtensions.GetScoreKeeper(Session.Current, Session.Current.Data.Gamereport)
 
       Dim problemList As New List(Of String)
 
       'check for empty mandatory fields
       If Session.Current.Settings.SETT_SCOREKEEPER_MANDATORY Then
-         If String.IsNullOrEmpty(sk) Then
+         If String.IsNullOrEmpty(scoreKeeper) Then
             problemList.Add(langData("294"))
          End If
       End If
@@ -97,15 +97,15 @@ Partial Class Form1
       If Session.Current.Settings.SETT_REF_ATT_SCOREKEEPER_MANDATORY Then
          ' The Contains guard keeps the scorekeeper message from appearing twice when both
          ' settings are on.
-         If String.IsNullOrEmpty(sk) And Not problemList.Contains(langData("294")) Then
+         If String.IsNullOrEmpty(scoreKeeper) And Not problemList.Contains(langData("294")) Then
             problemList.Add(langData("294"))
          End If
 
-         If String.IsNullOrEmpty(rf) And Not problemList.Contains(langData("295")) Then
+         If String.IsNullOrEmpty(referee) And Not problemList.Contains(langData("295")) Then
             problemList.Add(langData("295"))
          End If
 
-         If String.IsNullOrEmpty(a) And Not problemList.Contains(langData("296")) Then
+         If String.IsNullOrEmpty(attendance) And Not problemList.Contains(langData("296")) Then
             problemList.Add(langData("296"))
          End If
       End If

@@ -35,61 +35,61 @@ Partial Public Class Form1
         AutoGKrecords()
         Me.ValidateChildren()
 
-        Dim q As Gamereport.CompleteGameReport = Session.Current.Data.Gamereport
+        Dim report As Gamereport.CompleteGameReport = Session.Current.Data.Gamereport
 
         'fill general game data
-        q.gamedata.createdBy = "e-grep_v" & My.Application.Info.Version.ToString
-        q.gamedata.gamename = Me.txtGameNo.Text
-        q.gamedata.gameid = Session.Current.Data.GAME_ID
-        q.HomeTeam.teamName = Me.theadTeamA.Teamname
-        q.AwayTeam.teamName = Me.theadTeamB.Teamname
-        q.HomeTeam.teamShortName = Me.lblTeamAShort.Text
-        q.AwayTeam.teamShortName = Me.lblTeamBShort.Text
-        q.HomeTeam.teamid = Session.Current.Settings.SETT_TEAMA_TID
-        q.AwayTeam.teamid = Session.Current.Settings.SETT_TEAMB_TID
-        q.HomeTeam.teamSeasonId = CStr(Session.Current.Settings.SETT_TEAMA_THID)
-        q.AwayTeam.teamSeasonId = CStr(Session.Current.Settings.SETT_TEAMB_THID)
-        q.gamedata.eventName = Me.txtEventName.Text
-        q.gamedata.venueNameOnGR = Me.txtVenueName.Text
-        q.gamedata.promoter = Me.txtVeranstalter.Text
+        report.gamedata.createdBy = "e-grep_v" & My.Application.Info.Version.ToString
+        report.gamedata.gamename = Me.txtGameNo.Text
+        report.gamedata.gameid = Session.Current.Data.GAME_ID
+        report.HomeTeam.teamName = Me.theadTeamA.Teamname
+        report.AwayTeam.teamName = Me.theadTeamB.Teamname
+        report.HomeTeam.teamShortName = Me.lblTeamAShort.Text
+        report.AwayTeam.teamShortName = Me.lblTeamBShort.Text
+        report.HomeTeam.teamid = Session.Current.Settings.SETT_TEAMA_TID
+        report.AwayTeam.teamid = Session.Current.Settings.SETT_TEAMB_TID
+        report.HomeTeam.teamSeasonId = CStr(Session.Current.Settings.SETT_TEAMA_THID)
+        report.AwayTeam.teamSeasonId = CStr(Session.Current.Settings.SETT_TEAMB_THID)
+        report.gamedata.eventName = Me.txtEventName.Text
+        report.gamedata.venueNameOnGR = Me.txtVenueName.Text
+        report.gamedata.promoter = Me.txtVeranstalter.Text
 
         ' Colours are stored as separate red, green and blue bytes; the alpha value is not
         ' written.
-        q.HomeTeam.colorFGred = ColorHomeFG.R
-        q.HomeTeam.colorFGgreen = ColorHomeFG.G
-        q.HomeTeam.colorFGblue = ColorHomeFG.B
-        q.HomeTeam.colorBGred = ColorHomeBG.R
-        q.HomeTeam.colorBGgreen = ColorHomeBG.G
-        q.HomeTeam.colorBGblue = ColorHomeBG.B
-        q.AwayTeam.colorFGred = ColorAwayFG.R
-        q.AwayTeam.colorFGgreen = ColorAwayFG.G
-        q.AwayTeam.colorFGblue = ColorAwayFG.B
-        q.AwayTeam.colorBGred = ColorAwayBG.R
-        q.AwayTeam.colorBGgreen = ColorAwayBG.G
-        q.AwayTeam.colorBGblue = ColorAwayBG.B
+        report.HomeTeam.colorFGred = ColorHomeFG.R
+        report.HomeTeam.colorFGgreen = ColorHomeFG.G
+        report.HomeTeam.colorFGblue = ColorHomeFG.B
+        report.HomeTeam.colorBGred = ColorHomeBG.R
+        report.HomeTeam.colorBGgreen = ColorHomeBG.G
+        report.HomeTeam.colorBGblue = ColorHomeBG.B
+        report.AwayTeam.colorFGred = ColorAwayFG.R
+        report.AwayTeam.colorFGgreen = ColorAwayFG.G
+        report.AwayTeam.colorFGblue = ColorAwayFG.B
+        report.AwayTeam.colorBGred = ColorAwayBG.R
+        report.AwayTeam.colorBGgreen = ColorAwayBG.G
+        report.AwayTeam.colorBGblue = ColorAwayBG.B
 
         ' Attendance text goes through CastInt before it is stored as a number.
-        q.gamedata.Attendance = CastInt(Me.txtGameSpectators.Text)
-        q.gamedata.comment = Me.txtComments.Text
-        q.gamedata.RealStart1 = Me.txtB1.Text
-        q.gamedata.RealEnd1 = Me.txtE1.Text
-        q.gamedata.RealStart2 = Me.txtB2.Text
-        q.gamedata.RealEnd2 = Me.txtE2.Text
-        q.gamedata.RealStart3 = Me.txtB3.Text
-        q.gamedata.RealEnd3 = Me.txtE3.Text
-        q.gamedata.RealStartOT = Me.txtBOT.Text
-        q.gamedata.RealEndOT = Me.txtEOT.Text
-        q.gamedata.RealStartGWS = Me.txtBGWS.Text
-        q.gamedata.RealEndGWS = Me.txtEGWS.Text
+        report.gamedata.Attendance = CastInt(Me.txtGameSpectators.Text)
+        report.gamedata.comment = Me.txtComments.Text
+        report.gamedata.RealStart1 = Me.txtB1.Text
+        report.gamedata.RealEnd1 = Me.txtE1.Text
+        report.gamedata.RealStart2 = Me.txtB2.Text
+        report.gamedata.RealEnd2 = Me.txtE2.Text
+        report.gamedata.RealStart3 = Me.txtB3.Text
+        report.gamedata.RealEnd3 = Me.txtE3.Text
+        report.gamedata.RealStartOT = Me.txtBOT.Text
+        report.gamedata.RealEndOT = Me.txtEOT.Text
+        report.gamedata.RealStartGWS = Me.txtBGWS.Text
+        report.gamedata.RealEndGWS = Me.txtEGWS.Text
 
-        q.gamedata.periodNum = Session.Current.Settings.PERIOD_NUM
+        report.gamedata.periodNum = Session.Current.Settings.PERIOD_NUM
         ' Period length is stored in seconds, for example 20 min and 0 extra seconds give 1200.
-        q.gamedata.periodLengthSec = Session.Current.Settings.PERIOD_LENGTH * 60 + Session.Current.Settings.PERIOD_LENGTH_ADDSEC
-        q.gamedata.overtimeNum = Session.Current.Settings.OVT_NUM
-        q.gamedata.overtimeLengthSec = Session.Current.Settings.OVT_LENGTH * 60
-        q.gamedata.GwsShots = Session.Current.Settings.GWS_SHOTS
-        q.gamedata.PLAYFIELD_LONGSIDE_METERS = Session.Current.Settings.PLAYFIELD_LONGSIDE_METERS
-        q.gamedata.PLAYFIELD_SHORTSIDE_METERS = Session.Current.Settings.PLAYFIELD_SHORTSIDE_METERS
+        report.gamedata.periodLengthSec = Session.Current.Settings.PERIOD_LENGTH * 60 + Session.Current.Settings.PERIOD_LENGTH_ADDSEC
+        report.gamedata.overtimeNum = Session.Current.Settings.OVT_NUM
+        report.gamedata.overtimeLengthSec = Session.Current.Settings.OVT_LENGTH * 60
+        report.gamedata.GwsShots = Session.Current.Settings.GWS_SHOTS
+        report.gamedata.PLAYFIELD_LONGSIDE_METERS = Session.Current.Settings.PLAYFIELD_LONGSIDE_METERS
+        report.gamedata.PLAYFIELD_SHORTSIDE_METERS = Session.Current.Settings.PLAYFIELD_SHORTSIDE_METERS
 
         'calculate last game time before writing the XML:
         'if END-GAME is set, the maximum game time decides the game end, else -1 is written to game report
@@ -102,30 +102,30 @@ Partial Public Class Form1
                 ' The three checks test separate ranges of the highest recorded game time. Example
                 ' with 3 periods of 1200 s: a maximum of 3400 is raised to 3600 and recorded as
                 ' period 3.
-                If gameLengthRegulation < (q.gamedata.periodNum * q.gamedata.periodLengthSec) Then
-                    q.gamedata.gameEndTimeSeconds = q.gamedata.periodNum * q.gamedata.periodLengthSec
-                    q.gamedata.gameEndPeriod = q.gamedata.periodNum
+                If gameLengthRegulation < (report.gamedata.periodNum * report.gamedata.periodLengthSec) Then
+                    report.gamedata.gameEndTimeSeconds = report.gamedata.periodNum * report.gamedata.periodLengthSec
+                    report.gamedata.gameEndPeriod = report.gamedata.periodNum
                 End If
 
                 'game end at ot
-                If gameLengthRegulation >= (q.gamedata.periodNum * q.gamedata.periodLengthSec) _
+                If gameLengthRegulation >= (report.gamedata.periodNum * report.gamedata.periodLengthSec) _
                     And _
-                    gameLengthRegulation < (q.gamedata.periodNum * q.gamedata.periodLengthSec + q.gamedata.overtimeNum * q.gamedata.overtimeLengthSec) Then
-                    q.gamedata.gameEndTimeSeconds = gameLengthRegulation
-                    q.gamedata.gameEndPeriod = 11
+                    gameLengthRegulation < (report.gamedata.periodNum * report.gamedata.periodLengthSec + report.gamedata.overtimeNum * report.gamedata.overtimeLengthSec) Then
+                    report.gamedata.gameEndTimeSeconds = gameLengthRegulation
+                    report.gamedata.gameEndPeriod = 11
                 End If
 
                 'game end at shootout
-                If gameLengthRegulation = (q.gamedata.periodNum * q.gamedata.periodLengthSec + _
-                                           q.gamedata.overtimeNum * q.gamedata.overtimeLengthSec) Then
-                    q.gamedata.gameEndTimeSeconds = gameLengthRegulation
-                    q.gamedata.gameEndPeriod = 99
+                If gameLengthRegulation = (report.gamedata.periodNum * report.gamedata.periodLengthSec + _
+                                           report.gamedata.overtimeNum * report.gamedata.overtimeLengthSec) Then
+                    report.gamedata.gameEndTimeSeconds = gameLengthRegulation
+                    report.gamedata.gameEndPeriod = 99
                 End If
 
             Case Else
                 ' -1 in both fields means that no game end is known.
-                q.gamedata.gameEndTimeSeconds = -1
-                q.gamedata.gameEndPeriod = -1
+                report.gamedata.gameEndTimeSeconds = -1
+                report.gamedata.gameEndPeriod = -1
 
         End Select
 
@@ -134,47 +134,47 @@ Partial Public Class Form1
         ' configured.
         If Session.Current.Settings.GWS_SHOTS > 0 Then blDoGws = True Else blDoGws = False
 
-        q.HomeTeam.CommercialPermit = GameOfficialArea.GetCommercialPermit(True)
-        q.AwayTeam.CommercialPermit = GameOfficialArea.GetCommercialPermit(False)
+        report.HomeTeam.CommercialPermit = GameOfficialArea.GetCommercialPermit(True)
+        report.AwayTeam.CommercialPermit = GameOfficialArea.GetCommercialPermit(False)
         ' Wrapping the result in a new list keeps the report from holding the list object that the
         ' officials area returned.
-        q.gameOfficials = New List(Of clsGameOfficial)(GameOfficialArea.GetGameOfficials)
+        report.gameOfficials = New List(Of clsGameOfficial)(GameOfficialArea.GetGameOfficials)
 
         'goals
-        q.HomeTeam.resetGoals()
-        q.AwayTeam.resetGoals()
-        For Each goal As clsGoal In q.goals
+        report.HomeTeam.resetGoals()
+        report.AwayTeam.resetGoals()
+        For Each goal As clsGoal In report.goals
             If goal.scoredByHomeTeam Then
-                q.HomeTeam.addGoal(GetPeriodFromMMSS(Gamereport.GameTime.SecToMMSS(goal.gametime), _
-                                        q.gamedata.periodNum, _
-                                        q.gamedata.periodLengthSec, _
-                                        q.gamedata.overtimeNum, _
-                                        q.gamedata.overtimeLengthSec, _
+                report.HomeTeam.addGoal(GetPeriodFromMMSS(Gamereport.GameTime.SecToMMSS(goal.gametime), _
+                                        report.gamedata.periodNum, _
+                                        report.gamedata.periodLengthSec, _
+                                        report.gamedata.overtimeNum, _
+                                        report.gamedata.overtimeLengthSec, _
                                         blDoGws))
             Else
-                q.AwayTeam.addGoal(GetPeriodFromMMSS(Gamereport.GameTime.SecToMMSS(goal.gametime), _
-                                        q.gamedata.periodNum, _
-                                        q.gamedata.periodLengthSec, _
-                                        q.gamedata.overtimeNum, _
-                                        q.gamedata.overtimeLengthSec, _
+                report.AwayTeam.addGoal(GetPeriodFromMMSS(Gamereport.GameTime.SecToMMSS(goal.gametime), _
+                                        report.gamedata.periodNum, _
+                                        report.gamedata.periodLengthSec, _
+                                        report.gamedata.overtimeNum, _
+                                        report.gamedata.overtimeLengthSec, _
                                         blDoGws))
             End If
         Next
 
         'gk changes
-        q.gkChanges = gspGameSummary.GetGKChanges
+        report.gkChanges = gspGameSummary.GetGKChanges
 
         'sog
-        gspGameSummary.SaveShotsOnGoalAndTimeouts(q.HomeTeam, q.AwayTeam)
+        gspGameSummary.SaveShotsOnGoalAndTimeouts(report.HomeTeam, report.AwayTeam)
 
-        gspGameSummary.SaveGkStats(q.playersHome, q.playersAway)
+        gspGameSummary.SaveGkStats(report.playersHome, report.playersAway)
 
         'gk records
-        q.gkRecords = gspGameSummary.GetGkRecords
-        q.gkSaves = gspGameSummary.GetGkSaves
+        report.gkRecords = gspGameSummary.GetGkRecords
+        report.gkSaves = gspGameSummary.GetGkSaves
 
         'gws
-        q.gameWinningShots.Clear()
+        report.gameWinningShots.Clear()
 
         Dim gwsNewReportClass As clsGameWinningShot
 
@@ -220,11 +220,11 @@ Partial Public Class Form1
                     gwsNewReportClass.gwsShotOrder = i + 1
                 End If
 
-                q.gameWinningShots.Add(gwsNewReportClass)
+                report.gameWinningShots.Add(gwsNewReportClass)
             End If
         Next
 
-        q.gamedata.lastActionGameTimeAsMMSS = q.gamedata.currentGameTime
+        report.gamedata.lastActionGameTimeAsMMSS = report.gamedata.currentGameTime
 
         'auto additional players
         If Session.Current.Settings.IS_DEB = True AndAlso Me.cbxRefereeNotes.Checked = False Then

@@ -21,8 +21,8 @@ Partial Public Class Form1
             Session.Current.Settings.SETT_DO_UPLOAD_NOLIVE = False
 
 
-            Dim l As New SyveRa.LOS6WebApi(Session.Current)
-            Dim roster As GameLineupStatusInfo = Await l.GetGameRosterAndLiveStatusData(Session.Current.Data.GAME_ID)
+            Dim los6 As New SyveRa.LOS6WebApi(Session.Current)
+            Dim roster As GameLineupStatusInfo = Await los6.GetGameRosterAndLiveStatusData(Session.Current.Data.GAME_ID)
             ' With no status returned, the save goes ahead as a live upload without asking.
             If (Not roster Is Nothing) Then
                 If (roster.GameStatus = 0) Then 'not live

@@ -303,14 +303,14 @@ namespace e_grep.ui.Controls.Summary
                     .FirstOrDefault();
         }
 
-        private bool _timeoutCancelled;
-
-        private void HandleTimeoutEnterEvent()
+        /// <summary>
+        /// Returns false only when the user cancelled the time wizard.
+        /// </summary>
+        private bool HandleTimeoutEnterEvent()
         {
             // Without the time wizard no dialog opens, and the callers then use whatever
             // TimeWizard.AbsoluteGametime already holds.
-            _timeoutCancelled = false;
-            if (!_useTimeWizard) return;
+            if (!_useTimeWizard) return true;
 
             GametimeRuleset ruleset = new GametimeRuleset(Session.Current.Settings.PERIOD_NUM, (Session.Current.Settings.PERIOD_LENGTH * 60 + Session.Current.Settings.PERIOD_LENGTH_ADDSEC), Session.Current.Settings.OVT_NUM, Session.Current.Settings.OVT_LENGTH * 60);
             GametimeConverter conv = new GametimeConverter(ruleset);
@@ -325,7 +325,7 @@ namespace e_grep.ui.Controls.Summary
 
             frm.SetFormValues(ablesene_spielzeit);
             frm.ShowDialog();
-            _timeoutCancelled = frm.ReturnValue == TimeInputFormReturnValue.CANCEL;
+            return frm.ReturnValue != TimeInputFormReturnValue.CANCEL;
 
 
         }
@@ -336,8 +336,7 @@ namespace e_grep.ui.Controls.Summary
             // keeps the recorded value. Clearing the field allows a new capture.
             if (string.IsNullOrEmpty(txtTOA.Text))
             {
-                HandleTimeoutEnterEvent();
-                if (_timeoutCancelled) return;
+                if (!HandleTimeoutEnterEvent()) return;
                 txtTOA.Text = TimeWizard.AbsoluteGametime.MMSS;
                 Session.Current.LiveSituation.SetCurrentGameTimeAsMMSS(TimeWizard.AbsoluteGametime.MMSS,false);
                 // Moves the live time to the captured timeout time after it has been stored in the
@@ -350,8 +349,7 @@ namespace e_grep.ui.Controls.Summary
         {
             if (string.IsNullOrEmpty(txtTOB.Text))
             {
-                HandleTimeoutEnterEvent();
-                if (_timeoutCancelled) return;
+                if (!HandleTimeoutEnterEvent()) return;
                 txtTOB.Text = TimeWizard.AbsoluteGametime.MMSS;
                 Session.Current.LiveSituation.SetCurrentGameTimeAsMMSS(TimeWizard.AbsoluteGametime.MMSS, false);
                 RaiseChangeLivetime((GameTime)txtTOB.Text);
@@ -362,8 +360,7 @@ namespace e_grep.ui.Controls.Summary
         {
             if (string.IsNullOrEmpty(txtTOA2.Text))
             {
-                HandleTimeoutEnterEvent();
-                if (_timeoutCancelled) return;
+                if (!HandleTimeoutEnterEvent()) return;
                 txtTOA2.Text = TimeWizard.AbsoluteGametime.MMSS;
                 Session.Current.LiveSituation.SetCurrentGameTimeAsMMSS(TimeWizard.AbsoluteGametime.MMSS, false);
                 RaiseChangeLivetime((GameTime)txtTOA2.Text);
@@ -374,8 +371,7 @@ namespace e_grep.ui.Controls.Summary
         {
             if (string.IsNullOrEmpty(txtTOB2.Text))
             {
-                HandleTimeoutEnterEvent();
-                if (_timeoutCancelled) return;
+                if (!HandleTimeoutEnterEvent()) return;
                 txtTOB2.Text = TimeWizard.AbsoluteGametime.MMSS;
                 Session.Current.LiveSituation.SetCurrentGameTimeAsMMSS(TimeWizard.AbsoluteGametime.MMSS, false);
                 RaiseChangeLivetime((GameTime)txtTOB2.Text);
@@ -386,8 +382,7 @@ namespace e_grep.ui.Controls.Summary
         {
             if (string.IsNullOrEmpty(txtTOA3.Text))
             {
-                HandleTimeoutEnterEvent();
-                if (_timeoutCancelled) return;
+                if (!HandleTimeoutEnterEvent()) return;
                 txtTOA3.Text = TimeWizard.AbsoluteGametime.MMSS;
                 Session.Current.LiveSituation.SetCurrentGameTimeAsMMSS(TimeWizard.AbsoluteGametime.MMSS, false);
                 RaiseChangeLivetime((GameTime)txtTOA3.Text);
@@ -398,8 +393,7 @@ namespace e_grep.ui.Controls.Summary
         {
             if (string.IsNullOrEmpty(txtTOB3.Text))
             {
-                HandleTimeoutEnterEvent();
-                if (_timeoutCancelled) return;
+                if (!HandleTimeoutEnterEvent()) return;
                 txtTOB3.Text = TimeWizard.AbsoluteGametime.MMSS;
                 Session.Current.LiveSituation.SetCurrentGameTimeAsMMSS(TimeWizard.AbsoluteGametime.MMSS, false);
                 RaiseChangeLivetime((GameTime)txtTOB3.Text);

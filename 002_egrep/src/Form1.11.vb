@@ -174,7 +174,7 @@ Partial Public Class Form1
                 hours = Convert.ToInt32(parts.First.Trim)
                 minutes = Convert.ToInt32(parts.Last.Trim)
             Catch ex As Exception
-
+                Exit Sub
             End Try
 
             Dim dt As DateTime = Session.Current.Data.Gamereport.gamedata.ScheduledGameStart

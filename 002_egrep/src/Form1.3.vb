@@ -134,7 +134,7 @@ Partial Public Class Form1
         If Session.Current.Settings.OVT_NUM > 1 Then
             TimelineBar.OvertimeCount = 1
         ElseIf Session.Current.Settings.OVT_NUM >= 1 Then
-            Session.Current.Settings.OVT_NUM = 1
+            TimelineBar.OvertimeCount = 1
         Else
             TimelineBar.OvertimeCount = Session.Current.Settings.OVT_NUM
         End If
@@ -152,9 +152,9 @@ Partial Public Class Form1
     Private Sub PutCurrentLiveTimeOnTimeline(livetimeStr As String)
         Dim gt As GameTime
         Dim s As EgrepSettings = Session.Current.Settings
-        ' Named phase markers are mapped straight to a timeline part unless the highest game time
-        ' value is BREAK. Numeric clock values and BREAK are placed by the period they fall in.
-        If getHighestGametimeValue() <> "BREAK" And Not IsNumeric(livetimeStr) Then
+        ' Named phase markers are mapped straight to a timeline part.
+        ' Numeric clock values and BREAK are placed by the period they fall in.
+        If livetimeStr <> "BREAK" And Not IsNumeric(livetimeStr) Then
             gt = IcehockeyHelper.ConvertMMSS_String_ToGameTime(livetimeStr, Session.Current.Data.Gamereport.gamedata, getHighestGametimeValue())
             ' Named phases start at zero seconds. Only END-OT/END-OVT overrides this below.
             TimelineBar.SecondsInCurrentPart = 0

@@ -270,7 +270,7 @@ Partial Public Class Form1
 
                 Dim slistTimeOnIceAway As ISynchronizedList(Of EvsaRen.TimeOnIceTeamSnapshot) = StoreProvider.Store.GetList(Of EvsaRen.TimeOnIceTeamSnapshot)("TOIAWAY")
                 For counter As Integer = 0 To 0
-                    If slistTimeOnIceHome Is Nothing Then
+                    If slistTimeOnIceAway Is Nothing Then
                         System.Threading.Thread.Sleep(250)
                     End If
                 Next

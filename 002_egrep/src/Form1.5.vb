@@ -403,11 +403,10 @@ Partial Public Class Form1
 
             Try
                 ' The start time is read as "HH:MM". If parsing fails, the start is midnight. Text
-                ' without a colon uses the same number for both hour and minute, so "19" becomes
-                ' 19:19.
+                ' without a colon is read as an hour only, so "19" becomes 19:00.
                 Dim startTimeSplitted As List(Of String) = Me.txtGameStart.Text.Trim.Split(":"c).ToList
                 hour = Convert.ToInt32(startTimeSplitted.First.Trim)
-                minute = Convert.ToInt32(startTimeSplitted.Last.Trim)
+                If startTimeSplitted.Count > 1 Then minute = Convert.ToInt32(startTimeSplitted.Last.Trim)
             Catch ex As Exception
 
             End Try
@@ -495,12 +494,12 @@ Partial Public Class Form1
         dlgOpen.Filter = "e-grep game report (*.xml)|*.xml"
         dlgOpen.FilterIndex = 1
 
-        ' Without a quick-save file, the load/save directory is stored as the quick-save name.
-        ' This stays in effect even if the dialog is cancelled.
-        If Session.Current.Settings.QUICKSAVE_FILENAME = "" Then
-            Session.Current.Settings.QUICKSAVE_FILENAME = Session.Current.Settings.SETT_LOADSAVE_DIRECTORY
+        ' Without a quick-save file, the dialog starts with the load/save directory as its name.
+        Dim initialFileName As String = Session.Current.Settings.QUICKSAVE_FILENAME
+        If initialFileName = "" Then
+            initialFileName = Session.Current.Settings.SETT_LOADSAVE_DIRECTORY
         End If
-        dlgOpen.FileName = Session.Current.Settings.QUICKSAVE_FILENAME
+        dlgOpen.FileName = initialFileName
 
         If dlgOpen.ShowDialog = DialogResult.Cancel Then Exit Sub
 
@@ -546,6 +545,8 @@ Partial Public Class Form1
                               askForGameRuleset As Boolean, _
                               additionalData As EgrepAdditionalData)
 
+        ' The report file holds no team colours, so the colours shown are read before the load and
+        ' written into the loaded report below.
         ColorHomeFG = Color.FromArgb(Session.Current.Data.Gamereport.HomeTeam.colorFGred, Session.Current.Data.Gamereport.HomeTeam.colorFGgreen, Session.Current.Data.Gamereport.HomeTeam.colorFGblue)
         ColorHomeBG = Color.FromArgb(Session.Current.Data.Gamereport.HomeTeam.colorBGred, Session.Current.Data.Gamereport.HomeTeam.colorBGgreen, Session.Current.Data.Gamereport.HomeTeam.colorBGblue)
 

@@ -236,6 +236,7 @@ Partial Class Form1
       Catch ex As Exception
 
       End Try
+      client.Dispose()
    End Sub
 
    ''' <summary>
@@ -373,8 +374,8 @@ Partial Class Form1
 
       ' Only 70-character packets are parsed as clock data. Any other length, including
       ' "Unrecognized command.", only advances the progress bar.
-      If msg.Length = 70 Then
-         ' Character 10 holds the period. A non-digit here makes CInt throw.
+      If msg.Length = 70 AndAlso IsNumeric(msg.Substring(10, 1)) AndAlso IsNumeric(msg.Substring(0, 2)) Then
+         ' Character 10 holds the period.
          period = CInt(msg.Substring(10, 1))
          ' Base minutes per period code. Codes not listed add nothing. Example: period 2 with a
          ' packet starting "0734" gives 27:34 in txtClock and 07:34 in lblDBmmss.
@@ -520,7 +521,7 @@ Partial Class Form1
             Dim buf = msg(2)
             If buf.Length < 2 Then Exit Sub
             Dim index As Integer = Me.lstUsers.Items.IndexOf(buf(0))
-            Me.lstUsers.Items(index) = buf(1)
+            If index >= 0 Then Me.lstUsers.Items(index) = buf(1)
          Case "r_lst"
             Dim buf = msg(1)
             If buf.Length < 1 Then Exit Sub

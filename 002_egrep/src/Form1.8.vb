@@ -406,7 +406,7 @@ Partial Public Class Form1
             'save the current data to file
             SaveGameReport(filename, False)
         Catch ex As Exception
-
+            lisLog.Items.Add(String.Format("Autosave failed: {0}", ex.Message))
         End Try
 
 

@@ -178,22 +178,20 @@ Public Class GoalPenaltyDatagridView
             Return _showShortPenalties
         End Get
         Set(ByVal flag As Boolean)
-            ' Setting the value it already has does nothing. After InitGrid rebuilds the columns,
-            ' this does not reapply a display member.
-            If _showShortPenalties <> flag Then
-                _showShortPenalties = flag
-                If _showShortPenalties Then
-                    If Session.Current.Settings.OUTPUT_FORMAT = 4 Then
-                        If PenaltyColumn IsNot Nothing Then PenaltyColumn.DisplayMember = "local"
-                        If PenaltyReasonColumn IsNot Nothing Then PenaltyReasonColumn.DisplayMember = "local"
-                    Else
-                        If PenaltyColumn IsNot Nothing Then PenaltyColumn.DisplayMember = "pelromex"
-                        If PenaltyReasonColumn IsNot Nothing Then PenaltyReasonColumn.DisplayMember = "pelromex"
-                    End If
+            ' Every set applies the display member again, so columns rebuilt by InitGrid get it
+            ' as well.
+            _showShortPenalties = flag
+            If _showShortPenalties Then
+                If Session.Current.Settings.OUTPUT_FORMAT = 4 Then
+                    If PenaltyColumn IsNot Nothing Then PenaltyColumn.DisplayMember = "local"
+                    If PenaltyReasonColumn IsNot Nothing Then PenaltyReasonColumn.DisplayMember = "local"
                 Else
-                    If PenaltyColumn IsNot Nothing Then PenaltyColumn.DisplayMember = "pelromex_local"
-                    If PenaltyReasonColumn IsNot Nothing Then PenaltyReasonColumn.DisplayMember = "pelromex_local"
+                    If PenaltyColumn IsNot Nothing Then PenaltyColumn.DisplayMember = "pelromex"
+                    If PenaltyReasonColumn IsNot Nothing Then PenaltyReasonColumn.DisplayMember = "pelromex"
                 End If
+            Else
+                If PenaltyColumn IsNot Nothing Then PenaltyColumn.DisplayMember = "pelromex_local"
+                If PenaltyReasonColumn IsNot Nothing Then PenaltyReasonColumn.DisplayMember = "pelromex_local"
             End If
         End Set
     End Property
@@ -284,7 +282,7 @@ Public Class GoalPenaltyDatagridView
         For lngCurRow As Integer = 0 To Me.RowCount - 1
             ' A row counts if it has a numeric P02 or "TO" in P02. A row with an empty P02 counts
             ' only when P07 is numeric and P04 is in the bench-minor list.
-            If (String.IsNullOrEmpty(CStr(Me.Item("P02", lngCurRow).Value)) AndAlso IsNumeric(Me.Item("P07", lngCurRow).Value) AndAlso Session.Current.Settings.SETT_BENCH_MINOR_PENALTIES.Contains(Me.Item("P04", lngCurRow).Value.ToString.ToUpper.Trim)) _
+            If (String.IsNullOrEmpty(CStr(Me.Item("P02", lngCurRow).Value)) AndAlso IsNumeric(Me.Item("P07", lngCurRow).Value) AndAlso Me.Item("P04", lngCurRow).Value IsNot Nothing AndAlso Session.Current.Settings.SETT_BENCH_MINOR_PENALTIES.Contains(Me.Item("P04", lngCurRow).Value.ToString.ToUpper.Trim)) _
                                                 OrElse Me.Item("P02", lngCurRow).Value = "TO" OrElse
                                                 IsNumeric(Me.Item("P02", lngCurRow).Value) Then        'Check leere Spielzeit, id vorhanden?
                 Dim penalty As New e_grep.Gamereport.clsPenalty

@@ -182,6 +182,10 @@ Public Class PPPKFormula
             Dim curHomeGoalCount As Integer = 0
             Dim matchgoalcount As Integer
             Dim goaldelta As Integer = .HomeTeam.goalsTotal - .AwayTeam.goalsTotal
+            For Each goal As clsGoal In .goals
+                goal.isGWG = False
+                goal.isGTG = False
+            Next
             Select Case goaldelta
                 ' The winner is the home goal after which the away total can no longer be matched,
                 ' e.g. at 4–2 the third home goal, counted in list order. Only the winner's scorer
@@ -201,7 +205,7 @@ Public Class PPPKFormula
                             End If
                         End If
                     Next
-                ' On a draw the home team's last goal in list order is marked as tying. With no
+                ' On a draw each team's last goal in list order is marked as tying. With no
                 ' goals nothing is marked and the stored IDs keep their earlier values.
                 Case Is = 0 'unentschieden
                     matchgoalcount = .HomeTeam.goalsTotal
@@ -218,6 +222,7 @@ Public Class PPPKFormula
                             End If
                         End If
                     Next
+                    curHomeGoalCount = 0
                     matchgoalcount = .AwayTeam.goalsTotal
                     For Each goal As clsGoal In .goals
                         If goal.scoredByHomeTeam = False Then
@@ -226,7 +231,6 @@ Public Class PPPKFormula
                                 goal.isGTG = True
                                 .gamedata.gameWinningGoalPlayerIDHome = -1
                                 .gamedata.gameWinningGoalPlayerIDAway = -1
-                                .gamedata.gameTieingGoalPlayerIDHome = -1
                                 .gamedata.gameTieingGoalPlayerIDAway = GetIDfromJerseyNr(1, goal.scoredBy)
                                 Exit For
                             End If

@@ -106,16 +106,24 @@ Public Class Splash
     ' exception escapes this selection handler.
     Dim firstFlag = Path.Combine(Application.StartupPath, "config", selected.FirstFlag & ".png")
     img = Image.FromFile(firstFlag)
+    Dim oldImage = lblFirstFlag.Image
     lblFirstFlag.Image = ResizeImage(img)
+    img.Dispose()
+    If oldImage IsNot Nothing Then oldImage.Dispose()
 
     ' Only an entry with a second code shows a second flag. Others clear any flag left from an
     ' earlier choice.
     If Not String.IsNullOrEmpty(selected.SecondFlag) Then
       Dim secondFlag = Path.Combine(Application.StartupPath, "config", selected.SecondFlag & ".png")
       img = Image.FromFile(secondFlag)
+      oldImage = lblSecondFlag.Image
       lblSecondFlag.Image = ResizeImage(img)
+      img.Dispose()
+      If oldImage IsNot Nothing Then oldImage.Dispose()
     Else
+      oldImage = lblSecondFlag.Image
       lblSecondFlag.Image = Nothing
+      If oldImage IsNot Nothing Then oldImage.Dispose()
     End If
   End Sub
 
@@ -392,9 +400,9 @@ Public Class Splash
       Form1.CheckForSupplementaryFile()
       Form1.PrepareForm()
       Form1.Show()
+      btnLaunchEgrep.Visible = False
+      Hide()
     End If
-    btnLaunchEgrep.Visible = False
-    Hide()
   End Sub
 
   Private Sub btnSearchForSettings_Click(sender As System.Object, e As System.EventArgs)

@@ -460,9 +460,7 @@ Public Property goalAgainstAverage As Double
     End Property
 
     ''' <summary>
-    ''' Only these counters are cleared. shotsOnGoal, points, penalties and the per-zone faceoff
-    ''' counters keep their values. The next addFaceoffWithZone call therefore rebuilds faceoffOpp
-    ''' and faceoffSuccess from the old zone counts.
+    ''' Only these counters are cleared. shotsOnGoal, points and penalties keep their values.
     ''' </summary>
     Public Sub resetTVvalues()
         shotsMissed = 0
@@ -473,6 +471,12 @@ Public Property goalAgainstAverage As Double
         assists = 0
         faceoffOpp = 0
         faceoffSuccess = 0
+        faceoffOppDefensiveZone = 0
+        faceoffOppNeutralZone = 0
+        faceoffOppOffensiveZone = 0
+        faceoffSucDefensiveZone = 0
+        faceoffSucNeutralZone = 0
+        faceoffSucOffensiveZone = 0
         hitsClean = 0
         hitsTaken = 0
         hitsPenalty = 0
@@ -486,10 +490,10 @@ Public Property goalAgainstAverage As Double
                 shotsSavedByGK = shotsSavedByGK + 1
             Case 2 'Blocked by Defender
                 shotsBlockedByDefender = shotsBlockedByDefender + 1
-            ' points is not updated here. It is refreshed only by addAssist, so a goal stays out
-            ' of points until the next assist is added.
+            ' points is refreshed here and in addAssist as assists plus goals.
             Case 3 ' goal
                 goalsScored = goalsScored + 1
+                points = assists + goalsScored
         End Select
         ' Recomputed from saved and scored shots only, so missed and defender-blocked shots never
         ' count as on goal. An unknown subtype changes no counter, but this line still runs.

@@ -132,7 +132,7 @@ Public Class clsFormula
                 period = 11
             End If
             For o As Integer = 12 To 98
-                If (sec - (periodNum * periodLengthSec)) >= ovtLengthSec * (o - 10) Then
+                If (sec - (periodNum * periodLengthSec)) >= ovtLengthSec * (o - 11) Then
                     period += 1
                 End If
             Next
@@ -169,15 +169,12 @@ Public Class clsFormula
                 Case "END-2" : Return "INTERMISSION 2"
                 Case "END-3" : Return "INTERMISSION 3"
                 Case "END-4" : Return "INTERMISSION 4"
-                ' With no shootout and more than one overtime, this matches no return and falls
-                ' through to the clock calculation.
+                ' Without a shootout this returns "OVERTIME" whatever the number of overtimes.
                 Case "END-OVT", "END-OT"
                     If hasGWS Then
                         Return "SHOOTOUT"
                     Else
-                        If ovtNum = 1 Then
-                            Return "OVERTIME"
-                        End If
+                        Return "OVERTIME"
                     End If
                 Case "END-OT2", "END-OT3", "END-OT4" : Return "OVERTIME"
                 Case "END-GAME" : Return "END OF GAME"
@@ -206,7 +203,7 @@ Public Class clsFormula
                 period = 11
             End If
             For o As Integer = 12 To 98
-                If (sec - (periodNum * periodLengthSec)) >= ovtLengthSec * (o - 10) Then
+                If (sec - (periodNum * periodLengthSec)) >= ovtLengthSec * (o - 11) Then
                     period += 1
                 End If
             Next

@@ -168,11 +168,10 @@ Partial Public Class Form1
                 Dim parts As List(Of String) = txtGameStart.Text.Trim.Split(":"c).ToList
                 ' This only continues once the minutes part has exactly two characters, so a
                 ' half-typed value like "19:3" leaves the start untouched. A text without a colon
-                ' is a single part used for both hours and minutes, so "30" means 30 hours and 30
-                ' minutes.
+                ' is read as hours only, so "19" means 19:00.
                 If parts.Last.Length <> 2 Then Exit Sub
                 hours = Convert.ToInt32(parts.First.Trim)
-                minutes = Convert.ToInt32(parts.Last.Trim)
+                If parts.Count > 1 Then minutes = Convert.ToInt32(parts.Last.Trim)
             Catch ex As Exception
                 Exit Sub
             End Try

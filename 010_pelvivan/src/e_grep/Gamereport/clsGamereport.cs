@@ -277,8 +277,8 @@ namespace e_grep.Gamereport
 
 
             /// <summary>
-            /// Only the per-game counters listed here are reset. Penalties, points, shotsOnGoal and
-            /// the zone faceoff counters keep their values.
+            /// Only the per-game counters listed here are reset. Penalties, points and shotsOnGoal
+            /// keep their values.
             /// </summary>
             public void resetTVvalues(bool keepFaceoffs = false)
             {
@@ -292,6 +292,12 @@ namespace e_grep.Gamereport
                   {
                         faceoffOpp = 0;
                         faceoffSuccess = 0;
+                        faceoffOppDefensiveZone = 0;
+                        faceoffOppNeutralZone = 0;
+                        faceoffOppOffensiveZone = 0;
+                        faceoffSucDefensiveZone = 0;
+                        faceoffSucNeutralZone = 0;
+                        faceoffSucOffensiveZone = 0;
                   }
                   hitsClean = 0;
                   hitsTaken = 0;
@@ -315,6 +321,7 @@ namespace e_grep.Gamereport
                               break;
                         case 3:
                               goalsScored += 1;
+                              points = assists + goalsScored;
                               break;
                         default:
                               //nix
@@ -336,8 +343,7 @@ namespace e_grep.Gamereport
             public void addAssist()
             {
                   assists += 1;
-                  // Points are rebuilt from assists plus goals here only, so goals added through
-                  // addShot do not update points until the next assist.
+                  // Points are rebuilt from assists plus goals, here and for a goal in addShot.
                   points = assists + goalsScored;
             }
 

@@ -290,11 +290,17 @@ namespace e_grep.Gamereport.V1
             this.shotsTotalIncludingMissedOrBlocked = 0;
             this.goalsScored = 0;
             this.assists = 0;
-            // Pass keepFaceoffs when faceoff totals come from elsewhere, since addFaceoffWithZone
-            // rebuilds them from the zone fields that are not reset here.
+            // Pass keepFaceoffs when faceoff totals come from elsewhere; the totals and the zone
+            // fields that addFaceoffWithZone rebuilds them from are then kept.
             if (!keepFaceoffs) {
                 this.faceoffOpp = 0;
                 this.faceoffSuccess = 0;
+                this.faceoffOppDefensiveZone = 0;
+                this.faceoffOppNeutralZone = 0;
+                this.faceoffOppOffensiveZone = 0;
+                this.faceoffSucDefensiveZone = 0;
+                this.faceoffSucNeutralZone = 0;
+                this.faceoffSucOffensiveZone = 0;
             }
             this.hitsClean = 0;
             this.hitsTaken = 0;
@@ -322,6 +328,7 @@ namespace e_grep.Gamereport.V1
                     break;
                 case 3:
                     goalsScored++;
+                    points = assists + goalsScored;
                     break;
             }
 
@@ -343,8 +350,7 @@ namespace e_grep.Gamereport.V1
         public void addAssist()
         {
             assists += 1;
-            // Points are rebuilt from assists and goals on every assist, so a goal added later
-            // through addShot shows up in points only at the next assist.
+            // Points are rebuilt from assists and goals on every assist and on every goal in addShot.
             points = assists+goalsScored;
         }
 

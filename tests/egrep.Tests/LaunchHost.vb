@@ -5,7 +5,7 @@ Imports System.Windows.Forms
 ''' Runs in the child process that SplashLaunchTests starts from a copy of the program folder:
 ''' the start form Splash loads and launches e_grep with the selected settings file, as the
 ''' Launch button does. Prints LAUNCHED and the customer name when the session exists and the
-''' main window is shown.
+''' main window is shown, else NOT LAUNCHED and whether Splash is still shown.
 ''' </summary>
 Public Module LaunchHost
 
@@ -31,7 +31,7 @@ Public Module LaunchHost
                     code = 0
                 End If
             Else
-                Console.WriteLine("NOT LAUNCHED")
+                Console.WriteLine("NOT LAUNCHED, start window shown: " & splash.Visible)
             End If
         Catch ex As Exception
             Console.WriteLine("ERROR " & If(ex.InnerException, ex).ToString())

@@ -73,6 +73,12 @@ Public Class LiveEntryTests
         form.LoadGameReport(args(0), True, True, True, True, True, True, True, True, True, True, True, True,
                             True, True, True, True, True, True, "", True, Nothing)
         Application.DoEvents()
+        ' BREAK on the period buttons (a hidden tab, so its click handler): the timeline stands in the
+        ' period of the latest goal (58:40).
+        Dim timeline = CType(Member(form, "TimelineBar"), e_grep.ui.Controls.Timeline.Timeline)
+        Dim breakButton = CType(Member(form, "flpPeriodButtons"), FlowLayoutPanel).Controls.OfType(Of Button)().First(Function(b) CStr(b.Tag) = "BREAK")
+        Invoke(form, "HandlePeriodButtonClick", breakButton, EventArgs.Empty)
+        Console.WriteLine("BREAK {0} {1} {2}", live.GametimeAsText, timeline.ActivePart, timeline.ActivePartNumber)
         ' Live in the second period.
         Invoke(form, "Beginn2HälfteDrittelViertelToolStripMenuItem_Click", Nothing, EventArgs.Empty)
 
@@ -192,6 +198,14 @@ Public Class LiveEntryTests
         CType(Member(form, "txtGameStart"), TextBox).Text = "19:45"
         Invoke(form, "mcalGameDate_DateSelected", Nothing, New DateRangeEventArgs(New DateTime(2027, 1, 9), New DateTime(2027, 1, 9)))
         Console.WriteLine("GAMEINFO {0} {1:yyyy-MM-dd HH:mm}", CType(Member(form, "tabGameInfo"), TabPage).Text, report().gamedata.ScheduledGameStart)
+        ' Hours only, typed and then with a date picked; then a text that is no time.
+        Dim gameStart = CType(Member(form, "txtGameStart"), TextBox)
+        gameStart.Text = "20"
+        Dim typed = report().gamedata.ScheduledGameStart
+        Invoke(form, "mcalGameDate_DateSelected", Nothing, New DateRangeEventArgs(New DateTime(2027, 1, 10), New DateTime(2027, 1, 10)))
+        Dim picked = report().gamedata.ScheduledGameStart
+        gameStart.Text = "2x:15"
+        Console.WriteLine("HOURS-ONLY {0:yyyy-MM-dd HH:mm} {1:yyyy-MM-dd HH:mm} {2:yyyy-MM-dd HH:mm}", typed, picked, report().gamedata.ScheduledGameStart)
 
         ' F2: the error log shows the checks' language texts.
         Click(form, "CheckForErrorsToolStripMenuItem")
@@ -254,9 +268,10 @@ Public Class LiveEntryTests
         Assert.Equal({"True", "1"}, hidden.Take(2))
     End Sub
 
-    ''' <summary>Phase menu with its real-time stamp, double Ctrl, the live-time box and +1 minute.</summary>
+    ''' <summary>BREAK on the timeline, phase menu with its real-time stamp, double Ctrl, the live-time box and +1 minute.</summary>
     <Fact>
     Public Sub ClockPhaseStopwatchAndLiveTimeFollowTheUser()
+        Assert.Equal("BREAK Period 2", run.Line("BREAK"))
         Assert.Equal("START-OVT True", run.Line("PHASE"))
         Assert.Equal("True", run.Line("STOPWATCH-RUNNING"))
         Assert.Equal("True False 2800", run.Line("LIVETIME"))
@@ -282,9 +297,11 @@ Public Class LiveEntryTests
         Assert.Equal("1 True True True", run.Line("ANNOUNCER"))
     End Sub
 
+    ''' <summary>"20" is 20:00, typed or with a date picked; "2x:15" leaves the start as it was.</summary>
     <Fact>
     Public Sub GameInfoFieldsSetTheTabAndTheScheduledStart()
         Assert.Equal("G-42 2027-01-09 19:45", run.Line("GAMEINFO"))
+        Assert.Equal("2027-01-09 20:00 2027-01-10 20:00 2027-01-10 20:00", run.Line("HOURS-ONLY"))
     End Sub
 
     ''' <summary>F2 lists the one error, the scorer sitting his game misconduct.</summary>

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports e_grep
 
 ''' <summary>
-''' Starts e_grep once (through ScenarioRun) and runs, as a user would: F5 with the shipped sample,
+''' Starts e_grep once (through ScenarioRun) and runs, as a user would: F5 cancelled, F5 with the shipped sample,
 ''' F6 New game report answered Yes, Ctrl+F4 into a new file; then F5 with the sample again and F5
 ''' with a plain-text file. The tests read what the program printed and the file it saved.
 ''' </summary>
@@ -53,12 +53,12 @@ Public Class ReportFilesTests
                           Session.Current.Data.GAME_ID, Session.Current.Settings.QUICKSAVE_FILENAME)
     End Sub
 
-    ''' <summary>The save dialog of Ctrl+F4, preset with the file name, gets Save.</summary>
-    Private Shared Function ClickSave(f As Form) As Boolean
+    ''' <summary>A file dialog gets the button named text: Save for Ctrl+F4's, preset with the file name, Cancel for F5's.</summary>
+    Private Shared Function ClickButton(f As Form, text As String) As Boolean
         If Not f.Modal Then Return False
-        Dim save = AllControls(f).OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Save")
-        If save Is Nothing Then Return False
-        save.PerformClick()
+        Dim button = AllControls(f).OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = text)
+        If button Is Nothing Then Return False
+        button.PerformClick()
         Return True
     End Function
 
@@ -68,7 +68,12 @@ Public Class ReportFilesTests
 
     ''' <summary>Runs in e_grep's process (LaunchHost): args are the sample, the file to save and the text file.</summary>
     Public Shared Sub NewReportAndTextFile(form As Form1, args As String())
-        Dim responder = StartAnsweringDialogs(AddressOf ClickSave)
+        ' F5 cancelled in its open dialog.
+        Dim cancel = StartAnsweringDialogs(Function(f) ClickButton(f, "Cancel"))
+        Click(form, "ImportGameReportToolStripMenuItem")
+        cancel.Stop()
+        Console.WriteLine("CANCELLED quicksave='{0}'", Session.Current.Settings.QUICKSAVE_FILENAME)
+        Dim responder = StartAnsweringDialogs(Function(f) ClickButton(f, "Save"))
 
         ' F5 with the sample, F6 answered Yes, Ctrl+F4 (no quick-save file: the save dialog asks).
         form.LoadGameReport(args(0), True, True, True, True, True, True, True, True, True, True, True, True,
@@ -90,6 +95,12 @@ Public Class ReportFilesTests
         Application.DoEvents()
         PrintForm("TEXT", form)
         responder.Stop()
+    End Sub
+
+    ''' <summary>F5 cancelled sets no quick-save file, so a later Ctrl+F4 still asks where to save.</summary>
+    <Fact>
+    Public Sub CancelledImportSetsNoQuickSaveFile()
+        Assert.Equal("quicksave=''", run.Line("CANCELLED"))
     End Sub
 
     ''' <summary>F6, answered Yes, leaves no header, grid row, summary figure, official or game id of the old report.</summary>

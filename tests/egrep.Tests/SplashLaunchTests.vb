@@ -15,4 +15,14 @@ Public Class SplashLaunchTests
         End Using
     End Sub
 
+    ''' <summary>Launch with no settings file to select: no main window, and Splash stays shown to search for settings.</summary>
+    <Fact>
+    Public Sub SplashLaunchWithoutSettingsKeepsTheStartWindow()
+        Using run As New ScenarioRun("nosettings")
+            File.Delete(Path.Combine(run.ProgramDir, "settings", "DEMO-settings.xml"))
+            run.Run("", 120)
+            Assert.Contains("NOT LAUNCHED, start window shown: True", run.Output)
+        End Using
+    End Sub
+
 End Class

@@ -62,6 +62,19 @@ Public Class SummaryStatsTests
             Click(form, "btnReloadStats")
             Console.WriteLine("LEADDRAWTRAIL{0} {1} {2} {3}", If(moved, "-MOVED", ""), stats(1, 3).Value, stats(1, 4).Value, stats(1, 5).Value)
         Next
+
+        ' The home goal of 07:12 deleted (the question answered Yes): 2:2. The report's totals are
+        ' recounted as a save does, then Stats is reloaded.
+        Dim goalGrid = Member(form, "GoalGridHome")
+        Dim goals = CType(Member(goalGrid, "dgvGoals"), DataGridView)
+        goals.CurrentCell = goals.Rows(0).Cells(1)
+        Invoke(goalGrid, "HandelClickDeleteGoalButton")
+        Invoke(form, "FillGamereport")
+        Click(form, "btnReloadStats")
+        Dim report = Session.Current.Data.Gamereport
+        Console.WriteLine("DRAW gwg={0} gtg={1} ids={2},{3}", String.Join(",", report.goals.Where(Function(g) g.isGWG).Select(Function(g) g.gametime)),
+                          String.Join(",", report.goals.Where(Function(g) g.isGTG).Select(Function(g) g.gametime)),
+                          report.gamedata.gameTieingGoalPlayerIDHome, report.gamedata.gameTieingGoalPlayerIDAway)
     End Sub
 
     ''' <summary>
@@ -86,6 +99,15 @@ Public Class SummaryStatsTests
     Public Sub StatsShowLeadDrawAndTrailTimes()
         Assert.Equal("26:03 33:57 00:00", run.Line("LEADDRAWTRAIL"))
         Assert.Equal("18:12 39:36 02:12", run.Line("LEADDRAWTRAIL-MOVED"))
+    End Sub
+
+    ''' <summary>
+    ''' In a 2:2 draw the last home goal (58:40) and the last away goal (41:27) are the tying goals,
+    ''' with their scorers; the winning mark of 58:40 from the 3:2 is gone.
+    ''' </summary>
+    <Fact>
+    Public Sub DrawMarksTheLastGoalOfEachTeamAsTying()
+        Assert.Equal("gwg= gtg=3520,2487 ids=10109,10203", run.Line("DRAW"))
     End Sub
 
 End Class

@@ -179,7 +179,7 @@ Public Class PPPKFormula
             Dim gameTieingGoalPlayerId As Integer = -1
             Dim pointWinningGoalPlayerId As Integer = -1
 
-            Dim curHomeGoalCount As Integer = 0
+            Dim teamGoalCount As Integer = 0
             Dim matchgoalcount As Integer
             Dim goaldelta As Integer = .HomeTeam.goalsTotal - .AwayTeam.goalsTotal
             For Each goal As clsGoal In .goals
@@ -194,8 +194,8 @@ Public Class PPPKFormula
                     matchgoalcount = .AwayTeam.goalsTotal + 1
                     For Each goal As clsGoal In .goals
                         If goal.scoredByHomeTeam = True Then
-                            curHomeGoalCount += 1
-                            If curHomeGoalCount = matchgoalcount Then
+                            teamGoalCount += 1
+                            If teamGoalCount = matchgoalcount Then
                                 goal.isGWG = True
                                 .gamedata.gameWinningGoalPlayerIDHome = GetIDfromJerseyNr(0, goal.scoredBy)
                                 .gamedata.gameWinningGoalPlayerIDAway = -1
@@ -211,8 +211,8 @@ Public Class PPPKFormula
                     matchgoalcount = .HomeTeam.goalsTotal
                     For Each goal As clsGoal In .goals
                         If goal.scoredByHomeTeam = True Then
-                            curHomeGoalCount += 1
-                            If curHomeGoalCount = matchgoalcount Then
+                            teamGoalCount += 1
+                            If teamGoalCount = matchgoalcount Then
                                 goal.isGTG = True
                                 .gamedata.gameWinningGoalPlayerIDHome = -1
                                 .gamedata.gameWinningGoalPlayerIDAway = -1
@@ -222,12 +222,12 @@ Public Class PPPKFormula
                             End If
                         End If
                     Next
-                    curHomeGoalCount = 0
+                    teamGoalCount = 0
                     matchgoalcount = .AwayTeam.goalsTotal
                     For Each goal As clsGoal In .goals
                         If goal.scoredByHomeTeam = False Then
-                            curHomeGoalCount += 1
-                            If curHomeGoalCount = matchgoalcount Then
+                            teamGoalCount += 1
+                            If teamGoalCount = matchgoalcount Then
                                 goal.isGTG = True
                                 .gamedata.gameWinningGoalPlayerIDHome = -1
                                 .gamedata.gameWinningGoalPlayerIDAway = -1
@@ -241,8 +241,8 @@ Public Class PPPKFormula
                     matchgoalcount = .HomeTeam.goalsTotal + 1
                     For Each goal As clsGoal In .goals
                         If goal.scoredByHomeTeam = False Then
-                            curHomeGoalCount += 1
-                            If curHomeGoalCount = matchgoalcount Then
+                            teamGoalCount += 1
+                            If teamGoalCount = matchgoalcount Then
                                 goal.isGWG = True
                                 .gamedata.gameWinningGoalPlayerIDHome = -1
                                 .gamedata.gameWinningGoalPlayerIDAway = GetIDfromJerseyNr(1, goal.scoredBy)

@@ -4,26 +4,24 @@ Public Class clsFormula
         ' Separators are dropped so "12:34" becomes "1234", and the last two digits are taken as
         ' seconds.
         zeit = returnNumbersOnly(zeit)
-        Dim iMinutes As String, iSeconds As String
-        iMinutes = 0 : iSeconds = 0
-        Dim iM As Integer
-        Dim [iS] As Integer
+        Dim minutes As Integer
+        Dim seconds As Integer
         If zeit.Length = 1 Then
-            [iS] = Int(zeit)
+            seconds = Int(zeit)
         End If
         If zeit.Length = 2 Then
-            [iS] = Int(zeit)
+            seconds = Int(zeit)
         End If
         If zeit.Length = 3 Then
-            iM = Int(zeit.Substring(0, 1))
-            [iS] = Int(zeit.Substring(1, 2))
+            minutes = Int(zeit.Substring(0, 1))
+            seconds = Int(zeit.Substring(1, 2))
         End If
         ' "1234" gives 12 × 60 + 34 = 754. An empty or digit-free input gives 0.
         If zeit.Length >= 4 Then
-            iM = Int(zeit.Substring(0, zeit.Length - 2))
-            [iS] = Int(zeit.Substring(zeit.Length - 2, 2))
+            minutes = Int(zeit.Substring(0, zeit.Length - 2))
+            seconds = Int(zeit.Substring(zeit.Length - 2, 2))
         End If
-        Return iM * 60 + [iS]
+        Return minutes * 60 + seconds
     End Function
     Public Shared Function returnNumbersOnly(ByVal sString As String) As String
         If IsNothing(sString) Then

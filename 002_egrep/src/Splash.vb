@@ -106,25 +106,26 @@ Public Class Splash
     ' exception escapes this selection handler.
     Dim firstFlag = Path.Combine(Application.StartupPath, "config", selected.FirstFlag & ".png")
     img = Image.FromFile(firstFlag)
-    Dim oldImage = lblFirstFlag.Image
-    lblFirstFlag.Image = ResizeImage(img)
+    ReplaceFlag(lblFirstFlag, ResizeImage(img))
     img.Dispose()
-    If oldImage IsNot Nothing Then oldImage.Dispose()
 
     ' Only an entry with a second code shows a second flag. Others clear any flag left from an
     ' earlier choice.
     If Not String.IsNullOrEmpty(selected.SecondFlag) Then
       Dim secondFlag = Path.Combine(Application.StartupPath, "config", selected.SecondFlag & ".png")
       img = Image.FromFile(secondFlag)
-      oldImage = lblSecondFlag.Image
-      lblSecondFlag.Image = ResizeImage(img)
+      ReplaceFlag(lblSecondFlag, ResizeImage(img))
       img.Dispose()
-      If oldImage IsNot Nothing Then oldImage.Dispose()
     Else
-      oldImage = lblSecondFlag.Image
-      lblSecondFlag.Image = Nothing
-      If oldImage IsNot Nothing Then oldImage.Dispose()
+      ReplaceFlag(lblSecondFlag, Nothing)
     End If
+  End Sub
+
+  ''' <summary>Shows flag on the label and disposes the image it showed before.</summary>
+  Private Sub ReplaceFlag(label As Label, flag As Image)
+    Dim oldImage = label.Image
+    label.Image = flag
+    If oldImage IsNot Nothing Then oldImage.Dispose()
   End Sub
 
   ''' <summary>

@@ -225,7 +225,7 @@ Public Class LiveEntryTests
         Invoke(form, "TeamColorChooser1_AwayTeamColorChanged", Nothing, New egreplibUI.TeamColorChooserEventArgs(Drawing.Color.White, Drawing.Color.DarkBlue))
         Console.WriteLine("COLOUR {0} {1}", report().AwayTeam.colorBGblue, CType(Member(Member(form, "GoalGridAway"), "_teamBackgroundColor"), Drawing.Color).ToArgb() = Drawing.Color.DarkBlue.ToArgb())
         Click(form, "SettingsDateiÄndernToolStripMenuItem")
-        Console.WriteLine("RULESET {0} {1}", Session.Current.Settings.PERIOD_NUM, CType(Member(form, "TimelineBar"), e_grep.ui.Controls.Timeline.Timeline).PeriodCount)
+        Console.WriteLine("RULESET {0} {1}", Session.Current.Settings.PERIOD_NUM, timeline.PeriodCount)
         Click(form, "AboutToolStripMenuItem")
 
         ' The highlight is sent asynchronously.

@@ -8,6 +8,7 @@ using System.Threading.Tasks;
 using e_grep;
 using EvsaRen;
 using SyveRa;
+using UploadDataLib;
 using Xunit;
 
 namespace LOSServer.Tests
@@ -125,6 +126,22 @@ namespace LOSServer.Tests
             while (dir != null && !File.Exists(Path.Combine(dir.FullName, "stubs", "LOSServer", "data", "league-data.json")))
                 dir = dir.Parent;
             return dir?.FullName ?? throw new DirectoryNotFoundException("repository root");
+        }
+    }
+
+    /// <summary>
+    /// 011's binary download (UriBuilderExtensions.DownloadAsBinarySerialized) reads the bytes through
+    /// UploadDataLib's Deserialize.
+    /// </summary>
+    public class BinaryDownloadTests
+    {
+        [Fact]
+        public void DeserializeReadsTheExpectedTypeAndRefusesOthers()
+        {
+            var report = new GameReport { GameId = 5002, HomeTeam = "AAA", GameGuid = Guid.NewGuid(), ScheduledDate = DateTime.Today, Actions = new List<string> { "GOAL" } };
+            var read = report.Serialize().Deserialize<GameReport>();
+            Assert.Equal("5002 AAA GOAL " + report.GameGuid, $"{read.GameId} {read.HomeTeam} {read.Actions.Single()} {read.GameGuid}");
+            Assert.Throws<System.Runtime.Serialization.SerializationException>(() => new System.Collections.Hashtable().Serialize().Deserialize<GameReport>());
         }
     }
 }

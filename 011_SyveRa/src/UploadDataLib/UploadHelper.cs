@@ -3,6 +3,7 @@ using System.Collections.Generic;
 using System.IO;
 using System.Linq;
 using System.Net;
+using System.Runtime.Serialization;
 using System.Runtime.Serialization.Formatters.Binary;
 using System.Web;
 
@@ -41,9 +42,33 @@ namespace UploadDataLib
         {
             using (var ms = new MemoryStream(data))
             {
-                var bf = new BinaryFormatter();
+                var bf = new BinaryFormatter { Binder = new ExpectedTypesBinder(typeof(T)) };
                 return (T)bf.Deserialize(ms);
             }
+        }
+    }
+
+    /// <summary>
+    /// Lets the formatter create only the expected type, the other types of its assembly and plain
+    /// framework data (primitives, strings, Guid, DateTime, lists); any other type is refused.
+    /// </summary>
+    internal class ExpectedTypesBinder : SerializationBinder
+    {
+        private readonly Type expected;
+
+        public ExpectedTypesBinder(Type expected)
+        {
+            this.expected = expected;
+        }
+
+        public override Type BindToType(string assemblyName, string typeName)
+        {
+            Type type = Type.GetType(typeName + ", " + assemblyName, true);
+            bool data = type.IsPrimitive || type == typeof(string) || type == typeof(Guid) || type == typeof(DateTime)
+                || (type.IsGenericType && type.GetGenericTypeDefinition() == typeof(List<>));
+            if (type == expected || data || (type.Assembly == expected.Assembly && type.Assembly != typeof(object).Assembly))
+                return type;
+            throw new SerializationException("Unexpected type " + type.FullName);
         }
     }
 

@@ -18,8 +18,8 @@ Public Class clsGamestrength
     Public awayGoals As List(Of clsGoal)
     Public report As CompleteGameReport
     ''' <summary>
-    ''' Penalties being served at the current replay second, in start order. Only the head is
-    ''' checked for expiry.
+    ''' Penalties being served at the current replay second, in start order. The head and the
+    ''' last entry are checked for expiry.
     ''' </summary>
     Public listPlayersOutHome As List(Of clsPenalty)
     Public listPlayersOutAway As List(Of clsPenalty)
@@ -63,6 +63,7 @@ Public Class clsGamestrength
             pn.isSearchSource = False
             pn.kombiTyp = ""
             pn.calcStartTime = -1
+            pn.calcEndTime = -1
             ' Only 2- and 5-minute penalties affect strength. Others are marked as added so
             ' grouping and replay never pick them up.
             If pn.penaltyLengthSeconds <> 120 And pn.penaltyLengthSeconds <> 300 Then
@@ -890,7 +891,7 @@ Public Class clsGamestrength
             If listPlayersOutHome.Count > 0 Then
                 searchPenalty = listPlayersOutHome.Item(0)
                 ' A 2-minute penalty started at 600 leaves at exactly 720. Since sek advances by
-                ' one, equality is enough, but only the head of the list is tested.
+                ' one, equality is enough.
                 If searchPenalty.calcStartTime + searchPenalty.penaltyLengthSeconds = sek Then
                     'remove this penalty...no goal needed
                     foundPenalty = listPlayersOutHome.Item(0)
@@ -909,15 +910,16 @@ Public Class clsGamestrength
 
                 End If
             End If
-            ' The expiry check runs twice per team. Only the head of the list is inspected, and
-            ' two penalties of one team can end in the same second.
+            ' The expiry check runs twice per team. The second one inspects the last entry, so a
+            ' minor behind a running major ends on time, and two penalties of one team can end in
+            ' the same second.
             If listPlayersOutHome.Count > 0 Then
-                searchPenalty = listPlayersOutHome.Item(0)
+                searchPenalty = listPlayersOutHome.Item(listPlayersOutHome.Count - 1)
                 If searchPenalty.calcStartTime + searchPenalty.penaltyLengthSeconds = sek Then
                     'remove this penalty...no goal needed
-                    foundPenalty = listPlayersOutHome.Item(0)
+                    foundPenalty = searchPenalty
                     foundPenalty.calcEndTime = sek
-                    listPlayersOutHome.RemoveAt(0)
+                    listPlayersOutHome.RemoveAt(listPlayersOutHome.Count - 1)
 
                     pkSucHome = pkSucHome + 1
 
@@ -949,14 +951,14 @@ Public Class clsGamestrength
                 End If
             End If
             If listPlayersOutAway.Count > 0 Then
-                searchPenalty = listPlayersOutAway.Item(0)
+                searchPenalty = listPlayersOutAway.Item(listPlayersOutAway.Count - 1)
                 If searchPenalty.calcStartTime + searchPenalty.penaltyLengthSeconds = sek Then
                     'remove this penalty...no goal needed
                     dbgBuilder.AppendLine("1:Removing AWAY with  " & searchPenalty.calcStartTime.ToString & "+" & searchPenalty.penaltyLengthSeconds.ToString & "/" & searchPenalty.partNr.ToString)
 
-                    foundPenalty = listPlayersOutAway.Item(0)
+                    foundPenalty = searchPenalty
                     foundPenalty.calcEndTime = sek
-                    listPlayersOutAway.RemoveAt(0)
+                    listPlayersOutAway.RemoveAt(listPlayersOutAway.Count - 1)
 
                     pkSucAway = pkSucAway + 1
 
@@ -1207,8 +1209,12 @@ Public Class clsGamestrength
 
         Next
 
-        ' Overwrites the trace file on every run.
-        Call My.Computer.FileSystem.WriteAllText("d:\egrep.txt", dbgBuilder.ToString, False)
+        ' Overwrites the trace file on every run. A host without that drive or write rights there
+        ' goes on without the trace.
+        Try
+            Call My.Computer.FileSystem.WriteAllText("d:\egrep.txt", dbgBuilder.ToString, False)
+        Catch ex As Exception When TypeOf ex Is IO.IOException OrElse TypeOf ex Is UnauthorizedAccessException
+        End Try
 
 
         'save to the report
@@ -1248,12 +1254,12 @@ Public Class clsGamestrength
 
         For Each pe In homePenalties
             ' Part 2 may start once part 1 has been started and is no longer in the out list,
-            ' meaning it expired or a goal ended it. The out-list count is not checked, so the
-            ' follow-up takes the freed slot.
+            ' meaning it expired or a goal ended it, or at its own time when part 1 was cancelled.
+            ' The out-list count is not checked, so the follow-up takes the freed slot.
             If pe.partNr = 2 And Not pe.hasBeenAdded Then
                 searchPenalty = searchMyPenalty(pe.gametime, pe.offender, 1, True, pe.kombiTyp)
                 Dim insertPossible As Boolean = isFreeSpaceInPenaltyOutList(searchPenalty, True)
-                If insertPossible = False And searchPenalty.hasBeenAdded = True Then
+                If insertPossible = False And (searchPenalty.hasBeenAdded = True Or (searchPenalty.gametime = -1 And pe.gametime <= gtime)) Then
 
                     'ENTWEDER ODER!!!!
                     Return pe
@@ -1265,7 +1271,7 @@ Public Class clsGamestrength
             If pe.partNr = 3 And Not pe.hasBeenAdded Then
                 searchPenalty = searchMyPenalty(pe.gametime, pe.offender, 2, True, pe.kombiTyp)
                 Dim insertPossible As Boolean = isFreeSpaceInPenaltyOutList(searchPenalty, True)
-                If insertPossible = False And searchPenalty.hasBeenAdded = True Then
+                If insertPossible = False And (searchPenalty.hasBeenAdded = True Or (searchPenalty.gametime = -1 And pe.gametime <= gtime)) Then
 
                     'ENTWEDER ODER!!!!
                     Return pe
@@ -1277,7 +1283,7 @@ Public Class clsGamestrength
             If pa.partNr = 2 And Not pa.hasBeenAdded Then
                 searchPenalty = searchMyPenalty(pa.gametime, pa.offender, 1, False, pa.kombiTyp)
                 Dim insertPossible As Boolean = isFreeSpaceInPenaltyOutList(searchPenalty, False)
-                If insertPossible = False And searchPenalty.hasBeenAdded = True Then
+                If insertPossible = False And (searchPenalty.hasBeenAdded = True Or (searchPenalty.gametime = -1 And pa.gametime <= gtime)) Then
 
                     'ENTWEDER ODER!!!!
                     Return pa
@@ -1288,7 +1294,7 @@ Public Class clsGamestrength
             If pa.partNr = 3 And Not pa.hasBeenAdded Then
                 searchPenalty = searchMyPenalty(pa.gametime, pa.offender, 2, False, pa.kombiTyp)
                 Dim insertPossible As Boolean = isFreeSpaceInPenaltyOutList(searchPenalty, False)
-                If insertPossible = False And searchPenalty.hasBeenAdded = True Then
+                If insertPossible = False And (searchPenalty.hasBeenAdded = True Or (searchPenalty.gametime = -1 And pa.gametime <= gtime)) Then
 
                     'ENTWEDER ODER!!!!
                     Return pa

@@ -86,6 +86,12 @@ namespace PowerplayAnalyzer
                 !goal.Penalties.Any(p => p.PenaltyLength == PenaltyLengthEnum.MINOR && p.AgainstHomeTeam));
             result.AwayResult.PowerplayOpportunities += awayAdditionalOpportunities;
 
+            // Each team's penalty kill is the other team's power play turned around.
+            result.HomeResult.PenaltykillOpportunities = result.AwayResult.PowerplayOpportunities;
+            result.HomeResult.PenaltykillSuccesses = result.AwayResult.PowerplayOpportunities - result.AwayResult.PowerplaySuccesses;
+            result.AwayResult.PenaltykillOpportunities = result.HomeResult.PowerplayOpportunities;
+            result.AwayResult.PenaltykillSuccesses = result.HomeResult.PowerplayOpportunities - result.HomeResult.PowerplaySuccesses;
+
             // shorthanded goals
             result.HomeResult.ShortHandedGoals = goals.Count(g => g.ScoredByHomeTeam &&
                 awayPowerplays.Any(s => s.StartTime < g.Gametime && s.EndTime >= g.Gametime));

@@ -44,6 +44,8 @@ namespace Models.Tests
             Assert.Equal(1, result.HomeResult.PowerplayOpportunities);
             Assert.Equal(0, result.HomeResult.PowerplaySuccesses);
             Assert.Equal(0, result.HomeResult.ShortHandedGoals);
+            Assert.Equal("0/1 1/1", $"{result.HomeResult.PenaltykillSuccesses}/{result.HomeResult.PenaltykillOpportunities} {result.AwayResult.PenaltykillSuccesses}/{result.AwayResult.PenaltykillOpportunities}");
+            Assert.Equal(100.0, result.AwayResult.PenaltykillPercentage);
         }
     }
 }

@@ -53,9 +53,11 @@ namespace egreplib.Tests
             Assert.Equal(3, events.Count(e => e.EventType == GoalUpdateType.Added));
             Assert.Equal(3, errorChecks.Count);
 
+            // a goal that changes sides takes the next number of its new team
+            session.GoalUpdateManager.Update(goals[1], new GoalData { gametimeSec = 400, scoredByHomeTeam = true, scoredBy = 20 });
             session.GoalUpdateManager.DeleteGoal(goals[0]);
 
-            Assert.Equal(1, goals.Single(g => g.scoredBy == 11).goalnr);
+            Assert.Equal(new[] { 2, 1 }, goals.Select(g => g.goalnr));
             Assert.Equal(GoalUpdateType.Deleted, events.Last().EventType);
         }
 

@@ -68,12 +68,18 @@ namespace e_grep.UpdateManager
 
 
         /// <summary>
-        /// Goal numbers are left unchanged here, even when the scoring team flips. A goal that
-        /// switches sides keeps its number within the old team's sequence.
+        /// A goal that switches sides leaves the old team's sequence as a deleted goal does and
+        /// takes the next number of the new team, as an added goal does.
         /// </summary>
         public void Update(Gamereport.clsGoal goalToUpdate, GoalData updateWith)
         {
             Debug.Assert(Session.Data.Gamereport.goals.IndexOf(goalToUpdate) != -1, "Goal to update not in goals list");
+            if (goalToUpdate.scoredByHomeTeam != updateWith.scoredByHomeTeam)
+            {
+                foreach (Gamereport.clsGoal other in Session.Data.Gamereport.goals.Where(g => g.scoredByHomeTeam == goalToUpdate.scoredByHomeTeam && g.goalnr > goalToUpdate.goalnr))
+                    other.goalnr--;
+                goalToUpdate.goalnr = (Session.Data.Gamereport.goals.Where(g => g.scoredByHomeTeam == updateWith.scoredByHomeTeam).Select(g => (int?)g.goalnr).Max() ?? 0) + 1;
+            }
             goalToUpdate.gametime = updateWith.gametimeSec;
             goalToUpdate.scoredByHomeTeam = updateWith.scoredByHomeTeam;
             goalToUpdate.scoredBy = updateWith.scoredBy;

@@ -741,10 +741,10 @@ Public Class Form1
                 Dim binding As New BasicHttpBinding
                 binding.MaxReceivedMessageSize = 10000000
 
-                Dim endPoint As New EndpointAddress("http://www.zennevik2.example/sytavio/webservice-test/LOSwebservice.svc")
+                Dim endPoint As New EndpointAddress("http://localhost:52616/LOSwebservice.svc")
 
-                Dim channelFactory As ChannelFactory(Of zennevik2EBELtest.iLOSwebservice) = _
-                New ChannelFactory(Of zennevik2EBELtest.iLOSwebservice)(binding, endPoint)
+                Dim channelFactory As ChannelFactory(Of localWS.iLOSwebservice) = _
+                New ChannelFactory(Of localWS.iLOSwebservice)(binding, endPoint)
 
                 For Each op As System.ServiceModel.Description.OperationDescription In _
                    channelFactory.Endpoint.Contract.Operations
@@ -755,7 +755,7 @@ Public Class Form1
                 Next
 
                 ' use it to call the service
-                Dim ws As zennevik2EBELtest.iLOSwebservice = channelFactory.CreateChannel()
+                Dim ws As localWS.iLOSwebservice = channelFactory.CreateChannel()
 
                 Dim allHomeAway As Integer
                 allHomeAway = 0
@@ -769,7 +769,7 @@ Public Class Form1
                 TextBox2.Text = ""
                 ' The same home/away option and gameday order as the get Table call for case 3,
                 ' but against getLeagueTableFromToGameday.
-                For Each singleData As zennevik2EBELtest.clsSingleTeam In ws.getLeagueTableFromToGameday(222, "WHUAL", 1, numRunde.Value, numCompareRunde.Value, allHomeAway)
+                For Each singleData As localWS.clsSingleTeam In ws.getLeagueTableFromToGameday(222, "WHUAL", 1, numRunde.Value, numCompareRunde.Value, allHomeAway)
                     ' The same W-OTL-L and local goal-difference layout as the get Table output,
                     ' so the two can be compared line by line.
                     TextBox2.Text &= vbNewLine & singleData.tableRank.ToString & ". " & singleData.seasonalShortName & " " & singleData.gamesPlayed.ToString & " gp, " & _

@@ -58,8 +58,8 @@ Public Class LeagueServer
         Dim port = CType(listener.LocalEndpoint, Net.IPEndPoint).Port
         listener.Stop()
         Url = "http://localhost:" & port & "/LOSwebservice.svc"
-        ' Form1's zennevik2EBELtest address, reached through a proxy on this port (see ServiceTests).
-        hosts = LOSSoapService.Program.Start(LOSSoapService.LeagueData.Load(file), {Url, Url.Replace("/LOSwebservice", "/sytavio/webservice-test/LOSwebservice")})
+        ' Form1's zennevik2EBELtest address, reached through a proxy on this port (see ServiceTests), and its local address of the table calls.
+        hosts = LOSSoapService.Program.Start(LOSSoapService.LeagueData.Load(file), {Url, Url.Replace("/LOSwebservice", "/sytavio/webservice-test/LOSwebservice"), "http://localhost:52616/LOSwebservice.svc"})
         IO.File.Delete(file)
     End Sub
 

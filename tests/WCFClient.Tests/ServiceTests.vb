@@ -44,6 +44,14 @@ Public Class ServiceTests
             c("radTABhome").Checked = True
             c("Button12").PerformClick()
             Assert.Equal(vbNewLine & "1. CCC 1 gp, 1-0-0, 2:0 2, 3pts, change: 2" & vbNewLine & "2. AAA 1 gp, 1-0-0, 2:1 1, 3pts, change: -1" & vbNewLine & "3. BBB 1 gp, 0-1-0, 0:1 -1, 1pts, change: -1", c("TextBox2").Text)
+            c("Button15").PerformClick()
+            Dim fromTo = c("TextBox2").Text
+            ' The local entry asks the service on this machine, which needs no proxy.
+            Net.WebRequest.DefaultWebProxy = Nothing
+            c("lisSelectWS").SelectedIndex = 0
+            c("Button15").PerformClick()
+            Assert.Equal(fromTo, c("TextBox2").Text)
+            Assert.StartsWith(vbNewLine & "1. ", fromTo)
         End Using
     End Sub
 
